@@ -1,0 +1,4 @@
+Partial Public NotInheritable Class UtilityFormNa
+    Inherits System.Windows.Forms.Form
+
+End Class
