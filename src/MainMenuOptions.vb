@@ -479,7 +479,7 @@ Public NotInheritable Class MainMenuOptions
 
     Private Sub xEBR380010()
         Dim frm As New UtilityFormWa
-        frm.a(True)
+        frm.SetIsDirty(True)
         ShowChildForm(frm)
     End Sub
 

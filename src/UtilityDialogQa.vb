@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityDialogQa
+    Inherits System.Windows.Forms.Form
+End Class

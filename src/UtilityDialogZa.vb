@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityDialogZa
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityFormAa
+    Inherits System.Windows.Forms.Form
+End Class

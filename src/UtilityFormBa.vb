@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityFormBa
+    Inherits System.Windows.Forms.Form
+End Class

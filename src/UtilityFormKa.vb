@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityFormKa
+    Inherits System.Windows.Forms.Form
+End Class

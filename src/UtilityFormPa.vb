@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityFormPa
+    Inherits System.Windows.Forms.Form
+End Class

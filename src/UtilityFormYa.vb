@@ -1,0 +1,3 @@
+Public NotInheritable Class UtilityFormYa
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,278 @@
+' Stand-in for the maker's framework entity and business classes (LORVAVEX.MINETRA.CoreFoundation):
+' plain classes with the members this program calls. Those that read the framework's tables do so
+' through parameterized queries on the program's connection string.
+Imports System.Data.SqlClient
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
+    Public Module FrameworkQuery
+        Public Function Query(ByVal sql As String, ByVal ParamArray values As Object()) As DataTable
+            Dim table As New DataTable
+            Using cmd As New SqlCommand(sql, New SqlConnection(NASA.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                Using adapter As New SqlDataAdapter(cmd)
+                    adapter.Fill(table)
+                End Using
+            End Using
+            Return table
+        End Function
+
+        Public Function FirstRow(ByVal table As DataTable) As DataRow
+            If table.Rows.Count = 0 Then Return Nothing
+            Return table.Rows(0)
+        End Function
+    End Module
+
+    Public Class CLS_CONFIGIMPORTEXCEL
+        Public Class Fields
+            Public Const CLAVE_PRIMARIA As String = "ConfigId"
+        End Class
+
+        Public Shared Function getConfigTable2(ByVal templateId As Integer) As DataTable
+            Return Query("SELECT * FROM CONFIGIMPORTEXCEL WHERE TemplateId = @p0", templateId)
+        End Function
+    End Class
+
+    Public Class CLS_BLOQUE
+        Public TAB_ENC As String = String.Empty
+        Public partialName1, partialName2, partialName3, partialName4, partialName5 As String
+        Private ReadOnly _id As Integer
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal id As Integer)
+            _id = id
+            Dim row As DataRow = FirstRow(Query("SELECT * FROM BLOQUE WHERE IDBLOQUE = @p0", id))
+            If row IsNot Nothing Then
+                TAB_ENC = row("TAB_ENC").ToString()
+                partialName1 = row("partialName1").ToString()
+                partialName2 = row("partialName2").ToString()
+                partialName3 = row("partialName3").ToString()
+                partialName4 = row("partialName4").ToString()
+                partialName5 = row("partialName5").ToString()
+            End If
+        End Sub
+
+        Public Shared Function GetAllDescBloques() As DataTable
+            Return Query("SELECT * FROM BLOQUE")
+        End Function
+
+        Public Function GetAllTemplateFields() As DataTable
+            Return Query("SELECT * FROM CAMPOSPLANTILLA WHERE IDBLOQUE = @p0", _id)
+        End Function
+
+        Public Function GetCamposPlantilla() As DataTable
+            Return Query("SELECT * FROM CAMPOSPLANTILLA WHERE IDBLOQUE = @p0 AND Plantilla = 1", _id)
+        End Function
+    End Class
+
+    Public Class CAMPOSPLANTILLA
+        Public Enum epTipoDeDatos
+            nuTXT = 1
+            nuNUM = 2
+            nuFEC = 3
+        End Enum
+    End Class
+
+    Public Class GlobalStrings
+        Public Const MSG_FIELD_OBLIGATORY As String = "MSG_FIELD_OBLIGATORY"
+        Public Const MSG_INCOMPLETE_BOOK_GENERAR_ERROR0 As String = "MSG_INCOMPLETE_BOOK_GENERAR_ERROR0"
+        Public Const MSG_INCOMPLETE_BOOK_GENERAR_ERROR1 As String = "MSG_INCOMPLETE_BOOK_GENERAR_ERROR1"
+        Public Const MSG_PROCESS_FINISHED As String = "MSG_PROCESS_FINISHED"
+    End Class
+
+    Public Class CLS_GridColumnEnable
+        Inherits System.Windows.Forms.DataGridTextBoxColumn
+        Public ReadOnly Column As Integer
+        Public Editable As Boolean = True
+        Public Sub New(ByVal column As Integer)
+            Me.Column = column
+        End Sub
+        Protected Overloads Overrides Sub Edit(ByVal source As System.Windows.Forms.CurrencyManager, ByVal rowNum As Integer, ByVal bounds As System.Drawing.Rectangle, ByVal [readOnly] As Boolean, ByVal displayText As String, ByVal cellIsVisible As Boolean)
+            MyBase.Edit(source, rowNum, bounds, [readOnly] OrElse Not Editable, displayText, cellIsVisible)
+        End Sub
+    End Class
+
+    Public Class CLS_EXCEL_IMPORT_CNF
+    End Class
+    Public Class CLS_EXCEL_IMPORT_LIST
+    End Class
+End Namespace
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
+    Public Class CLS_BookInfo
+        Public Id As Integer
+        Public Name As String = String.Empty
+        Public TemplateId As Integer
+        Public HeaderTableName As String = String.Empty
+        Public PartialName1 As String = String.Empty
+    End Class
+
+    Public Class CLS_BookInfo_Item
+        Public Id As Integer
+        Public Name As String = String.Empty
+    End Class
+End Namespace
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+    Partial Public Class CLS_Book
+        Public Function GetBook(ByVal id As Integer) As EntityObjects.CLS_BookInfo
+            Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Id = @p0", id)))
+        End Function
+
+        Public Function GetBook(ByVal key As String) As EntityObjects.CLS_BookInfo
+            Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Name = @p0", key)))
+        End Function
+
+        Private Shared Function ToBook(ByVal row As DataRow) As EntityObjects.CLS_BookInfo
+            If row Is Nothing Then Return Nothing
+            Return New EntityObjects.CLS_BookInfo With {.Id = CInt(row("Id")), .Name = row("Name").ToString(), .TemplateId = CInt(row("TemplateId")), .HeaderTableName = row("HeaderTableName").ToString(), .PartialName1 = row("PartialName1").ToString()}
+        End Function
+    End Class
+End Namespace
+
+Namespace LORVAVEX.PROCNASA
+    ' The framework's help-topic helper: names the help page of the running program.
+    Public Class p
+        Public Shared Function h() As String
+            Return System.Reflection.Assembly.GetExecutingAssembly().GetName().Name
+        End Function
+    End Class
+End Namespace
+
+Public Module FrameworkConstants
+    Public Const NOMBRE_TABLA_PARRAFO As String = "PARRAFO"
+End Module
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
+    Public Class CLS_BookInfo_Long
+        Inherits CLS_BookInfo
+    End Class
+
+    Public Class CLS_AccountingSystemInfo
+        Public Id As Integer
+        Public Clave As String = String.Empty
+        Public Nombre As String = String.Empty
+        Public BookRelacionCuentaDepto As Integer
+    End Class
+
+    Public Class CLS_ProceduresDbInfo
+        Public Id As Integer
+        Public Name As String = String.Empty
+    End Class
+
+    Public Class CLS_ProgramParametersInfo
+        Public Name As String = String.Empty
+        Public Value As String = String.Empty
+    End Class
+
+    Public Class CLS_ReportInfo
+        Public Name As String = String.Empty
+    End Class
+End Namespace
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+    Partial Public Class CLS_Book
+        Public Function GetBook_Long(ByVal key As String) As EntityObjects.CLS_BookInfo_Long
+            Dim row As DataRow = FirstRow(Query("SELECT * FROM BOOK WHERE Name = @p0", key))
+            If row Is Nothing Then Return Nothing
+            Return New EntityObjects.CLS_BookInfo_Long With {.Id = CInt(row("Id")), .Name = row("Name").ToString(), .HeaderTableName = row("HeaderTableName").ToString()}
+        End Function
+    End Class
+
+    Public Class CLS_AccountingSystemBAL
+        Public Function GetEntityObjects(ByVal clave As String) As EntityObjects.CLS_AccountingSystemInfo
+            Return ToInfo(FirstRow(Query("SELECT * FROM ACCOUNTINGSYSTEM WHERE Clave = @p0", clave)))
+        End Function
+
+        Public Function GetEntityObjects(ByVal id As Integer) As EntityObjects.CLS_AccountingSystemInfo
+            Return ToInfo(FirstRow(Query("SELECT * FROM ACCOUNTINGSYSTEM WHERE Id = @p0", id)))
+        End Function
+
+        Private Shared Function ToInfo(ByVal row As DataRow) As EntityObjects.CLS_AccountingSystemInfo
+            If row Is Nothing Then Return Nothing
+            Return New EntityObjects.CLS_AccountingSystemInfo With {.Id = CInt(row("Id")), .Clave = row("Clave").ToString(), .Nombre = row("Nombre").ToString(), .BookRelacionCuentaDepto = CInt(row("BookRelacionCuentaDepto"))}
+        End Function
+    End Class
+
+    Public Class CLS_ProceduresDbBAL
+        Public Function GetEntityObjects(ByVal id As Integer) As EntityObjects.CLS_ProceduresDbInfo
+            Dim row As DataRow = FirstRow(Query("SELECT * FROM PROCEDURESDB WHERE Id = @p0", id))
+            If row Is Nothing Then Return Nothing
+            Return New EntityObjects.CLS_ProceduresDbInfo With {.Id = id, .Name = row("Name").ToString()}
+        End Function
+    End Class
+
+    Public Class CLS_ProgramParametersBAL
+        Public Function GetEntityObjectsList(ByVal procedureId As Integer) As List(Of EntityObjects.CLS_ProgramParametersInfo)
+            Dim list As New List(Of EntityObjects.CLS_ProgramParametersInfo)
+            For Each row As DataRow In Query("SELECT * FROM PROGRAMPARAMETERS WHERE ProcedureId = @p0", procedureId).Rows
+                list.Add(New EntityObjects.CLS_ProgramParametersInfo With {.Name = row("Name").ToString(), .Value = row("Value").ToString()})
+            Next
+            Return list
+        End Function
+    End Class
+
+    Public Class CLS_CuentaContableBAL
+        Private Function GetOrCreateReport(ByVal kind As String, ByVal name As String, ByVal ParamArray values As String()) As EntityObjects.CLS_ReportInfo
+            If FirstRow(Query("SELECT * FROM REPORTS WHERE Name = @p0", name)) Is Nothing Then
+                Query("INSERT INTO REPORTS (Name, Kind, Arguments) VALUES (@p0, @p1, @p2)", name, kind, String.Join("|", values))
+            End If
+            Return New EntityObjects.CLS_ReportInfo With {.Name = name}
+        End Function
+
+        Public Function GetOrCreateAuxiliarMensualDeptoReport(ByVal name As String, ByVal a As String, ByVal b As String, ByVal c As String, ByVal d As String) As EntityObjects.CLS_ReportInfo
+            Return GetOrCreateReport("MensualDepto", name, a, b, c, d)
+        End Function
+
+        Public Function GetOrCreateAuxiliarAnualDeptoNivelReport(ByVal name As String, ByVal a As String, ByVal b As String, ByVal c As String, ByVal d As String) As EntityObjects.CLS_ReportInfo
+            Return GetOrCreateReport("AnualDeptoNivel", name, a, b, c, d)
+        End Function
+
+        Public Function GetOrCreateAuxiliarMensualDeptoNivelReport(ByVal name As String, ByVal a As String, ByVal b As String, ByVal c As String, ByVal d As String) As EntityObjects.CLS_ReportInfo
+            Return GetOrCreateReport("MensualDeptoNivel", name, a, b, c, d)
+        End Function
+    End Class
+
+    Public Class CLS_VirtualBook
+        Public Enum eSourceType
+            VirtualBook = 1
+        End Enum
+
+        Public Shared Function CreateVirtualBook(ByVal source As eSourceType) As Integer
+            Return CInt(FirstRow(Query("INSERT INTO VIRTUALBOOK (SourceType) OUTPUT INSERTED.Id VALUES (@p0)", CInt(source)))(0))
+        End Function
+    End Class
+
+    Public Class CLS_Backup
+        Public Sub ExecuteBackUp(ByVal backupDB As Boolean)
+            If Not backupDB Then Return
+            Dim builder As New SqlConnectionStringBuilder(NASA.PROCNASA.GLOBAL.CONFIG.SystemConnectionString)
+            Query("DECLARE @db sysname = DB_NAME(); BACKUP DATABASE @db TO DISK = @p0", IO.Path.Combine(System.Windows.Forms.Application.StartupPath, builder.InitialCatalog & ".bak"))
+        End Sub
+    End Class
+End Namespace
+
+Namespace LORVAVEX.MINETRA.CoreFoundation.Estuder.BusinessLayer
+    Public Class CLS_ProductInfo
+        Public EstuderVersion As String = String.Empty
+
+        Public Function GetEntityObject() As CLS_ProductInfo
+            Dim row As DataRow = LORVAVEX.MINETRA.CoreFoundation.eBook.FirstRow(LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT * FROM PRODUCT"))
+            Return New CLS_ProductInfo With {.EstuderVersion = If(row Is Nothing, String.Empty, row("EstuderVersion").ToString())}
+        End Function
+    End Class
+End Namespace
+
+Namespace LORVAVEX.MINETRA.WinForms.Chk_Net
+    Public Class CLS_ChkNet
+        ' Checks that every table of the database answers a read.
+        Public Shared Sub ChkNetVerifyTables()
+            For Each row As DataRow In LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT TABLE_SCHEMA, TABLE_NAME FROM INFORMATION_SCHEMA.TABLES").Rows
+                LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT TOP 0 * FROM [" & row(0).ToString() & "].[" & row(1).ToString() & "]")
+            Next
+        End Sub
+    End Class
+End Namespace
