@@ -18,7 +18,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' <summary>
     ''' A blank path stops here with a message; the numeric test below runs only for non-blank text.
     ''' </summary>
-    Private Sub ValidateNameInput(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ValidateNameInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
         If GetSearchBox().Text.Trim.Length = 0 Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509524))
@@ -35,18 +35,15 @@ Partial Public NotInheritable Class UtilityFormNa
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509719))
                 Exit Sub
             End If
-            ' Brings the status panel forward and disables the footer, mapping and second footer
-            ' panels, the same layout StartImport sets on load.
-            GetStatusPanel().BringToFront()
-            GetFooterPanel().Enabled = False
-            GetMappingPanel().Enabled = False
-            GetFooterPanel2().Enabled = False
+            ' Reads the file into the sheet list and brings the sheet list forward.
+            LoadWorkbook(_importDataSet, GetSearchBox().Text.Trim)
+            ReturnToSheetList(sender, e)
             Exit Sub
         End If
 
     End Sub
 
-    Private Sub ShowDataGrid(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowDataGrid(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnAddButton.Click, ResetButton.Click
 
         ' The mapping panel comes forward only on success. On failure BuildPreviewGrid has already
         ' shown its own error, and the panels stay as they were.
@@ -61,7 +58,7 @@ Partial Public NotInheritable Class UtilityFormNa
         End If
     End Sub
 
-    Private Sub CommitImport(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CommitImport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportButton.Click
 
         ' ValidateRows may rewrite names in the mapping grid and select source rows before it
         ' returns True. Only then does the form move to the second footer panel.
@@ -82,7 +79,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' Wired to the form's KeyDown, so any key pressed on the form opens the file prompt. An empty
     ''' returned path puts focus back in the search box and leaves its text unchanged.
     ''' </summary>
-    Private Sub ApplySheetName(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown
+    Private Sub ApplySheetName(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown, CancelButton2.Click
 
         Dim lsFileImport As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lnCount As Int32 = lsFileImport.Length
@@ -436,7 +433,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' <summary>
     ''' Puts the panels back into the same state StartImport sets on load.
     ''' </summary>
-    Private Sub ShowSheetSelection(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowSheetSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnRemoveButton.Click
         GetFooterPanel().Enabled = False
         GetMappingPanel().Enabled = False
         GetFooterPanel2().Enabled = False
@@ -449,7 +446,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' Returns to the sheet list. The mapping and second footer panels are disabled, but their grid
     ''' contents are kept.
     ''' </summary>
-    Private Sub ReturnToSheetList(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ReturnToSheetList(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         GetFooterPanel().Enabled = True
         GetColumnList().Focus()
         GetFooterPanel().BringToFront()
@@ -510,12 +507,12 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' the editing TextBox of that column's style. This keeps the bound row and the visible editor
     ''' equal. RefreshCellEditor below does exactly the same.
     ''' </summary>
-    Private Sub RefreshCurrentCell(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshCurrentCell(ByVal sender As Object, ByVal e As System.EventArgs) Handles SourceCopyItem.Click, SourcePasteItem.Click, SourceDeleteItem.Click, SourceSelectAllItem.Click
         Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, Me.GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
         _gridColumns(Me.GetTargetGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
     End Sub
 
-    Private Sub RefreshCellEditor(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshCellEditor(ByVal sender As Object, ByVal e As System.EventArgs) Handles TargetCopyItem.Click, TargetPasteItem.Click
         Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, Me.GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
         _gridColumns(Me.GetTargetGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
     End Sub

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class UtilityFormNa
                 ''' row is routed by its COLONNATAB number (1 to 5) to a fixed pair of boxes. The
                 ''' remaining handlers set or clear GetNoteLabel and launch a help file.
                 ''' </summary>
-                Private Sub LoadEstimateRows(sender As System.Object, e As System.EventArgs)
+                Private Sub LoadEstimateRows(sender As System.Object, e As System.EventArgs) Handles SaveButton3.Click
                 Dim tab_conv As DataTable
                 Dim cont As Integer
                 Dim numbcampi As Integer
@@ -87,17 +87,17 @@ Partial Public NotInheritable Class UtilityFormNa
                     Next
 
             End Sub
-                Private Sub SetStatusReady(sender As System.Object, e As System.EventArgs)
+                Private Sub SetStatusReady(sender As System.Object, e As System.EventArgs) Handles ToolButton.Click
 
                     GetNoteLabel.Text = "NO SPECIFICATO"
 
             End Sub
-                Private Sub ClearStatusText(sender As System.Object, e As System.EventArgs)
+                Private Sub ClearStatusText(sender As System.Object, e As System.EventArgs) Handles HelpButton2.Click
 
                     GetNoteLabel.Text = String.Empty
 
             End Sub
-                Private Sub OpenContactMail(ByVal sender As System.Object, ByVal e As System.EventArgs)
+                Private Sub OpenContactMail(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click
                 ' This builds the startup path joined with the form's name plus ".chm".
                 Dim config As String = String.Format("{0}\{1}.chm", ProgramInfo.GetStartupPath(), Me.Name)
                 ' The relative "CHM\Minetra.chm" is what gets launched, and the path built above

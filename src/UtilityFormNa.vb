@@ -180,4 +180,78 @@ Partial Public NotInheritable Class UtilityFormNa
         MyBase.Dispose(disposing)
     End Sub
 
+    ' The handlers in the other parts reach the controls through these accessors.
+    Private Function GetTargetGrid() As System.Windows.Forms.DataGrid
+        Return TargetGrid
+    End Function
+    Private Function GetSourceGrid() As System.Windows.Forms.DataGrid
+        Return SourceGrid
+    End Function
+    Private Function GetColumnList() As System.Windows.Forms.ListBox
+        Return ColumnList
+    End Function
+    Private Function GetStatusPanel() As System.Windows.Forms.Panel
+        Return StatusPanel
+    End Function
+    Private Function GetSearchBox() As System.Windows.Forms.TextBox
+        Return SearchBox
+    End Function
+    Private Function GetMappingPanel() As System.Windows.Forms.Panel
+        Return MappingPanel
+    End Function
+    Private Function GetFooterPanel() As System.Windows.Forms.Panel
+        Return FooterPanel
+    End Function
+    Private Function GetFooterPanel2() As System.Windows.Forms.Panel
+        Return FooterPanel2
+    End Function
+    Private Function GetOptionsGroup() As System.Windows.Forms.GroupBox
+        Return OptionsGroup
+    End Function
+    Private Function GetPhoneBox() As System.Windows.Forms.TextBox
+        Return PhoneBox
+    End Function
+    Private Function GetEmailBox() As System.Windows.Forms.TextBox
+        Return EmailBox
+    End Function
+    Private Function GetSourceContextMenu() As System.Windows.Forms.ContextMenu
+        Return SourceContextMenu
+    End Function
+    Private Function GetTargetContextMenu() As System.Windows.Forms.ContextMenu
+        Return TargetContextMenu
+    End Function
+    Private Function GetInputBox() As System.Windows.Forms.TextBox
+        Return InputBox
+    End Function
+    Private Function GetNoteLabel() As System.Windows.Forms.Label
+        Return NoteLabel
+    End Function
+    Private Function GetZipBox() As System.Windows.Forms.TextBox
+        Return ZipBox
+    End Function
+    Private Function GetCityBox() As System.Windows.Forms.TextBox
+        Return CityBox
+    End Function
+    Private Function GetCommentBox() As System.Windows.Forms.TextBox
+        Return CommentBox
+    End Function
+    Private Function GetPasswordBox() As System.Windows.Forms.TextBox
+        Return PasswordBox
+    End Function
+    Private Function GetQuantityBox() As System.Windows.Forms.TextBox
+        Return QuantityBox
+    End Function
+    Private Function GetReferenceBox() As System.Windows.Forms.TextBox
+        Return ReferenceBox
+    End Function
+    Private Function GetStreetBox() As System.Windows.Forms.TextBox
+        Return StreetBox
+    End Function
+    Private Function GetFirstNameBox() As System.Windows.Forms.TextBox
+        Return FirstNameBox
+    End Function
+    Private Function GetDiscountBox() As System.Windows.Forms.TextBox
+        Return DiscountBox
+    End Function
+
 End Class

@@ -29,6 +29,13 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
             Public Const CLAVE_PRIMARIA As String = "ConfigId"
         End Class
 
+        ' The book the framework has open; the host sets it, and App.config's CurrentBookId stands for it here.
+        Public Shared CurrentBookId As Integer = CInt(Val(System.Configuration.ConfigurationManager.AppSettings("CurrentBookId")))
+
+        Public Shared Function getBookId() As Integer
+            Return CurrentBookId
+        End Function
+
         Public Shared Function getConfigTable2(ByVal templateId As Integer) As DataTable
             Return Query("SELECT * FROM CONFIGIMPORTEXCEL WHERE TemplateId = @p0", templateId)
         End Function
@@ -95,10 +102,22 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
         End Sub
     End Class
 
-    Public Class CLS_EXCEL_IMPORT_CNF
+    Public Class CLS_TAB_EST
+        Public DESCRIP As String = String.Empty
+
+        Public Sub New(ByVal id As Integer)
+            Dim row As DataRow = FirstRow(Query("SELECT DESCRIP FROM TAB_EST WHERE ID = @p0", id))
+            If row IsNot Nothing Then DESCRIP = row("DESCRIP").ToString()
+        End Sub
     End Class
-    Public Class CLS_EXCEL_IMPORT_LIST
-    End Class
+
+    Public Module ModFunciones
+        Private ReadOnly ReservedNames As String() = {"ADD", "ALL", "AND", "AS", "ASC", "BY", "COLUMN", "CREATE", "DATE", "DELETE", "DESC", "DISTINCT", "DROP", "FROM", "GROUP", "INDEX", "INSERT", "INTO", "JOIN", "KEY", "NOT", "NULL", "OR", "ORDER", "SELECT", "SET", "TABLE", "UPDATE", "USER", "VALUES", "WHERE"}
+
+        Public Function isReservedName(ByVal name As String) As Boolean
+            Return Array.IndexOf(ReservedNames, name.ToUpperInvariant()) >= 0
+        End Function
+    End Module
 End Namespace
 
 Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects

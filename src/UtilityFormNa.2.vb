@@ -1,4 +1,0 @@
-Partial Public NotInheritable Class UtilityFormNa
-    Inherits System.Windows.Forms.Form
-
-End Class
