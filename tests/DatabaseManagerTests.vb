@@ -1,0 +1,17 @@
+Public Class DatabaseManagerTests
+    <Fact>
+    Public Sub ReportsMissingIniAndUnreachableServer()
+        Dim missing As New DatabaseManager(Path.Combine(Path.GetTempPath(), "absent.ini"))
+        missing.LoadConfiguration()
+        Assert.False(missing.GetIsLoaded())
+        Assert.Equal("Archivo Ini no existe", missing.GetLastError())
+
+        Dim ini As String = Path.Combine(Path.GetTempPath(), "CIS.INI")
+        IO.File.WriteAllText(ini, "<INI><SIF_TABLA><Servidor>127.0.0.1,1</Servidor><Usuario>sa</Usuario><Clave></Clave><TimeOut>2</TimeOut></SIF_TABLA></INI>")
+        Dim manager As New DatabaseManager(ini)
+        manager.LoadConfiguration()
+        Assert.Equal("127.0.0.1,1", manager.GetConnection().DataSource)
+        Assert.False(manager.GetIsLoaded())
+        Assert.NotEmpty(manager.GetLastError())
+    End Sub
+End Class
