@@ -1,18 +1,18 @@
 Partial Public NotInheritable Class UtilityFormOa
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents _headerLabel As System.Windows.Forms.Label
-    Friend WithEvents _delimiterGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _encodingGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _csvOptionButton As System.Windows.Forms.RadioButton
-    Friend WithEvents _secondOption As System.Windows.Forms.RadioButton
-    Friend WithEvents _optionCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents _delimiterLabel As System.Windows.Forms.Label
-    Friend WithEvents _delimiterBox As System.Windows.Forms.TextBox
-    Friend WithEvents _quoteLabel As System.Windows.Forms.Label
-    Friend WithEvents _quoteBox As System.Windows.Forms.TextBox
-    Friend WithEvents _encodingLabel As System.Windows.Forms.Label
-    Friend WithEvents _okButton As System.Windows.Forms.Button
-    Friend WithEvents _cancelButton As System.Windows.Forms.Button
-    Friend WithEvents _exitButton As System.Windows.Forms.Button
+    Friend WithEvents HeaderLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FifthGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents FirstOption As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondOption As System.Windows.Forms.RadioButton
+    Friend WithEvents OptionCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondInput As System.Windows.Forms.TextBox
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents OkButton As System.Windows.Forms.Button
+    Friend WithEvents SeventhButton As System.Windows.Forms.Button
+    Friend WithEvents CancelButton1 As System.Windows.Forms.Button
 End Class

@@ -25,97 +25,97 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' WithEvents fields rewire any Handles-based event handlers each time a new control is
     ''' assigned to the field, so reassigning a control moves its handlers with it.
     ''' </summary>
-    Friend WithEvents _statusLabel As System.Windows.Forms.Label
-    Friend WithEvents _statusPanel As System.Windows.Forms.Panel
-    Friend WithEvents _optionsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _saveButton As System.Windows.Forms.Button
-    Friend WithEvents _cancelButton2 As System.Windows.Forms.Button
-    Friend WithEvents _closeButton As System.Windows.Forms.Button
-    Friend WithEvents _sourceGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _targetGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _sourceLabel As System.Windows.Forms.Label
-    Friend WithEvents _sourcePanel As System.Windows.Forms.Panel
-    Friend WithEvents _targetPanel As System.Windows.Forms.Panel
-    Friend WithEvents _targetLabel As System.Windows.Forms.Label
-    Friend WithEvents _pathLabel As System.Windows.Forms.Label
-    Friend WithEvents _headerPanel As System.Windows.Forms.Panel
-    Friend WithEvents _columnsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _columnList As System.Windows.Forms.ListBox
-    Friend WithEvents _previewGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _previewPanel As System.Windows.Forms.Panel
-    Friend WithEvents _previewLabel As System.Windows.Forms.Label
-    Friend WithEvents _countLabel As System.Windows.Forms.Label
-    Friend WithEvents _filterGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _sheetList As System.Windows.Forms.ListBox
-    Friend WithEvents _browseButton As System.Windows.Forms.Button
-    Friend WithEvents _importButton As System.Windows.Forms.Button
-    Friend WithEvents _resetButton As System.Windows.Forms.Button
-    Friend WithEvents _buttonPanel As System.Windows.Forms.Panel
-    Friend WithEvents _mappingGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _logGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _logPanel As System.Windows.Forms.Panel
-    Friend WithEvents _logLabel As System.Windows.Forms.Label
-    Friend WithEvents _errorLabel As System.Windows.Forms.Label
-    Friend WithEvents _validationGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _summaryGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _nextButton As System.Windows.Forms.Button
-    Friend WithEvents _backButton As System.Windows.Forms.Button
-    Friend WithEvents _finishButton As System.Windows.Forms.Button
-    Friend WithEvents _footerPanel As System.Windows.Forms.Panel
-    Friend WithEvents _detailGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _detailButton As System.Windows.Forms.Button
-    Friend WithEvents _moreButton As System.Windows.Forms.Button
-    Friend WithEvents _optionGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _optionPanel As System.Windows.Forms.Panel
-    Friend WithEvents _optionLabel As System.Windows.Forms.Label
-    Friend WithEvents _hintLabel As System.Windows.Forms.Label
-    Friend WithEvents _importGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _helpButton As System.Windows.Forms.Button
+    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents StatusPanel As System.Windows.Forms.Panel
+    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SaveButton As System.Windows.Forms.Button
+    Friend WithEvents CancelButton2 As System.Windows.Forms.Button
+    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents SourceGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents TargetGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SourceLabel As System.Windows.Forms.Label
+    Friend WithEvents SourcePanel As System.Windows.Forms.Panel
+    Friend WithEvents TargetPanel As System.Windows.Forms.Panel
+    Friend WithEvents TargetLabel As System.Windows.Forms.Label
+    Friend WithEvents PathLabel As System.Windows.Forms.Label
+    Friend WithEvents HeaderPanel As System.Windows.Forms.Panel
+    Friend WithEvents ColumnsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ColumnList As System.Windows.Forms.ListBox
+    Friend WithEvents PreviewGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents PreviewPanel As System.Windows.Forms.Panel
+    Friend WithEvents PreviewLabel As System.Windows.Forms.Label
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents FilterGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SheetList As System.Windows.Forms.ListBox
+    Friend WithEvents BrowseButton As System.Windows.Forms.Button
+    Friend WithEvents ImportButton As System.Windows.Forms.Button
+    Friend WithEvents ResetButton As System.Windows.Forms.Button
+    Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
+    Friend WithEvents MappingGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents LogGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents LogPanel As System.Windows.Forms.Panel
+    Friend WithEvents LogLabel As System.Windows.Forms.Label
+    Friend WithEvents ErrorLabel As System.Windows.Forms.Label
+    Friend WithEvents ValidationGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SummaryGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents NextButton As System.Windows.Forms.Button
+    Friend WithEvents BackButton As System.Windows.Forms.Button
+    Friend WithEvents FinishButton As System.Windows.Forms.Button
+    Friend WithEvents FooterPanel As System.Windows.Forms.Panel
+    Friend WithEvents DetailGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents DetailButton As System.Windows.Forms.Button
+    Friend WithEvents MoreButton As System.Windows.Forms.Button
+    Friend WithEvents OptionGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents OptionPanel As System.Windows.Forms.Panel
+    Friend WithEvents OptionLabel As System.Windows.Forms.Label
+    Friend WithEvents HintLabel As System.Windows.Forms.Label
+    Friend WithEvents MainGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SixthButton As System.Windows.Forms.Button
     ''' <summary>
     ''' DataGrid, ContextMenu and MenuItem are the older Windows Forms grid and menu types, not
     ''' DataGridView or ContextMenuStrip; the grid columns below are DataGridTextBoxColumn to match.
     ''' </summary>
-    Friend WithEvents _sourceGrid As System.Windows.Forms.DataGrid
-    Friend WithEvents _targetGrid As System.Windows.Forms.DataGrid
-    Friend WithEvents _sourceMenu As System.Windows.Forms.ContextMenu
-    Friend WithEvents _sourceCopyItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _sourcePasteItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _sourceClearItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _sourceRefreshItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _targetMenu As System.Windows.Forms.ContextMenu
-    Friend WithEvents _targetCopyItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _targetPasteItem As System.Windows.Forms.MenuItem
-    Friend WithEvents _searchBox As System.Windows.Forms.TextBox
-    Friend WithEvents _hasHeaderCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents _searchLabel As System.Windows.Forms.Label
-    Friend WithEvents _filterLabel As System.Windows.Forms.Label
-    Friend WithEvents _filterPanel As System.Windows.Forms.Panel
-    Friend WithEvents _rangeGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _firstButton As System.Windows.Forms.Button
-    Friend WithEvents _previousButton As System.Windows.Forms.Button
-    Friend WithEvents _lastButton As System.Windows.Forms.Button
-    Friend WithEvents _sheetGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _sheetPanel As System.Windows.Forms.Panel
-    Friend WithEvents _sheetLabel As System.Windows.Forms.Label
-    Friend WithEvents _rowCountLabel As System.Windows.Forms.Label
-    Friend WithEvents _dataGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _statusGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents _progressLabel As System.Windows.Forms.Label
-    Friend WithEvents _startRowBox As System.Windows.Forms.TextBox
-    Friend WithEvents _endRowBox As System.Windows.Forms.TextBox
-    Friend WithEvents _startRowLabel As System.Windows.Forms.Label
-    Friend WithEvents _applyButton As System.Windows.Forms.Button
-    Friend WithEvents _endRowLabel As System.Windows.Forms.Label
-    Friend WithEvents _clearButton As System.Windows.Forms.Button
-    Friend WithEvents _keyColumnBox As System.Windows.Forms.TextBox
-    Friend WithEvents _nameColumnBox As System.Windows.Forms.TextBox
-    Friend WithEvents _valueColumnBox As System.Windows.Forms.TextBox
-    Friend WithEvents _dateColumnBox As System.Windows.Forms.TextBox
-    Friend WithEvents _notesColumnBox As System.Windows.Forms.TextBox
-    Friend WithEvents _keyColumnLabel As System.Windows.Forms.Label
-    Friend WithEvents _nameColumnLabel As System.Windows.Forms.Label
-    Friend WithEvents _valueColumnLabel As System.Windows.Forms.Label
-    Friend WithEvents _dateColumnLabel As System.Windows.Forms.Label
+    Friend WithEvents MainGrid As System.Windows.Forms.DataGrid
+    Friend WithEvents SecondaryGrid As System.Windows.Forms.DataGrid
+    Friend WithEvents FirstContextMenu As System.Windows.Forms.ContextMenu
+    Friend WithEvents FirstMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SecondMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents ThirdMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents FourthMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SecondContextMenu As System.Windows.Forms.ContextMenu
+    Friend WithEvents FifthMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SixthMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SecondTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
+    Friend WithEvents SixthLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstPanel As System.Windows.Forms.Panel
+    Friend WithEvents FirstGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ResetButton2 As System.Windows.Forms.Button
+    Friend WithEvents PrimaryButton As System.Windows.Forms.Button
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents SecondGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SecondPanel As System.Windows.Forms.Panel
+    Friend WithEvents FirstLabel2 As System.Windows.Forms.Label
+    Friend WithEvents SecondLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ThirdGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents FourthGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents EighthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NinthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthButton As System.Windows.Forms.Button
+    Friend WithEvents TenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthButton As System.Windows.Forms.Button
+    Friend WithEvents SixthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SeventhTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EighthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstInput As System.Windows.Forms.TextBox
+    Friend WithEvents EleventhLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondLabel As System.Windows.Forms.Label
     ''' <summary>
     ''' Starts as Nothing; nothing in this part assigns it, so readers must check it or make sure it
     ''' is filled first.
@@ -197,4 +197,114 @@ Partial Public NotInheritable Class UtilityFormOa
         ' its members first.
         MyBase.Dispose(disposing)
     End Sub
+    ' The handlers in the other parts reach the controls through these accessors.
+    Private Function GetButtonPanel() As System.Windows.Forms.Panel
+        Return ButtonPanel
+    End Function
+    Private Function GetCheckBox() As System.Windows.Forms.CheckBox
+        Return CheckBox
+    End Function
+    Private Function GetEighthLabel() As System.Windows.Forms.Label
+        Return EighthLabel
+    End Function
+    Private Function GetEighthTextBox() As System.Windows.Forms.TextBox
+        Return EighthTextBox
+    End Function
+    Private Function GetEleventhLabel() As System.Windows.Forms.Label
+        Return EleventhLabel
+    End Function
+    Private Function GetFifthTextBox() As System.Windows.Forms.TextBox
+        Return FifthTextBox
+    End Function
+    Private Function GetFirstGroup() As System.Windows.Forms.GroupBox
+        Return FirstGroup
+    End Function
+    Private Function GetFirstInput() As System.Windows.Forms.TextBox
+        Return FirstInput
+    End Function
+    Private Function GetFirstLabel() As System.Windows.Forms.Label
+        Return FirstLabel
+    End Function
+    Private Function GetFirstLabel2() As System.Windows.Forms.Label
+        Return FirstLabel2
+    End Function
+    Private Function GetFirstOption() As System.Windows.Forms.RadioButton
+        Return FirstOption
+    End Function
+    Private Function GetFirstPanel() As System.Windows.Forms.Panel
+        Return FirstPanel
+    End Function
+    Private Function GetFirstTextBox() As System.Windows.Forms.TextBox
+        Return FirstTextBox
+    End Function
+    Private Function GetFooterPanel() As System.Windows.Forms.Panel
+        Return FooterPanel
+    End Function
+    Private Function GetFourthTextBox() As System.Windows.Forms.TextBox
+        Return FourthTextBox
+    End Function
+    Private Function GetHeaderLabel() As System.Windows.Forms.Label
+        Return HeaderLabel
+    End Function
+    Private Function GetHeaderPanel() As System.Windows.Forms.Panel
+        Return HeaderPanel
+    End Function
+    Private Function GetMainGrid() As System.Windows.Forms.DataGrid
+        Return MainGrid
+    End Function
+    Private Function GetNinthLabel() As System.Windows.Forms.Label
+        Return NinthLabel
+    End Function
+    Private Function GetOkButton() As System.Windows.Forms.Button
+        Return OkButton
+    End Function
+    Private Function GetOptionCheck() As System.Windows.Forms.CheckBox
+        Return OptionCheck
+    End Function
+    Private Function GetSecondContextMenu() As System.Windows.Forms.ContextMenu
+        Return SecondContextMenu
+    End Function
+    Private Function GetSecondGroup() As System.Windows.Forms.GroupBox
+        Return SecondGroup
+    End Function
+    Private Function GetSecondInput() As System.Windows.Forms.TextBox
+        Return SecondInput
+    End Function
+    Private Function GetSecondLabel() As System.Windows.Forms.Label
+        Return SecondLabel
+    End Function
+    Private Function GetSecondLabel2() As System.Windows.Forms.Label
+        Return SecondLabel2
+    End Function
+    Private Function GetSecondaryGrid() As System.Windows.Forms.DataGrid
+        Return SecondaryGrid
+    End Function
+    Private Function GetSeventhLabel() As System.Windows.Forms.Label
+        Return SeventhLabel
+    End Function
+    Private Function GetSeventhTextBox() As System.Windows.Forms.TextBox
+        Return SeventhTextBox
+    End Function
+    Private Function GetSheetList() As System.Windows.Forms.ListBox
+        Return SheetList
+    End Function
+    Private Function GetSixthTextBox() As System.Windows.Forms.TextBox
+        Return SixthTextBox
+    End Function
+    Private Function GetStatusLabel() As System.Windows.Forms.Label
+        Return StatusLabel
+    End Function
+    Private Function GetStatusPanel() As System.Windows.Forms.Panel
+        Return StatusPanel
+    End Function
+    Private Function GetTenthLabel() As System.Windows.Forms.Label
+        Return TenthLabel
+    End Function
+    Private Function GetThirdTextBox() As System.Windows.Forms.TextBox
+        Return ThirdTextBox
+    End Function
+    Private Function GetValidationGroup() As System.Windows.Forms.GroupBox
+        Return ValidationGroup
+    End Function
+
 End Class
