@@ -1,0 +1,17 @@
+Public Class ValueMapFormTests
+    <Fact>
+    Public Sub ValuesAreShownAsLettersAndTypedValuesReturnAsLetters()
+        Dim values As New DataTable
+        values.Columns.Add("CODIGO", GetType(Integer))
+        values.Columns.Add("NAME", GetType(String))
+        values.Rows.Add(2, "TAX")
+        values.Rows.Add(1, "NET")
+        Using frm As New ValueMapForm(values, "NAME", "net+tax")
+            frm.Show()
+            Assert.Equal("A+B", frm.SustituirTXT.Text)
+            frm.SustituirTXT.Text = "TAX-NET"
+            frm.AceptarBTN.PerformClick()
+            Assert.Equal("B-A", frm.GetResultText())
+        End Using
+    End Sub
+End Class
