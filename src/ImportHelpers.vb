@@ -57,4 +57,49 @@ Module ImportHelpers
         Return name
     End Function
 
+    ''' <summary>The next spreadsheet column letter after the one given: "" gives A, A gives B, Z gives AA.</summary>
+    Public Function setChar(ByVal letter As String) As String
+        Dim position As Integer = 0
+        For Each c As Char In letter.ToUpperInvariant()
+            position = position * 26 + (Asc(c) - 64)
+        Next
+        Return GetColumnName(position + 1)
+    End Function
+
+    ''' <summary>Makes a cell value safe inside a quoted SQL literal by doubling its single quotes.</summary>
+    Public Function CleanString(ByVal value As String) As String
+        Return value.Replace("'", "''")
+    End Function
+
+    ''' <summary>True when there are rows to save: the file grid and the column grid both hold rows.</summary>
+    Public Function RequestFilesFirst(ByVal fileGrid As System.Windows.Forms.DataGrid, ByVal columnGrid As System.Windows.Forms.DataGrid) As Boolean
+        Return fileGrid.DataSource IsNot Nothing AndAlso fileGrid.DataSource.Count > 0 AndAlso columnGrid.DataSource IsNot Nothing AndAlso columnGrid.DataSource.Count > 0
+    End Function
+
+    ''' <summary>Takes the custom column styles off both grids, so each shows its data in the default style again.</summary>
+    Public Sub RetrieveDefaultStyle(ByVal fileGrid As System.Windows.Forms.DataGrid, ByVal columnGrid As System.Windows.Forms.DataGrid)
+        fileGrid.TableStyles.Clear()
+        columnGrid.TableStyles.Clear()
+    End Sub
+
+    ''' <summary>True when a work (book) with that id is already stored.</summary>
+    Public Function IsValidId(ByVal workId As String) As Boolean
+        Return New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_Book().GetId(workId) > 0
+    End Function
+
+    ''' <summary>Shows the stored work with that id, so the user sees which one the number belongs to.</summary>
+    Public Sub Validate_(ByVal workId As String)
+        Dim book As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.CLS_BookInfo = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_Book().GetBook(workId)
+        If book IsNot Nothing Then System.Windows.Forms.MessageBox.Show(book.Id & " " & book.Name)
+    End Sub
+
+    ''' <summary>
+    ''' Undoes a cancelled import: removes the block saved under that process number, and the
+    ''' template with its fields too unless keepTemplate is set.
+    ''' </summary>
+    Public Sub BackCancel(ByVal processId As Integer, ByVal templateId As Integer, ByVal keepTemplate As Boolean)
+        CLS_EXCEL_IMPORT_CNF.RunQuery("DELETE FROM BLOQUE WHERE IDBLOQUE = @block", processId)
+        If Not keepTemplate Then CLS_EXCEL_IMPORT_CNF.RunQuery("DELETE FROM CONTROLBASE WHERE ID_Plantilla = @template; DELETE FROM PLANTILLA WHERE ID = @template", templateId)
+    End Sub
+
 End Module

@@ -41,9 +41,9 @@ Partial NotInheritable Class UtilityFormOa
 
         ' Only when xIsUserISA returns True does the name check run and the step advance;
         ' otherwise the handler ends silently and the panels stay as they are.
-        If ImportHelpers.xIsUserISA(GetThirdTextBox(), lint_CURR_ROLE) Then
+        If ImportHelpers.IsNumericValue(GetThirdTextBox(), lint_CURR_ROLE) Then
 
-            If ImportHelpers.VALVO_NAME(GetThirdTextBox().Text.Trim) = False Then
+            If ImportHelpers.IsValidImportFile(GetThirdTextBox().Text.Trim) = False Then
 
                 MessageBox.Show(StringResolver.Resolve(743509719))
 
@@ -69,7 +69,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' user has already seen its error message and the current panel stays active. _workbookData
     ''' must already hold the loaded tables.
     ''' </summary>
-    Private Sub ShowColumnMapping(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub ShowColumnMapping(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles DetailButton.Click
 
         If Me.BindColumnGrid(_workbookData) Then
 
@@ -90,7 +90,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' Advances to the book-details step once ValidateSheetNames returns True, filling the footer
     ''' fields from saved settings when they exist.
     ''' </summary>
-    Private Sub ShowBookDetails(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub ShowBookDetails(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles NextButton.Click
 
 
         If Me.ValidateSheetNames() Then
@@ -159,7 +159,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub OnFileNameChanged(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles Me.KeyDown
 
-        Dim lstr_OBJ_PROPERTIES As String = ImportHelpers.BINDINGCONTEXT_OR_CUSTOM_LOOKUP(String.Empty, String.Empty)
+        Dim lstr_OBJ_PROPERTIES As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lint_LEN As Integer = lstr_OBJ_PROPERTIES.Length
 
         If lint_LEN = 0 Then
@@ -183,7 +183,7 @@ Partial NotInheritable Class UtilityFormOa
 
             ' The name check runs only when the length fits; a rejected path is cleared before the
             ' message is shown, so the box never keeps an invalid name.
-            If ImportHelpers.VALVO_NAME(Me.GetThirdTextBox().Text.Trim) = False Then
+            If ImportHelpers.IsValidImportFile(Me.GetThirdTextBox().Text.Trim) = False Then
 
                 Me.GetThirdTextBox().Text = String.Empty
                 MessageBox.Show(StringResolver.Resolve(743509679))
@@ -271,7 +271,7 @@ Partial NotInheritable Class UtilityFormOa
                 ap_OBJ_DATASET = New DataSet
                 ' The table is built from the file's base name and its directory, passed as
                 ' separate arguments.
-                ap_OBJ_DATASET.Tables.Add(ImportHelpers.CreateNewDataTable(System.IO.Path.GetFileNameWithoutExtension(ap_STR_EXCEL_FILE), System.IO.Path.GetDirectoryName(ap_STR_EXCEL_FILE)))
+                ap_OBJ_DATASET.Tables.Add(ImportHelpers.ReadTextTable(System.IO.Path.GetFileNameWithoutExtension(ap_STR_EXCEL_FILE), System.IO.Path.GetDirectoryName(ap_STR_EXCEL_FILE)))
 
             End If
 
@@ -334,10 +334,10 @@ Partial NotInheritable Class UtilityFormOa
             lint_CNT_DSTABLE_NAMES = ldtable_REF_DSTABLE_STRUCTURE.Columns.Count
 
             ' Renames the source table's columns in place to
-            ' ImportHelpers.xGetExcelColumnName(1..n). The renamed table stays in the caller's
+            ' ImportHelpers.GetColumnName(1..n). The renamed table stays in the caller's
             ' DataSet, so later calls see these names instead of the original headers.
             For lint_SHEET_INDEX = 1 To lint_CNT_DSTABLE_NAMES
-                ldtable_REF_DSTABLE_STRUCTURE.Columns(lint_SHEET_INDEX - 1).ColumnName = ImportHelpers.xGetExcelColumnName(lint_SHEET_INDEX)
+                ldtable_REF_DSTABLE_STRUCTURE.Columns(lint_SHEET_INDEX - 1).ColumnName = ImportHelpers.GetColumnName(lint_SHEET_INDEX)
             Next
 
             '----------------------------------------------------------------------
@@ -382,7 +382,7 @@ Partial NotInheritable Class UtilityFormOa
             For lint_SHEET_INDEX = 1 To ldtable_REF_DSTABLE_STRUCTURE.Columns.Count
 
                 ldrow = ldtable_COL_NAMES.NewRow()
-                ldrow(StringResolver.Resolve(743509493)) = ImportHelpers.xGetExcelColumnName(lint_SHEET_INDEX)
+                ldrow(StringResolver.Resolve(743509493)) = ImportHelpers.GetColumnName(lint_SHEET_INDEX)
                 ldrow(StringResolver.Resolve(743509383)) = ldtable_REF_DSTABLE_STRUCTURE.Columns(lint_SHEET_INDEX - 1).ColumnName.Trim
                 ldrow(StringResolver.Resolve(743509396)) = StringResolver.Resolve(743516224)
                 ldrow(StringResolver.Resolve(743542130)) = StringResolver.Resolve(743542130)
@@ -604,7 +604,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' Returns the screen to the first step, using the same panel states as a fresh load but
     ''' without rechecking the book code.
     ''' </summary>
-    Private Sub ShowConfirmPanel(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub ShowConfirmPanel(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles ImportButton.Click
 
         Me.GetStatusPanel().Enabled = False
         Me.GetHeaderPanel().Enabled = False
@@ -619,7 +619,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' <summary>
     ''' Moves to the sheet-selection step and gives the sheet list focus.
     ''' </summary>
-    Private Sub ShowSheetList(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub ShowSheetList(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles BackButton.Click
 
         Me.GetHeaderPanel().Enabled = True
         Me.GetSheetList().Focus()

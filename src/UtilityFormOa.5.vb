@@ -131,7 +131,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
     End Sub
 
-    Private Sub SaveIfValid(sender As System.Object, e As System.EventArgs)
+    Private Sub SaveIfValid(sender As System.Object, e As System.EventArgs) Handles PrimaryButton.Click
         If ValidateInputs() = True Then SaveImport()
     End Sub
 

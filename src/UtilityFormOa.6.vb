@@ -28,7 +28,7 @@ Partial Public NotInheritable Class UtilityFormOa
         Me.GetStatusPanel().BringToFront()
     End Sub
 
-    Private Sub OnSearchClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OnSearchClick(ByVal a As Object, ByVal e As EventArgs) Handles OkButton.Click
         Me.ValidateAndPrepareImport()
     End Sub
 
@@ -128,7 +128,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' The column panel is brought forward only when BindColumnGrid reports success; the other
     ''' panels are disabled so only the grid and buttons respond.
     ''' </summary>
-    Private Sub ShowSheetPanel(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ShowSheetPanel(ByVal a As Object, ByVal e As EventArgs) Handles BrowseButton.Click
 
         If Me.BindColumnGrid(Me._workbookData) = True Then
             Me.GetButtonPanel().Enabled = True
@@ -156,8 +156,8 @@ Partial Public NotInheritable Class UtilityFormOa
         Dim vCveDoc As Long
 
         ' A non-numeric code ends the method with no message, because this If has no Else.
-        If ImportHelpers.IsNumeric(Me.GetThirdTextBox(), vCveDoc) = True Then
-            If ImportHelpers.ValidarCodigo(Me.GetThirdTextBox().Text.Trim()) = False Then
+        If ImportHelpers.IsNumericValue(Me.GetThirdTextBox(), vCveDoc) = True Then
+            If ImportHelpers.IsValidImportFile(Me.GetThirdTextBox().Text.Trim()) = False Then
                 MessageBox.Show("C√≥digo de documento no existe en Base de datos")
                 Exit Sub
             End If
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
             ' Only the enabled input is checked; UpdateControlStates decides which one that is.
             If Me.GetSecondInput().Enabled = True Then
-                If Me.GetSecondInput().Tag.ID = 0 Then
+                If Val(Me.GetSecondInput().Tag) = 0 Then
                     Me.GetSecondInput().Text = String.Empty
                     MessageBox.Show("Seleccione una Plantilla de la lista")
                     Me.GetSecondInput().Focus()
@@ -182,7 +182,7 @@ Partial Public NotInheritable Class UtilityFormOa
             End If
 
             If Me.GetFirstInput().Enabled = True Then
-                If Me.GetFirstInput().Tag.ID = 0 Then
+                If Val(Me.GetFirstInput().Tag) = 0 Then
                     Me.GetFirstInput().Text = String.Empty
                     MessageBox.Show("Seleccione un Bloque  de la lista")
                     Me.GetFirstInput().Focus()
@@ -234,7 +234,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
     End Sub
 
-    Private Sub ForwardKeyDown(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ForwardKeyDown(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
         Me.OnFileNameChanged(sender, e)
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' Concatenates _exportName with the eighth through fourth text boxes, each passed through
     ''' FixToFourChars, into the first text box.
     ''' </summary>
-    Private Sub BuildCodeText(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub BuildCodeText(ByVal a As Object, ByVal e As EventArgs) Handles EighthTextBox.TextChanged, SeventhTextBox.TextChanged, SixthTextBox.TextChanged, FifthTextBox.TextChanged, FourthTextBox.TextChanged
         Me.GetFirstTextBox().Text = String.Concat(Me._exportName, Me.FixToFourChars(Me.GetEighthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetSeventhTextBox().Text.Trim()), Me.FixToFourChars(Me.GetSixthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetFifthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetFourthTextBox().Text.Trim()))
     End Sub
 
@@ -393,12 +393,12 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' <summary>
     ''' Refreshes enabled states and then moves focus to the block input.
     ''' </summary>
-    Private Sub OnModeChanged(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OnModeChanged(ByVal a As Object, ByVal e As EventArgs) Handles FirstOption.CheckedChanged, SecondOption.CheckedChanged
         Me.UpdateControlStates()
         Me.GetFirstInput().Focus()
     End Sub
 
-    Private Sub OnCheckChanged(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OnCheckChanged(ByVal a As Object, ByVal e As EventArgs) Handles OptionCheck.CheckedChanged
         Me.UpdateControlStates()
     End Sub
 
@@ -452,7 +452,7 @@ Partial Public NotInheritable Class UtilityFormOa
         a.Text = String.Empty
     End Sub
 
-    Private Sub HandleBookLookupKey(ByVal a As Object, ByVal e As KeyEventArgs)
+    Private Sub HandleBookLookupKey(ByVal a As Object, ByVal e As KeyEventArgs) Handles FirstInput.KeyDown
         If e.KeyCode = Keys.F4 Then
             Me.LookupBook()
         End If
@@ -528,17 +528,17 @@ Partial Public NotInheritable Class UtilityFormOa
         End Try
     End Sub
 
-    Private Sub HandleTemplateLookupKey(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub HandleTemplateLookupKey(ByVal sender As Object, ByVal e As KeyEventArgs) Handles SecondInput.KeyDown
         If e.KeyCode = Keys.F4 Then
             Me.LookupTemplate()
         End If
     End Sub
 
-    Private Sub OnBookLookupClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OnBookLookupClick(ByVal a As Object, ByVal e As EventArgs) Handles FourthButton.Click
         Me.LookupBook()
     End Sub
 
-    Private Sub OnTemplateLookupClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OnTemplateLookupClick(ByVal a As Object, ByVal e As EventArgs) Handles FifthButton.Click
         Me.LookupTemplate()
     End Sub
 #End Region

@@ -387,7 +387,7 @@ Partial Public NotInheritable Class UtilityFormOa
         End If
 
         Dim x As Long
-        If ImportHelpers.ValidateExist(Me.GetThirdTextBox(), x) Then
+        If ImportHelpers.IsNumericValue(Me.GetThirdTextBox(), x) Then
             If Not ImportHelpers.IsValidId(Me.GetThirdTextBox().Text.Trim) Then
                 MessageBox.Show("Id. de la Obra (requerido)")
             Else
@@ -403,7 +403,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' The OK button is enabled only when the third box holds non-blank text. Because of the Trim,
     ''' whitespace alone counts as empty.
     ''' </summary>
-    Private Sub UpdateSearchButtonState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateSearchButtonState(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdTextBox.TextChanged
         If Me.GetThirdTextBox().Text.Trim.Length = 0 Then
             Me.GetOkButton().Enabled = False
         Else

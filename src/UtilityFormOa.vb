@@ -204,6 +204,9 @@ Partial Public NotInheritable Class UtilityFormOa
     Private Function GetCheckBox() As System.Windows.Forms.CheckBox
         Return CheckBox
     End Function
+    Private Function GetContextMenu() As System.Windows.Forms.ContextMenu
+        Return FirstContextMenu
+    End Function
     Private Function GetEighthLabel() As System.Windows.Forms.Label
         Return EighthLabel
     End Function

@@ -112,6 +112,13 @@ Namespace LORVAVEX.PROCNASA.DataAccess
 End Namespace
 
 Namespace LORVAVEX.EVRERA.DataAccess
+    Public Class CLS_DATA
+        Inherits LORVAVEX.PROCNASA.DataAccess.CLS_DATA
+        Public Sub New(ByVal connectionString As String)
+            MyBase.New(connectionString)
+        End Sub
+    End Class
+
     Public Class SqlHelper
         Inherits NASA.PROCNASA.DataAccess.SqlHelper
     End Class
@@ -156,6 +163,12 @@ Namespace LORVAVEX.EVRERA.GLOBAL
 
     Public Class AppState
         Inherits LORVAVEX.PROCNASA.GLOBAL.AppState
+    End Class
+
+    ' The framework's help settings: the page address pattern ({0} the program, {1} the form) and the browser that opens it.
+    Public Class LormeRaPropertiesStrings
+        Public Const WebHelp As String = "help/{0}/{1}.html"
+        Public Const WebBrowser As String = "xdg-open"
     End Class
 End Namespace
 

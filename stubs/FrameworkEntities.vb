@@ -36,6 +36,11 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
             Return CurrentBookId
         End Function
 
+        ' The rows whose column of that name in BOOK holds the value.
+        Public Shared Function getRecordByKey(ByVal field As String, ByVal value As String) As DataTable
+            Return Query("SELECT * FROM BOOK WHERE [" & field.Replace("]", "]]") & "] = @p0", value)
+        End Function
+
         Public Shared Function getConfigTable2(ByVal templateId As Integer) As DataTable
             Return Query("SELECT * FROM CONFIGIMPORTEXCEL WHERE TemplateId = @p0", templateId)
         End Function
@@ -43,6 +48,12 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
 
     Public Class CLS_BLOQUE
         Public TAB_ENC As String = String.Empty
+        Public CVE_DOC As Integer
+        Public DES_BLOQ As String = String.Empty
+        Public EXCEL As Boolean
+        ' Column lists of the block's header and detail field tables.
+        Public sqlCamposENC As String = "NOMBRE, TIPO"
+        Public sqlCamposDET As String = "NOMBRE, TIPO"
         Public partialName1, partialName2, partialName3, partialName4, partialName5 As String
         Private ReadOnly _id As Integer
 
@@ -62,6 +73,11 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
             End If
         End Sub
 
+        ' Stores the block and returns its new IDBLOQUE.
+        Public Function insert() As Integer
+            Return CInt(FirstRow(Query("INSERT INTO BLOQUE (CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8); SELECT CAST(SCOPE_IDENTITY() AS INT)", CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5))(0))
+        End Function
+
         Public Shared Function GetAllDescBloques() As DataTable
             Return Query("SELECT * FROM BLOQUE")
         End Function
@@ -73,6 +89,32 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
         Public Function GetCamposPlantilla() As DataTable
             Return Query("SELECT * FROM CAMPOSPLANTILLA WHERE IDBLOQUE = @p0 AND Plantilla = 1", _id)
         End Function
+    End Class
+
+    Public Class CLS_PLANTILLA
+        Public DESC_DOC As String = String.Empty
+
+        ' Stores the template and returns its new ID.
+        Public Function insert() As Integer
+            Return CInt(FirstRow(Query("INSERT INTO PLANTILLA (DESC_DOC) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS INT)", DESC_DOC))(0))
+        End Function
+    End Class
+
+    ' One input field of a template, placed on the template's screen.
+    Public Class CLS_ControlBase
+        Public TipoCampo As String = String.Empty
+        Public ID_Plantilla As Integer
+        Public Descripcion As String = String.Empty
+        Public Location As System.Drawing.Point
+        Public TabIndex As Integer
+        Public Width As Integer
+        Public Nombre As String = String.Empty
+        Public Letra As String = String.Empty
+        Public OrdenCalculo As Integer
+
+        Public Sub Insert()
+            Query("INSERT INTO CONTROLBASE (TipoCampo, ID_Plantilla, Descripcion, X, Y, TabIndex, Width, Nombre, Letra, OrdenCalculo) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)", TipoCampo, ID_Plantilla, Descripcion, Location.X, Location.Y, TabIndex, Width, Nombre, Letra, OrdenCalculo)
+        End Sub
     End Class
 
     Public Class CAMPOSPLANTILLA
@@ -104,11 +146,23 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
 
     Public Class CLS_TAB_EST
         Public DESCRIP As String = String.Empty
+        ' The help table the entry lists and the column of it that holds the value.
+        Public TABLA As String = String.Empty
+        Public CAMPO1 As String = String.Empty
 
         Public Sub New(ByVal id As Integer)
-            Dim row As DataRow = FirstRow(Query("SELECT DESCRIP FROM TAB_EST WHERE ID = @p0", id))
-            If row IsNot Nothing Then DESCRIP = row("DESCRIP").ToString()
+            Dim row As DataRow = FirstRow(Query("SELECT * FROM TAB_EST WHERE ID = @p0", id))
+            If row IsNot Nothing Then
+                DESCRIP = row("DESCRIP").ToString()
+                TABLA = row("TABLA").ToString()
+                CAMPO1 = row("CAMPO1").ToString()
+            End If
         End Sub
+
+        ' Lists the help table's rows and returns the one chosen, or Nothing.
+        Public Function showSimpleHelp() As DataRow
+            Return NASA.EVRERA.Funciones.ayudaF4x_(Query("SELECT * FROM [" & TABLA.Replace("]", "]]") & "]"), String.Empty, DESCRIP)
+        End Function
     End Class
 
     Public Module ModFunciones
@@ -129,6 +183,15 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
         Public PartialName1 As String = String.Empty
     End Class
 
+    Public Class CLS_FileAttachInfo
+        Public ProgramSec As String = String.Empty
+        Public IdSec As Integer
+        Public FileName As String = String.Empty
+        Public ContentType As String = String.Empty
+        Public AttachDate As Date
+        Public FileData As Byte()
+    End Class
+
     Public Class CLS_BookInfo_Item
         Public Id As Integer
         Public Name As String = String.Empty
@@ -136,7 +199,29 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
 End Namespace
 
 Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+    Public Class CLS_FileAttach
+        Public ConnectionString As String
+
+        ' Stores the attached file with the record it belongs to.
+        Public Sub Save(ByVal info As EntityObjects.CLS_FileAttachInfo)
+            Using cmd As New SqlCommand("INSERT INTO FILEATTACH (ProgramSec, IdSec, FileName, ContentType, AttachDate, FileData) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", New SqlConnection(ConnectionString))
+                For Each value As Object In New Object() {info.ProgramSec, info.IdSec, info.FileName, info.ContentType, info.AttachDate, info.FileData}
+                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, value)
+                Next
+                cmd.Connection.Open()
+                cmd.ExecuteNonQuery()
+                cmd.Connection.Close()
+            End Using
+        End Sub
+    End Class
+
     Partial Public Class CLS_Book
+        ' The Id of the book with that name, or 0 when there is none.
+        Public Function GetId(ByVal key As String) As Integer
+            Dim book As EntityObjects.CLS_BookInfo = GetBook(key)
+            Return If(book Is Nothing, 0, book.Id)
+        End Function
+
         Public Function GetBook(ByVal id As Integer) As EntityObjects.CLS_BookInfo
             Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Id = @p0", id)))
         End Function

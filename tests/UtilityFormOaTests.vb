@@ -1,0 +1,25 @@
+Imports System.Reflection
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook
+
+Public Class UtilityFormOaTests
+    <Fact>
+    Public Sub ChosenTextFileIsReadIntoTheSheetList()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "prices.csv")
+        IO.File.WriteAllLines(file, {"Code,Price", "7,1.50", "8,2.25"})
+        CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
+        Using frm As New UtilityFormOa()
+            frm.Show()
+            frm.SecondOption.Checked = True
+            frm.FirstInput.Tag = "3"
+            frm.SecondInput.Tag = "4"
+            frm.ThirdTextBox.Text = file
+            frm.OkButton.PerformClick()
+            Assert.Equal(1, frm.SheetList.Items.Count)
+            Assert.Equal(0, frm.SheetList.SelectedIndex)
+            Assert.True(frm.HeaderPanel.Enabled)
+            Assert.False(frm.FirstPanel.Enabled)
+            Dim data = CType(GetType(UtilityFormOa).GetField("_workbookData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataSet)
+            Assert.Equal({"8", "2.25"}, data.Tables(0).Rows(1).ItemArray)
+        End Using
+    End Sub
+End Class
