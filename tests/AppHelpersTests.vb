@@ -1,3 +1,5 @@
+Imports OfficeOpenXml
+
 Public Class AppHelpersTests
     <Fact>
     Public Sub FiltersKeepOnlyAllowedCharactersAndKeys()
@@ -11,5 +13,59 @@ Public Class AppHelpersTests
         End Using
         Assert.True(rejected.Handled)
         Assert.False(accepted.Handled)
+    End Sub
+
+    ' Runs the call with a timer that answers every message box it shows.
+    Private Shared Sub AnsweringMessageBoxes(ByVal call_ As Action)
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(f) f.Close())
+            closer.Start()
+            call_()
+        End Using
+    End Sub
+
+    Private Shared Function Prices() As DataTable
+        Dim table As New DataTable("Prices")
+        table.Columns.Add("Code")
+        table.Columns.Add("Price", GetType(Double))
+        table.Rows.Add("A1", 1.5)
+        table.Rows.Add("B2", 2.25)
+        Return table
+    End Function
+
+    Private Shared Function NewestBook(ByVal since As Date) As ExcelPackage
+        Dim file = New DirectoryInfo(Path.GetTempPath()).GetFiles("Book*.xlsx").Where(Function(f) f.LastWriteTime >= since).OrderBy(Function(f) f.LastWriteTime).Last()
+        Return New ExcelPackage(file)
+    End Function
+
+    <Fact>
+    Public Sub TableExportGivesAWorkbookHoldingItsRows()
+        Dim started As Date = Now.AddSeconds(-1)
+        AnsweringMessageBoxes(Sub() AppHelpers.ExportTableToExcel(Prices(), Nothing))
+        Using book = NewestBook(started)
+            Dim sheet = book.Workbook.Worksheets(1)
+            Assert.Equal({"Code", "Price"}, {sheet.Cells(1, 1).Value, sheet.Cells(1, 2).Value})
+            Assert.Equal({"B2", 2.25}, {sheet.Cells(3, 1).Value, sheet.Cells(3, 2).Value})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GridExportToFileWritesItsColumnsAndRows()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "export")
+        Dim saved As String = Path.Combine(folder, "Prices" & StringResolver.Resolve(743557487))
+        Directory.CreateDirectory(folder)
+        File.Delete(saved)
+        Using grid As New DataGrid With {.DataSource = Prices()}
+            Dim style As New DataGridTableStyle With {.MappingName = "Prices"}
+            style.GridColumnStyles.Add(New DataGridTextBoxColumn With {.MappingName = "Price", .HeaderText = "Amount"})
+            grid.TableStyles.Add(style)
+            ' Under Mono the closing Marshal.ReleaseComObject refuses the stand-in, which is no COM object.
+            Record.Exception(Sub() AppHelpers.ExportGridToFile(grid, folder, "Prices"))
+        End Using
+        Using book As New ExcelPackage(New FileInfo(saved))
+            Dim sheet = book.Workbook.Worksheets(1)
+            Assert.Equal("Prices", sheet.Name)
+            Assert.Equal({"Amount", 1.5, 2.25, Nothing}, {sheet.Cells(1, 1).Value, sheet.Cells(2, 1).Value, sheet.Cells(3, 1).Value, sheet.Cells(1, 2).Value})
+        End Using
     End Sub
 End Class
