@@ -223,7 +223,7 @@ Public NotInheritable Class BookSelectionForm
                     If (ObjBook IsNot Nothing) Then
                         nodo = dt1.NewRow()
                         nodo("ID") = ObjBook.Id
-                        nodo("Code_1") = ObjBook.Name
+                        nodo("Nombre") = ObjBook.Name
                         ' ID ends up as the 1-based position in list order. Three books get 1, 2
                         ' and 3.
                         nodo("ID") = contador

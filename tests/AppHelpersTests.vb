@@ -15,15 +15,6 @@ Public Class AppHelpersTests
         Assert.False(accepted.Handled)
     End Sub
 
-    ' Runs the call with a timer that answers every message box it shows.
-    Private Shared Sub AnsweringMessageBoxes(ByVal call_ As Action)
-        Using closer As New Timer With {.Interval = 100}
-            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(f) f.Close())
-            closer.Start()
-            call_()
-        End Using
-    End Sub
-
     Private Shared Function Prices() As DataTable
         Dim table As New DataTable("Prices")
         table.Columns.Add("Code")
