@@ -59,4 +59,31 @@ Public Class AppHelpersTests
             Assert.Equal({"Amount", 1.5, 2.25, Nothing}, {sheet.Cells(1, 1).Value, sheet.Cells(2, 1).Value, sheet.Cells(3, 1).Value, sheet.Cells(1, 2).Value})
         End Using
     End Sub
+
+    <Fact>
+    Public Sub OpenWorkbookOpensAFileAndWarnsOfAMissingOne()
+        Dim saved As String = Path.Combine(Path.GetTempPath(), "open.xlsx")
+        Using book As New ExcelPackage()
+            book.Workbook.Worksheets.Add("Prices").Cells(1, 1).Value = "Code"
+            book.SaveAs(New FileInfo(saved))
+        End Using
+        ' Under Mono the closing Marshal.ReleaseComObject refuses the stand-in, which is no COM object.
+        Assert.Equal(0, AnsweringMessageBoxes(Sub() Record.Exception(Sub() AppHelpers.OpenWorkbook(saved))))
+        Assert.Equal(1, AnsweringMessageBoxes(Sub() AppHelpers.OpenWorkbook(saved & ".missing")))
+    End Sub
+
+    <Fact>
+    Public Sub ExternalToolIsStartedAndAMissingOneReported()
+        Dim tool As String = Path.Combine(Path.GetTempPath(), "tool.sh"), ran As String = Path.Combine(Path.GetTempPath(), "tool.ran")
+        File.Delete(ran)
+        File.WriteAllText(tool, "#!/bin/sh" & vbLf & "echo ""$@"" > " & ran & vbLf)
+        Process.Start("chmod", "+x " & tool).WaitForExit()
+        Assert.Equal(0, AnsweringMessageBoxes(Sub() AppHelpers.LaunchExternalTool(tool, "cabinet")))
+        For wait As Integer = 1 To 50
+            If File.Exists(ran) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(File.Exists(ran))
+        Assert.Equal(1, AnsweringMessageBoxes(Sub() AppHelpers.LaunchExternalTool(tool & ".missing", "cabinet")))
+    End Sub
 End Class
