@@ -3,8 +3,8 @@
 ' Workbooks are real .xlsx files written and opened through EPPlus 4.5.3.3. The two members that
 ' AppHelpers reaches by their hidden names through CallByName (a setting it gives, and the sheet at
 ' an index, which it then brings forward) are answered by those names. A visible workbook that has
-' no file yet is saved in the temp folder as BookN.xlsx, and a visible workbook is saved again after
-' each cell written, as the shown application keeps it on screen.
+' no file yet is saved in the temp folder as BookN.xlsx, and a visible workbook is saved again once
+' the program is idle after cells were written, as the shown application keeps it on screen.
 Imports System.Dynamic
 Imports OfficeOpenXml
 
@@ -82,6 +82,7 @@ Public Class SpreadsheetWorkbook
     Private ReadOnly _books As SpreadsheetWorkbooks
     Friend ReadOnly Package As ExcelPackage
     Friend ActiveSheet As Integer = 1
+    Private WithEvents _saveTimer As New System.Windows.Forms.Timer With {.Interval = 1}
 
     Friend Sub New(ByVal application As SpreadsheetApplication, ByVal package As ExcelPackage, ByVal books As SpreadsheetWorkbooks)
         _application = application
@@ -95,7 +96,12 @@ Public Class SpreadsheetWorkbook
     End Sub
 
     Friend Sub Changed()
-        If _application.Visible Then Show()
+        If _application.Visible Then _saveTimer.Start()
+    End Sub
+
+    Private Sub SaveShown() Handles _saveTimer.Tick
+        _saveTimer.Stop()
+        Show()
     End Sub
 
     Public Sub Save()
@@ -107,6 +113,7 @@ Public Class SpreadsheetWorkbook
     End Sub
 
     Public Sub Close()
+        _saveTimer.Dispose()
         _books.Remove(Me)
         Package.Dispose()
     End Sub

@@ -33,6 +33,8 @@ Public Class AppHelpersTests
     Public Sub TableExportGivesAWorkbookHoldingItsRows()
         Dim started As Date = Now.AddSeconds(-1)
         AnsweringMessageBoxes(Sub() AppHelpers.ExportTableToExcel(Prices(), Nothing))
+        ' The shown workbook is saved once the program is idle.
+        Application.DoEvents()
         Using book = NewestBook(started)
             Dim sheet = book.Workbook.Worksheets(1)
             Assert.Equal({"Code", "Price"}, {sheet.Cells(1, 1).Value, sheet.Cells(1, 2).Value})
