@@ -88,4 +88,12 @@ Public Class AppHelpersTests
         Assert.True(File.Exists(ran))
         Assert.Equal(1, AnsweringMessageBoxes(Sub() AppHelpers.LaunchExternalTool(tool & ".missing", "cabinet")))
     End Sub
+
+    <Fact>
+    Public Sub DatabaseLookupsReportAFailedQuery()
+        Dim exists As Boolean = True
+        Assert.Equal(1, AnsweringMessageBoxes(Sub() exists = AppHelpers.RecordExists("Prices")))
+        Assert.False(exists)
+        Assert.Equal(1, AnsweringMessageBoxes(Sub() AppHelpers.ShowDashboardForUser(3, "1")))
+    End Sub
 End Class
