@@ -1,5 +1,13 @@
 Public Class DatabaseManagerTests
     <Fact>
+    Public Sub ShippedIniConnectsToThisMachine()
+        Dim manager As New DatabaseManager(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CIS.INI"))
+        manager.LoadConfiguration()
+        Assert.True(manager.GetIsLoaded(), manager.GetLastError())
+        Assert.Equal("127.0.0.1", manager.GetConnection().DataSource)
+    End Sub
+
+    <Fact>
     Public Sub ReportsMissingIniAndUnreachableServer()
         Dim missing As New DatabaseManager(Path.Combine(Path.GetTempPath(), "absent.ini"))
         missing.LoadConfiguration()

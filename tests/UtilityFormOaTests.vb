@@ -22,4 +22,22 @@ Public Class UtilityFormOaTests
             Assert.Equal({"8", "2.25"}, data.Tables(0).Rows(1).ItemArray)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SavedSettingsOfTheChosenTemplateAreLoaded()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "prices.csv")
+        IO.File.WriteAllLines(file, {"Code,Price", "7,1.50"})
+        Dim saved As New CLS_EXCEL_IMPORT_CNF(1, 9, "North") With {.lastImportDate = Now, .WorkSheetName = "Prices"}
+        saved.saveConf()
+        CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
+        Using frm As New UtilityFormOa()
+            frm.Show()
+            frm.SecondInput.Tag = "9"
+            frm.ThirdTextBox.Text = file
+            frm.OkButton.PerformClick()
+            Dim config = CType(GetType(UtilityFormOa).GetField("_importConfig", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), CLS_EXCEL_IMPORT_CNF)
+            Assert.Equal({"North", "Prices"}, {config.BookName, config.WorkSheetName})
+            Assert.True(frm.HeaderPanel.Enabled)
+        End Using
+    End Sub
 End Class
