@@ -32,8 +32,9 @@ Public Class AppHelpersTests
     <Fact>
     Public Sub TableExportGivesAWorkbookHoldingItsRows()
         Dim started As Date = Now.AddSeconds(-1)
-        AnsweringMessageBoxes(Sub() AppHelpers.ExportTableToExcel(Prices(), Nothing))
+        Assert.Equal(0, AnsweringMessageBoxes(Sub() AppHelpers.ExportTableToExcel(Prices(), Nothing)))
         ' The shown workbook is saved once the program is idle.
+        Threading.Thread.Sleep(50)
         Application.DoEvents()
         Using book = NewestBook(started)
             Dim sheet = book.Workbook.Worksheets(1)
@@ -52,8 +53,7 @@ Public Class AppHelpersTests
             Dim style As New DataGridTableStyle With {.MappingName = "Prices"}
             style.GridColumnStyles.Add(New DataGridTextBoxColumn With {.MappingName = "Price", .HeaderText = "Amount"})
             grid.TableStyles.Add(style)
-            ' Under Mono the closing Marshal.ReleaseComObject refuses the stand-in, which is no COM object.
-            Record.Exception(Sub() AppHelpers.ExportGridToFile(grid, folder, "Prices"))
+            AppHelpers.ExportGridToFile(grid, folder, "Prices")
         End Using
         Using book As New ExcelPackage(New FileInfo(saved))
             Dim sheet = book.Workbook.Worksheets(1)
@@ -69,8 +69,7 @@ Public Class AppHelpersTests
             book.Workbook.Worksheets.Add("Prices").Cells(1, 1).Value = "Code"
             book.SaveAs(New FileInfo(saved))
         End Using
-        ' Under Mono the closing Marshal.ReleaseComObject refuses the stand-in, which is no COM object.
-        Assert.Equal(0, AnsweringMessageBoxes(Sub() Record.Exception(Sub() AppHelpers.OpenWorkbook(saved))))
+        Assert.Equal(0, AnsweringMessageBoxes(Sub() AppHelpers.OpenWorkbook(saved)))
         Assert.Equal(1, AnsweringMessageBoxes(Sub() AppHelpers.OpenWorkbook(saved & ".missing")))
     End Sub
 
