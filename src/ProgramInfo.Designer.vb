@@ -55,12 +55,12 @@ Friend Module ProgramInfo
     '''<summary>
     '''  Busca una cadena traducida similar a FormMemorando.
     '''</summary>
-    Friend Function GetStartupPath() As String
-        Return System.Windows.Forms.Application.StartupPath
-    End Function
-
     Friend Function GetStringResource() As String
         Return GetResourceManager().GetString(StringResolver.Resolve(743551539), resourceCulture)
+    End Function
+
+    Friend Function GetStartupPath() As String
+        Return System.Windows.Forms.Application.StartupPath
     End Function
 
     '''<summary>

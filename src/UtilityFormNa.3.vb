@@ -28,8 +28,7 @@ Partial Public NotInheritable Class UtilityFormNa
         Dim lnResult As Long
 
         ' The file check and the panel switch happen only when ImportHelpers.IsNumericValue
-        ' accepts the box. Any other text falls through and the method ends with no message and no
-        ' state change.
+        ' accepts the box, which it does for any non-blank text.
         If (ImportHelpers.IsNumericValue(GetSearchBox(), lnResult)) Then
             If Not (ImportHelpers.IsValidImportFile(GetSearchBox().Text.Trim)) Then
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509719))

@@ -60,11 +60,11 @@ Partial Public NotInheritable Class UtilityFormOa
         Me.HintLabel = New System.Windows.Forms.Label
         Me.MainGroupBox = New System.Windows.Forms.GroupBox
         Me.FirstGroup = New System.Windows.Forms.GroupBox
-        Me.FourthTextBox = New System.Windows.Forms.TextBox
-        Me.FifthTextBox = New System.Windows.Forms.TextBox
-        Me.SixthTextBox = New System.Windows.Forms.TextBox
-        Me.SeventhTextBox = New System.Windows.Forms.TextBox
-        Me.EighthTextBox = New System.Windows.Forms.TextBox
+        Me.FourthTextBox = New KeyValueTextBox
+        Me.FifthTextBox = New KeyValueTextBox
+        Me.SixthTextBox = New KeyValueTextBox
+        Me.SeventhTextBox = New KeyValueTextBox
+        Me.EighthTextBox = New KeyValueTextBox
         Me.EighthLabel = New System.Windows.Forms.Label
         Me.NinthLabel = New System.Windows.Forms.Label
         Me.TenthLabel = New System.Windows.Forms.Label

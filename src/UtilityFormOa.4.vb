@@ -39,8 +39,8 @@ Partial NotInheritable Class UtilityFormOa
 
         End If
 
-        ' Only when xIsUserISA returns True does the name check run and the step advance;
-        ' otherwise the handler ends silently and the panels stay as they are.
+        ' Only when IsNumericValue accepts the box (any non-blank text) does the name check run and
+        ' the step advance; a blank box ends the handler silently and the panels stay as they are.
         If ImportHelpers.IsNumericValue(GetThirdTextBox(), lint_CURR_ROLE) Then
 
             If ImportHelpers.IsValidImportFile(GetThirdTextBox().Text.Trim) = False Then
@@ -498,6 +498,8 @@ Partial NotInheritable Class UtilityFormOa
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.MaxLength = 20
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.GetSecondContextMenu()
                     ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Add(Me._gridColumns(lint_SHEET_INDEX))
+                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleColumnKeys
+                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.Leave, AddressOf RefreshDefaultView
 
                 End If
 
@@ -526,6 +528,8 @@ Partial NotInheritable Class UtilityFormOa
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.MaxLength = 20
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.GetContextMenu()
                     ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Add(Me._gridColumns(lint_SHEET_INDEX))
+                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleSpreadsheetKeys
+                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.Leave, AddressOf RefreshDefaultView
 
                 End If
 
@@ -710,7 +714,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' mapping grid, and mirrors it into the text box of that column's style. The sender must
     ''' expose a property with the resolved name.
     ''' </summary>
-    Private Sub OnEditorTextChanged(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub OnEditorTextChanged(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FirstMenuItem.Click, SecondMenuItem.Click, ThirdMenuItem.Click, FourthMenuItem.Click
 
         Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
         Dim lint_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex
@@ -727,7 +731,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' Does the same copy as OnEditorTextChanged when the editor loses focus, so the last value
     ''' reaches the grid even without a further change event.
     ''' </summary>
-    Private Sub OnEditorLeave(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs)
+    Private Sub OnEditorLeave(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FifthMenuItem.Click, SixthMenuItem.Click
 
         Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
         Dim lint_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex

@@ -516,7 +516,7 @@ Partial Public NotInheritable Class UtilityFormOa
         End Try
     End Sub
 
-    Private Sub OnKeyDownF4(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnKeyDownF4(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ThirdTextBox.KeyDown
         If e.KeyCode = Keys.F4 Then
             OnFileNameChanged(sender, e)
         End If

@@ -155,7 +155,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
         Dim vCveDoc As Long
 
-        ' A non-numeric code ends the method with no message, because this If has no Else.
+        ' IsNumericValue accepts any non-blank code; a non-numeric one reads as 0.
         If ImportHelpers.IsNumericValue(Me.GetThirdTextBox(), vCveDoc) = True Then
             If ImportHelpers.IsValidImportFile(Me.GetThirdTextBox().Text.Trim()) = False Then
                 MessageBox.Show("C√≥digo de documento no existe en Base de datos")

@@ -16,7 +16,8 @@ Partial Public NotInheritable Class UtilityFormOa
 
     ''' <summary>
     ''' Resets all five caption/value pairs, then fills them from the configuration chosen by
-    ''' idConfiguracion. tabId only feeds the CLS_BLOQUE instance.
+    ''' idConfiguracion. tabId feeds the CLS_BLOQUE instance and is the help structure that the
+    ''' boxes' lookups list.
     ''' </summary>
     Private Sub LoadBlockConfig(ByVal tabId As Integer, ByVal idConfiguracion As Integer)
 
@@ -42,6 +43,9 @@ Partial Public NotInheritable Class UtilityFormOa
         Me.GetEighthLabel().Text = String.Empty 'Titulo5
         Me.GetFourthTextBox().Tag = String.Empty
         Me.GetFourthTextBox().Text = String.Empty 'Valor5
+        For Each box As Object In {Me.GetEighthTextBox(), Me.GetSeventhTextBox(), Me.GetSixthTextBox(), Me.GetFifthTextBox(), Me.GetFourthTextBox()}
+            box.tabId = tabId
+        Next
 
         If objConfig Is Nothing Then
             Exit Sub
@@ -191,13 +195,13 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' <summary>
     ''' F4 opens the same lookup as a click, so the keyboard and the mouse give the same result.
     ''' </summary>
-    Private Sub HandleF4Lookup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleF4Lookup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EighthTextBox.KeyDown, SeventhTextBox.KeyDown, SixthTextBox.KeyDown, FifthTextBox.KeyDown, FourthTextBox.KeyDown
         If e.KeyCode = Keys.F4 Then
             ApplyRowValues(sender, True)
         End If
     End Sub
 
-    Private Sub OnLookupClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnLookupClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighthTextBox.DoubleClick, SeventhTextBox.DoubleClick, SixthTextBox.DoubleClick, FifthTextBox.DoubleClick, FourthTextBox.DoubleClick
         ApplyRowValues(sender, True)
     End Sub
 
@@ -376,7 +380,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
     ''' <summary>
     ''' Checks the third box for a work id. A blank id (after trimming) is rejected with focus
-    ''' returned. Otherwise ValidateExist decides whether anything more is reported, and IsValidId
+    ''' returned. Otherwise IsNumericValue decides whether anything more is reported, and IsValidId
     ''' chooses between the two messages.
     ''' </summary>
     Private Sub CheckCodeExists(ByVal sender As Object, ByVal e As System.EventArgs)
