@@ -8,20 +8,22 @@ Namespace LORVAVEX.PROCNASA.Forms.Generic
         Protected Friend WithEvents pnlPantalla As New System.Windows.Forms.Panel With {.Dock = System.Windows.Forms.DockStyle.Fill}
         Protected Friend WithEvents lblTitulo As New System.Windows.Forms.Label With {.Dock = System.Windows.Forms.DockStyle.Top}
         Protected Friend WithEvents grpAreaTrabajo As New System.Windows.Forms.GroupBox With {.Dock = System.Windows.Forms.DockStyle.Fill}
-        Protected Friend WithEvents grpBotones As New System.Windows.Forms.GroupBox With {.Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 48}
-        Protected Friend WithEvents btnCancelar As New System.Windows.Forms.Button With {.DialogResult = System.Windows.Forms.DialogResult.Cancel}
+        Protected Friend WithEvents grpBotones As New System.Windows.Forms.GroupBox With {.Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 56}
+        Protected Friend WithEvents btnCancelar As New System.Windows.Forms.Button With {.DialogResult = System.Windows.Forms.DialogResult.Cancel, .Text = "Cancelar", .Location = New System.Drawing.Point(648, 16), .Size = New System.Drawing.Size(112, 32), .Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right}
         Protected Friend WithEvents StaBar As New System.Windows.Forms.StatusBar With {.ShowPanels = True}
         Protected Friend WithEvents StbpnlEstatus As New System.Windows.Forms.StatusBarPanel
         Protected Friend WithEvents StbpnlMensaje As New System.Windows.Forms.StatusBarPanel
 
+        ' The derived designers lay out their controls on a form of this size.
         Public Sub New()
-            grpBotones.Controls.Add(btnCancelar)
+            ClientSize = New System.Drawing.Size(774, 544)
             pnlPantalla.Controls.Add(grpAreaTrabajo)
             pnlPantalla.Controls.Add(grpBotones)
             StaBar.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {StbpnlEstatus, StbpnlMensaje})
             Controls.Add(pnlPantalla)
             Controls.Add(lblTitulo)
             Controls.Add(StaBar)
+            grpBotones.Controls.Add(btnCancelar)
             CancelButton = btnCancelar
         End Sub
     End Class
