@@ -73,13 +73,17 @@ Public Class CLS_EXCEL_IMPORT_CNF
     End Function
 End Class
 
-''' <summary>The lists the import forms offer for lookup: the books and the templates in use.</summary>
+''' <summary>
+''' The lists the import forms offer for lookup: the books and the templates in use. Besides the
+''' columns shown, a chosen row gives its caller the book's name and code (CAMPOS, ID), the
+''' template's text (DEFAULT_VALUE) and code (ID1).
+''' </summary>
 Public Class CLS_EXCEL_IMPORT_LIST
     Public Shared Function getAllBookList() As DataTable
-        Return CLS_EXCEL_IMPORT_CNF.RunQuery("SELECT DISTINCT BookCode, BookName FROM EXCEL_IMPORT_CNF ORDER BY BookName")
+        Return CLS_EXCEL_IMPORT_CNF.RunQuery("SELECT DISTINCT BookCode, BookName, TemplateCode, BookName AS CAMPOS, BookCode AS ID, TemplateCode AS ID1 FROM EXCEL_IMPORT_CNF ORDER BY BookName")
     End Function
 
     Public Shared Function getAllCommonTemplatesList() As DataTable
-        Return CLS_EXCEL_IMPORT_CNF.RunQuery("SELECT TemplateCode, BookName, WorkSheetName FROM EXCEL_IMPORT_CNF ORDER BY TemplateCode")
+        Return CLS_EXCEL_IMPORT_CNF.RunQuery("SELECT TemplateCode, BookName, WorkSheetName, BookName AS DEFAULT_VALUE, TemplateCode AS ID1 FROM EXCEL_IMPORT_CNF ORDER BY TemplateCode")
     End Function
 End Class

@@ -10,10 +10,15 @@ Module ImportHelpers
         Return box.Text.Trim.Length > 0
     End Function
 
+    ''' <summary>The file that IsValidImportFile last accepted: the one the form goes on to read.</summary>
+    Private _chosenFile As String = String.Empty
+
     ''' <summary>True when the file exists and is a workbook or a text file.</summary>
     Public Function IsValidImportFile(ByVal fileName As String) As Boolean
         Dim extension As String = System.IO.Path.GetExtension(fileName).ToUpperInvariant()
-        Return System.IO.File.Exists(fileName) AndAlso {".XLSX", ".XLS", ".CSV", ".TXT"}.Contains(extension)
+        Dim valid As Boolean = System.IO.File.Exists(fileName) AndAlso {".XLSX", ".XLS", ".CSV", ".TXT"}.Contains(extension)
+        If valid Then _chosenFile = fileName
+        Return valid
     End Function
 
     ''' <summary>Asks for the file to import, starting in the folder given; empty when cancelled.</summary>
@@ -28,12 +33,13 @@ Module ImportHelpers
     End Function
 
     ''' <summary>
-    ''' Reads the comma-separated text file of that name (any extension) in the folder into a table
-    ''' whose columns are named by its first line.
+    ''' Reads the comma-separated text file of that name in the folder into a table whose columns
+    ''' are named by its first line: the file that was chosen, else the first of that name.
     ''' </summary>
     Public Function ReadTextTable(ByVal fileName As String, ByVal directory As String) As DataTable
         Dim table As New DataTable(fileName)
-        Dim path As String = System.IO.Directory.GetFiles(directory, fileName & ".*")(0)
+        Dim path As String = _chosenFile
+        If System.IO.Path.ChangeExtension(path, Nothing) <> System.IO.Path.Combine(directory, fileName) Then path = System.IO.Directory.GetFiles(directory, fileName & ".*")(0)
         Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(path)
             parser.SetDelimiters(",")
             If parser.EndOfData Then Return table

@@ -185,11 +185,17 @@ Namespace NASA.EVRERA
             Return path & "\"
         End Function
 
-        ' The framework's F4 lookup: shows the rows in a list and returns the one chosen, or Nothing.
+        ' The framework's F4 lookup: shows the rows that hold the filter text in any column and
+        ' returns the one chosen, or Nothing.
         Public Shared Function ayudaF4x_(ByVal rows As DataTable, ByVal filter As String, ByVal ParamArray captions As String()) As DataRow
-            If rows Is Nothing OrElse rows.Rows.Count = 0 Then Return Nothing
+            If rows Is Nothing Then Return Nothing
+            Dim shown As DataTable = rows.Clone()
+            For Each row As DataRow In rows.Rows
+                If row.ItemArray.Any(Function(v) v.ToString().IndexOf(filter.Trim(), StringComparison.OrdinalIgnoreCase) >= 0) Then shown.ImportRow(row)
+            Next
+            If shown.Rows.Count = 0 Then Return Nothing
             Using dlg As New Form With {.Text = captions(0), .Width = 600, .Height = 400}
-                Dim grid As New DataGridView With {.Dock = DockStyle.Fill, .DataSource = rows, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+                Dim grid As New DataGridView With {.Dock = DockStyle.Fill, .DataSource = shown, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
                 Dim ok As New Button With {.Text = "OK", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}
                 dlg.Controls.Add(grid)
                 dlg.Controls.Add(ok)

@@ -78,8 +78,9 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
             Return CInt(FirstRow(Query("INSERT INTO BLOQUE (CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8); SELECT CAST(SCOPE_IDENTITY() AS INT)", CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5))(0))
         End Function
 
+        ' The blocks with their code and description as the block lookups read them.
         Public Shared Function GetAllDescBloques() As DataTable
-            Return Query("SELECT * FROM BLOQUE")
+            Return Query("SELECT IDBLOQUE AS Codigo, DES_BLOQ AS DescBloque, * FROM BLOQUE")
         End Function
 
         Public Function GetAllTemplateFields() As DataTable
@@ -226,8 +227,9 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Id = @p0", id)))
         End Function
 
+        ' The book of that name, or of that Id given as text.
         Public Function GetBook(ByVal key As String) As EntityObjects.CLS_BookInfo
-            Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Name = @p0", key)))
+            Return ToBook(FirstRow(Query("SELECT * FROM BOOK WHERE Name = @p0 OR CAST(Id AS NVARCHAR(20)) = @p0", key)))
         End Function
 
         Private Shared Function ToBook(ByVal row As DataRow) As EntityObjects.CLS_BookInfo

@@ -40,4 +40,22 @@ Public Class UtilityFormOaTests
             Assert.True(frm.HeaderPanel.Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TemplateLookupFillsTheTemplateBoxFromTheChosenRow()
+        Dim saved As New CLS_EXCEL_IMPORT_CNF(2, 12, "South") With {.lastImportDate = Now, .WorkSheetName = "Prices"}
+        saved.saveConf()
+        CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
+        Using frm As New UtilityFormOa()
+            frm.Show()
+            frm.FirstOption.Checked = True
+            frm.SecondInput.Text = "south"
+            Using accept As New Timer With {.Interval = 100}
+                AddHandler accept.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList().ForEach(Sub(f) f.AcceptButton.PerformClick())
+                accept.Start()
+                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.SecondInput, {New KeyEventArgs(Keys.F4)})
+            End Using
+            Assert.Equal({"South", "12"}, {frm.SecondInput.Text, frm.SecondInput.Tag})
+        End Using
+    End Sub
 End Class

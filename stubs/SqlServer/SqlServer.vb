@@ -7,6 +7,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Module SqlServer
@@ -212,7 +213,23 @@ Module SqlServer
 
     ' T-SQL that SQLite says differently.
     Private Function Translate(ByVal sql As String) As String
-        Return sql.Replace("SCOPE_IDENTITY()", "last_insert_rowid()").Replace("(MAX)", String.Empty).Replace("IDENTITY", "PRIMARY KEY AUTOINCREMENT")
+        Return AliasColumns(sql.Replace("SCOPE_IDENTITY()", "last_insert_rowid()").Replace("(MAX)", String.Empty).Replace("IDENTITY", "PRIMARY KEY AUTOINCREMENT"))
+    End Function
+
+    ' In a SELECT's column list, name=(expression) becomes (expression) AS name.
+    Private Function AliasColumns(ByVal sql As String) As String
+        Dim pattern As New Regex("(?i)^(\s*select\s+(?:.*?,\s*)?)(\w+)\s*=\s*\(", RegexOptions.Singleline)
+        Dim match As Match = pattern.Match(sql)
+        While match.Success
+            Dim start As Integer = match.Index + match.Length - 1, i As Integer = start, depth As Integer = 0
+            Do
+                depth += If(sql(i) = "("c, 1, If(sql(i) = ")"c, -1, 0))
+                i += 1
+            Loop Until depth = 0
+            sql = match.Groups(1).Value & sql.Substring(start, i - start) & " AS " & match.Groups(2).Value & sql.Substring(i)
+            match = pattern.Match(sql)
+        End While
+        Return sql
     End Function
 
     ' Runs the statements and answers with one result set for each that returns rows.
