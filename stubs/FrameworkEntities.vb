@@ -51,11 +51,25 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
         Public CVE_DOC As Integer
         Public DES_BLOQ As String = String.Empty
         Public EXCEL As Boolean
-        ' Column lists of the block's header and detail field tables.
-        Public sqlCamposENC As String = "NOMBRE, TIPO"
-        Public sqlCamposDET As String = "NOMBRE, TIPO"
         Public partialName1, partialName2, partialName3, partialName4, partialName5 As String
-        Private ReadOnly _id As Integer
+        Private _id As Integer
+
+        ' Column lists of the block's header (template) and detail field rows.
+        Public ReadOnly Property sqlCamposENC As String
+            Get
+                Return FieldList(True)
+            End Get
+        End Property
+
+        Public ReadOnly Property sqlCamposDET As String
+            Get
+                Return FieldList(False)
+            End Get
+        End Property
+
+        Private Function FieldList(ByVal template As Boolean) As String
+            Return String.Join(", ", Query("SELECT Campo FROM CAMPOSPLANTILLA WHERE IDBLOQUE = @p0 AND Plantilla = @p1", _id, template).Rows.Cast(Of DataRow)().Select(Function(row) row(0).ToString()))
+        End Function
 
         Public Sub New()
         End Sub
@@ -75,7 +89,8 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook
 
         ' Stores the block and returns its new IDBLOQUE.
         Public Function insert() As Integer
-            Return CInt(FirstRow(Query("INSERT INTO BLOQUE (CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8); SELECT CAST(SCOPE_IDENTITY() AS INT)", CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5))(0))
+            _id = CInt(FirstRow(Query("INSERT INTO BLOQUE (CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8); SELECT CAST(SCOPE_IDENTITY() AS INT)", CVE_DOC, DES_BLOQ, EXCEL, TAB_ENC, partialName1, partialName2, partialName3, partialName4, partialName5))(0))
+            Return _id
         End Function
 
         ' The blocks with their code and description as the block lookups read them.
@@ -348,7 +363,7 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         End Enum
 
         Public Shared Function CreateVirtualBook(ByVal source As eSourceType) As Integer
-            Return CInt(FirstRow(Query("INSERT INTO VIRTUALBOOK (SourceType) OUTPUT INSERTED.Id VALUES (@p0)", CInt(source)))(0))
+            Return CInt(FirstRow(Query("INSERT INTO VIRTUALBOOK (SourceType) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS INT)", CInt(source)))(0))
         End Function
     End Class
 
@@ -356,7 +371,10 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         Public Sub ExecuteBackUp(ByVal backupDB As Boolean)
             If Not backupDB Then Return
             Dim builder As New SqlConnectionStringBuilder(NASA.PROCNASA.GLOBAL.CONFIG.SystemConnectionString)
-            Query("DECLARE @db sysname = DB_NAME(); BACKUP DATABASE @db TO DISK = @p0", IO.Path.Combine(System.Windows.Forms.Application.StartupPath, builder.InitialCatalog & ".bak"))
+            Dim file As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, builder.InitialCatalog & ".bak")
+            ' The backup replaces the one made before.
+            IO.File.Delete(file)
+            Query("BACKUP DATABASE [" & builder.InitialCatalog.Replace("]", "]]") & "] TO DISK = @p0", file)
         End Sub
     End Class
 End Namespace
@@ -377,7 +395,7 @@ Namespace LORVAVEX.MINETRA.WinForms.Chk_Net
         ' Checks that every table of the database answers a read.
         Public Shared Sub ChkNetVerifyTables()
             For Each row As DataRow In LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT TABLE_SCHEMA, TABLE_NAME FROM INFORMATION_SCHEMA.TABLES").Rows
-                LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT TOP 0 * FROM [" & row(0).ToString() & "].[" & row(1).ToString() & "]")
+                LORVAVEX.MINETRA.CoreFoundation.eBook.Query("SELECT * FROM [" & row(0).ToString() & "].[" & row(1).ToString() & "] WHERE 1 = 0")
             Next
         End Sub
     End Class

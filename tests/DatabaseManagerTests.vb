@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+
 Public Class DatabaseManagerTests
     <Fact>
     Public Sub ShippedIniConnectsToThisMachine()
@@ -21,5 +23,24 @@ Public Class DatabaseManagerTests
         Assert.Equal("127.0.0.1,1", manager.GetConnection().DataSource)
         Assert.False(manager.GetIsLoaded())
         Assert.NotEmpty(manager.GetLastError())
+    End Sub
+
+    <Fact>
+    Public Sub AdapterWritesAChangedRowBack()
+        Dim manager As New DatabaseManager(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CIS.INI"))
+        manager.LoadConfiguration()
+        Using insert As New SqlCommand("INSERT INTO BOOK (Id, Name, TemplateId, HeaderTableName, PartialName1) VALUES (41, 'Draft', 1, 'H', '')", manager.GetConnection())
+            insert.Connection.Open()
+            insert.ExecuteNonQuery()
+            insert.Connection.Close()
+        End Using
+        manager.InitializeAdapter("SELECT Id, Name FROM BOOK WHERE Id = 41", manager.GetConnection())
+        Assert.True(manager.GetIsLoaded(), manager.GetLastError())
+        Dim books As New DataTable, reread As New DataTable
+        manager.GetDataAdapter().Fill(books)
+        books.Rows(0)("Name") = "Final"
+        manager.GetDataAdapter().Update(books)
+        manager.GetDataAdapter().Fill(reread)
+        Assert.Equal("Final", reread.Rows(0)("Name"))
     End Sub
 End Class

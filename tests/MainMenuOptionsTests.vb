@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+Imports LORVAVEX.MINETRA.WinForms.eBook.Forms
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook
 
 Public Class MainMenuOptionsTests
@@ -12,5 +14,27 @@ Public Class MainMenuOptionsTests
             Next
             Assert.Equal({GetType(UtilityFormNa), GetType(UtilityFormOa), GetType(UtilityFormPa), GetType(UtilityFormYa), GetType(UtilityFormBa), GetType(UtilityFormKa), GetType(UtilityFormXa)}, parent.MdiChildren.Select(Function(child) child.GetType()).ToArray())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccountingOptionOpensItsScreenForTheSystemInTheDatabase()
+        Using connection As New SqlConnection(NASA.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), insert As New SqlCommand("INSERT INTO ACCOUNTINGSYSTEM (Id, Clave, Nombre, BookRelacionCuentaDepto) VALUES (@Id, @Clave, 'Ventas', 0)", connection)
+            insert.Parameters.AddWithValue("@Id", 8)
+            insert.Parameters.AddWithValue("@Clave", "VTA")
+            connection.Open()
+            insert.ExecuteNonQuery()
+        End Using
+        Dim shown As xEBD220010 = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of xEBD220010)().ToList().ForEach(Sub(screen)
+                                                                                                       shown = screen
+                                                                                                       screen.Close()
+                                                                                                   End Sub)
+            closer.Start()
+            Dim options As New MainMenuOptions With {.OptionKeys = "743548193"}
+            options.ParameterList.Add("8")
+            options.PerformOption()
+        End Using
+        Assert.Equal({"VTA", "Ventas"}, {shown.SectionName, shown.AccountingSystemInfo.Nombre})
     End Sub
 End Class

@@ -1,8 +1,9 @@
 ' Stand-in for Microsoft SQL Server, which does not run here: it answers System.Data.SqlClient over
 ' TDS on a local port and runs the statements on an in-memory SQLite database (Mono.Data.Sqlite),
 ' created from the .sql scripts it is given. It takes any login, answers without encryption, sends
-' every column as text, and handles the SQL that the program's own code sends: plain batches and
-' parameterized commands (sp_executesql). Start: mono SqlServer.exe PORT SCRIPT...
+' every column as text, and handles the SQL that the program's own code sends: plain batches,
+' parameterized commands (sp_executesql), procedures made with CREATE PROCEDURE and the key
+' information a SqlCommandBuilder asks for. Start: mono SqlServer.exe PORT SCRIPT...
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -12,6 +13,7 @@ Imports Mono.Data.Sqlite
 
 Module SqlServer
     Private ReadOnly Database As New SqliteConnection("Data Source=:memory:")
+    Private ReadOnly Procedures As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
     Private Const PacketSize As Integer = 4096
 
@@ -149,22 +151,24 @@ Module SqlServer
         Return New Byte() {token, CByte(status And &HFF), CByte(status >> 8), 0, 0}.Concat(BitConverter.GetBytes(count)).ToArray()
     End Function
 
-    ' An RPC call: sp_executesql with the statement, the parameter declarations and the values.
+    ' An RPC call: sp_executesql with the statement, the parameter declarations and the values, or
+    ' a procedure by name with its parameters.
     Private Function ExecuteRpc(ByVal message As Byte()) As Byte()
         Dim reader As New BinaryReader(New MemoryStream(message), Encoding.Unicode)
         reader.ReadBytes(reader.ReadInt32() - 4)
         Dim nameLength As Integer = reader.ReadUInt16()
         Dim procedure As Integer = If(nameLength = &HFFFF, reader.ReadUInt16(), -1)
-        If procedure = -1 Then reader.ReadBytes(nameLength * 2)
+        Dim name As String = If(procedure = -1, Encoding.Unicode.GetString(reader.ReadBytes(nameLength * 2)).Replace("[", "").Replace("]", "").Split("."c).Last(), String.Empty)
         reader.ReadUInt16()
         Dim parameters As New List(Of Object())
         While reader.BaseStream.Position < reader.BaseStream.Length
-            Dim name As String = Encoding.Unicode.GetString(reader.ReadBytes(reader.ReadByte() * 2))
+            Dim parameter As String = Encoding.Unicode.GetString(reader.ReadBytes(reader.ReadByte() * 2))
             reader.ReadByte()
-            parameters.Add({name, ReadValue(reader)})
+            parameters.Add({parameter, ReadValue(reader)})
         End While
-        If procedure <> 10 OrElse parameters.Count = 0 Then Return ErrorReply("Only sp_executesql is served here.", True)
-        Return Execute(CStr(parameters(0)(1)), parameters.Skip(2).ToList(), True)
+        If procedure = 10 AndAlso parameters.Count > 0 Then Return Execute(CStr(parameters(0)(1)), parameters.Skip(2).ToList(), True)
+        If Procedures.ContainsKey(name) Then Return Execute(Procedures(name), parameters, True)
+        Return ErrorReply("Could not find stored procedure '" & name & "'.", True, 2812)
     End Function
 
     Private Function ReadValue(ByVal reader As BinaryReader) As Object
@@ -213,6 +217,8 @@ Module SqlServer
 
     ' T-SQL that SQLite says differently.
     Private Function Translate(ByVal sql As String) As String
+        sql = Regex.Replace(sql, "(?i)BACKUP\s+DATABASE\s+\S+\s+TO\s+DISK\s*=", "VACUUM INTO")
+        sql = sql.Replace("INFORMATION_SCHEMA.TABLES", "(SELECT 'main' AS TABLE_SCHEMA, name AS TABLE_NAME, 'BASE TABLE' AS TABLE_TYPE FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%')")
         Return AliasColumns(sql.Replace("SCOPE_IDENTITY()", "last_insert_rowid()").Replace("(MAX)", String.Empty).Replace("IDENTITY", "PRIMARY KEY AUTOINCREMENT"))
     End Function
 
@@ -232,9 +238,18 @@ Module SqlServer
         Return sql
     End Function
 
-    ' Runs the statements and answers with one result set for each that returns rows.
+    ' Runs the statements and answers with one result set for each that returns rows. A CREATE
+    ' PROCEDURE keeps its body for later calls. The SET options that ask for key information and
+    ' for metadata only are answered in the result sets.
     Private Function Execute(ByVal sql As String, ByVal parameters As List(Of Object()), ByVal isProcedure As Boolean) As Byte()
         Dim reply As New MemoryStream
+        Dim created As Match = Regex.Match(sql, "(?is)^\s*CREATE\s+PROC(?:EDURE)?\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?.*?\bAS\b(.*)$")
+        If created.Success Then
+            Procedures(created.Groups(1).Value) = created.Groups(2).Value
+            Return DoneToken(&HFD, 0, 0)
+        End If
+        Dim keyInfo As Boolean = sql.Contains("NO_BROWSETABLE ON"), schemaOnly As Boolean = sql.Contains("FMTONLY ON")
+        sql = Regex.Replace(sql, "(?i)SET\s+(FMTONLY|NO_BROWSETABLE)\s+(ON|OFF)\s*;?", String.Empty)
         Try
             SyncLock Database
                 Using command As New SqliteCommand(Translate(sql), Database)
@@ -243,7 +258,7 @@ Module SqlServer
                     Next
                     Using reader As SqliteDataReader = command.ExecuteReader()
                         Do
-                            If reader.FieldCount > 0 Then WriteResultSet(reply, reader, isProcedure)
+                            If reader.FieldCount > 0 Then WriteResultSet(reply, reader, isProcedure, keyInfo, schemaOnly)
                         Loop While reader.NextResult()
                         Dim affected As Integer = Math.Max(reader.RecordsAffected, 0)
                         Dim done As Byte() = If(isProcedure, DoneToken(&HFF, &H10, affected).Concat(New Byte() {&H79, 0, 0, 0, 0}).Concat(DoneToken(&HFE, 0, 0)).ToArray(), DoneToken(&HFD, &H10, affected))
@@ -257,25 +272,33 @@ Module SqlServer
         End Try
     End Function
 
-    Private Sub WriteResultSet(ByVal reply As Stream, ByVal reader As SqliteDataReader, ByVal isProcedure As Boolean)
+    ' Columns are NVARCHAR(MAX); with key information NVARCHAR(4000), which a command builder can
+    ' compare in its WHERE clause.
+    Private Sub WriteResultSet(ByVal reply As Stream, ByVal reader As SqliteDataReader, ByVal isProcedure As Boolean, ByVal keyInfo As Boolean, ByVal schemaOnly As Boolean)
         reply.WriteByte(&H81)
         WriteUInt16(reply, reader.FieldCount)
         For column As Integer = 0 To reader.FieldCount - 1
-            reply.Write({0, 0, 0, 0, 1, 0, &HE7, &HFF, &HFF}, 0, 9)
+            reply.Write({0, 0, 0, 0, 9, 0, &HE7, CByte(If(keyInfo, &H40, &HFF)), CByte(If(keyInfo, &H1F, &HFF))}, 0, 9)
             reply.Write(Collation, 0, 5)
             Dim name As Byte() = BVarChar(reader.GetName(column))
             reply.Write(name, 0, name.Length)
         Next
+        If keyInfo Then WriteKeyInfo(reply, reader.GetSchemaTable())
         Dim rows As Long = 0
-        While reader.Read()
+        While Not schemaOnly AndAlso reader.Read()
             reply.WriteByte(&HD1)
             For column As Integer = 0 To reader.FieldCount - 1
                 If reader.IsDBNull(column) Then
-                    reply.Write(BitConverter.GetBytes(UInt64.MaxValue), 0, 8)
+                    reply.Write(BitConverter.GetBytes(UInt64.MaxValue), 0, If(keyInfo, 2, 8))
                 Else
                     Dim value As Object = reader.GetValue(column)
                     Dim text As String = If(TypeOf value Is Byte(), Convert.ToBase64String(CType(value, Byte())), Convert.ToString(value, Globalization.CultureInfo.InvariantCulture))
                     Dim data As Byte() = Encoding.Unicode.GetBytes(text)
+                    If keyInfo Then
+                        WriteUInt16(reply, data.Length)
+                        reply.Write(data, 0, data.Length)
+                        Continue For
+                    End If
                     reply.Write(BitConverter.GetBytes(CLng(data.Length)), 0, 8)
                     If data.Length > 0 Then
                         reply.Write(BitConverter.GetBytes(data.Length), 0, 4)
@@ -290,9 +313,33 @@ Module SqlServer
         reply.Write(done, 0, done.Length)
     End Sub
 
-    Private Function ErrorReply(ByVal text As String, ByVal isProcedure As Boolean) As Byte()
+    ' The tables of the columns (TABNAME) and, for each column, its table, whether it is part of the
+    ' key or an expression, and its name in the table (COLINFO).
+    Private Sub WriteKeyInfo(ByVal reply As Stream, ByVal schema As DataTable)
+        Dim tables As List(Of String) = schema.Rows.Cast(Of DataRow)().Select(Function(row) row("BaseTableName").ToString()).Where(Function(table) table.Length > 0).Distinct().ToList()
+        Dim names As New MemoryStream, columns As New MemoryStream
+        For Each table As String In tables
+            names.WriteByte(1)
+            WriteUInt16(names, table.Length)
+            names.Write(Encoding.Unicode.GetBytes(table), 0, table.Length * 2)
+        Next
+        For Each row As DataRow In schema.Rows
+            Dim table As Integer = tables.IndexOf(row("BaseTableName").ToString()) + 1
+            Dim baseName As Byte() = BVarChar(row("BaseColumnName").ToString())
+            columns.Write({CByte(CInt(row("ColumnOrdinal")) + 1), CByte(table), CByte(If(table = 0, 4, If(CBool(row("IsKey")), 8, 0)) Or &H20)}, 0, 3)
+            columns.Write(baseName, 0, baseName.Length)
+        Next
+        reply.WriteByte(&HA4)
+        WriteUInt16(reply, CInt(names.Length))
+        names.WriteTo(reply)
+        reply.WriteByte(&HA5)
+        WriteUInt16(reply, CInt(columns.Length))
+        columns.WriteTo(reply)
+    End Sub
+
+    Private Function ErrorReply(ByVal text As String, ByVal isProcedure As Boolean, Optional ByVal number As Integer = 50000) As Byte()
         Dim token As New MemoryStream
-        token.Write(BitConverter.GetBytes(50000), 0, 4)
+        token.Write(BitConverter.GetBytes(number), 0, 4)
         token.Write({1, 16}, 0, 2)
         WriteUInt16(token, text.Length)
         Dim message As Byte() = Encoding.Unicode.GetBytes(text)
