@@ -422,13 +422,19 @@ Module AppHelpers
 
             X = Nothing
 
-            Runtime.InteropServices.Marshal.ReleaseComObject(Excel)
-
         Catch ex As Exception
 
             MessageBox.Show(StringResolver.Resolve(743557455) + ex.Message)
 
             Exit Sub
+
+        Finally
+
+            If Not Excel Is Nothing Then
+
+                Runtime.InteropServices.Marshal.ReleaseComObject(Excel)
+
+            End If
 
         End Try
 
@@ -540,8 +546,10 @@ Module AppHelpers
 
             End If
 
-            ' Closing releases the file. This instance is never made visible.
+            ' Closing releases the file, and quitting ends this instance, which is never made visible.
             Excel.Workbooks(1).Close()
+
+            Excel.Quit()
 
             X = Nothing
 
@@ -564,8 +572,7 @@ Module AppHelpers
     End Sub
     Public Sub OpenWorkbook(ByVal objPath As String)
 
-        ' Starts as False and is set to True only after the workbook is open and shown, so the
-        ' reference is released only in that case.
+        ' Starts as False and is set to True only after the workbook is open and shown.
         Dim bol As Boolean = Nothing
         Dim Excel As Object = Nothing
 
@@ -597,7 +604,7 @@ Module AppHelpers
 
         Finally
 
-            If bol Then
+            If Not Excel Is Nothing Then
 
                 Runtime.InteropServices.Marshal.ReleaseComObject(Excel)
 

@@ -7,7 +7,7 @@ Public NotInheritable Class MainForm
     ''' <summary>
     ''' Held for the Load handler, which casts it to CLS_SQL_DATA to reach its data adapter.
     ''' </summary>
-    Dim _data As New CLS_DATA(CONFIG.SystemConnectionString)
+    Dim _data As New CLS_SQL_DATA(CONFIG.SystemConnectionString)
     ''' <summary>
     ''' The one table filled here feeds the list and every bound box, so they all share a single row
     ''' position.

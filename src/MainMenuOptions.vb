@@ -222,7 +222,7 @@ Public NotInheritable Class MainMenuOptions
                 If ParameterList.Count = 2 Then
                     serieDir = ParameterList(1).ToString().Trim()
                 End If
-                ImportDirVta(ParameterList(0).ToString().Trim(), serieDir)
+                If ParameterList.Count > 0 Then ImportDirVta(ParameterList(0).ToString().Trim(), serieDir)
             Case StringResolver.Resolve(743548341)
                 DocumentosRFC()
             Case StringResolver.Resolve(743547972)
@@ -252,6 +252,9 @@ Public NotInheritable Class MainMenuOptions
             cmd.ExecuteNonQuery()
             cn.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -371,6 +374,7 @@ Public NotInheritable Class MainMenuOptions
             frm.idConfigIntegrador = 1
             frm.ClientId = clientId
             frm.ShowDialog()
+            frm.Dispose()
             frm = Nothing
         Catch ex As Exception
             MessageBox.Show(StringResolver.Resolve(743549623) & ex.Message)
@@ -400,7 +404,7 @@ Public NotInheritable Class MainMenuOptions
                     bookId = CInt(dt.Rows(0)(StringResolver.Resolve(743549349)))
                     Dim detailBook As CLS_BookInfo = book.GetBook(bookId)
                     frm = New xEBN180021(detailBook.HeaderTableName, numDoc)
-                    ShowChildForm(frm)
+                    frm.ShowDialog()
                     If frm IsNot Nothing AndAlso frm.DialogResult = DialogResult.OK Then
                         frm.Num_Doc = numDoc
                         frm.SaveNote()
@@ -725,18 +729,17 @@ Public NotInheritable Class MainMenuOptions
 
     Private Sub EBD540011()
         If m_ParameterList.Count > 0 Then
-            Using frm As New xEBD220010()
-                Dim systemId As Integer = CInt(m_ParameterList(0))
-                Dim bal As New CLS_AccountingSystemBAL
-                Dim info As New CLS_AccountingSystemInfo
-                info = bal.GetEntityObjects(systemId)
-                frm.AccountingSystemInfo = info
-                frm.ProgramName = StringResolver.Resolve(743550463)
-                frm.SectionName = info.Clave
-                frm.TipoDeProceso = StringResolver.Resolve(743550449)
-                frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
-                ShowChildForm(frm)
-            End Using
+            Dim frm As New xEBD220010()
+            Dim systemId As Integer = CInt(m_ParameterList(0))
+            Dim bal As New CLS_AccountingSystemBAL
+            Dim info As New CLS_AccountingSystemInfo
+            info = bal.GetEntityObjects(systemId)
+            frm.AccountingSystemInfo = info
+            frm.ProgramName = StringResolver.Resolve(743550463)
+            frm.SectionName = info.Clave
+            frm.TipoDeProceso = StringResolver.Resolve(743550449)
+            frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
+            ShowChildForm(frm)
         End If
 
     End Sub
@@ -744,18 +747,17 @@ Public NotInheritable Class MainMenuOptions
     Private Sub EBD510010()
         If m_ParameterList.Count > 0 Then
             If m_ParameterList.Count > 0 Then
-                Using frm As New xEBD220010()
-                    Dim systemId As Integer = CInt(m_ParameterList(0))
-                    Dim bal As New CLS_AccountingSystemBAL
-                    Dim info As New CLS_AccountingSystemInfo
-                    info = bal.GetEntityObjects(systemId)
-                    frm.AccountingSystemInfo = info
-                    frm.ProgramName = StringResolver.Resolve(743550463)
-                    frm.SectionName = info.Clave
-                    frm.TipoDeProceso = StringResolver.Resolve(743550380)
-                    frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
-                    ShowChildForm(frm)
-                End Using
+                Dim frm As New xEBD220010()
+                Dim systemId As Integer = CInt(m_ParameterList(0))
+                Dim bal As New CLS_AccountingSystemBAL
+                Dim info As New CLS_AccountingSystemInfo
+                info = bal.GetEntityObjects(systemId)
+                frm.AccountingSystemInfo = info
+                frm.ProgramName = StringResolver.Resolve(743550463)
+                frm.SectionName = info.Clave
+                frm.TipoDeProceso = StringResolver.Resolve(743550380)
+                frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
+                ShowChildForm(frm)
             End If
         End If
     End Sub

@@ -31,6 +31,11 @@ Public Class SpreadsheetApplication
         Return New SpreadsheetCell(Workbooks.Last(), row, column)
     End Function
 
+    ' Ends the application: the workbooks still open are closed without saving.
+    Public Sub Quit()
+        Workbooks.ToList().ForEach(Sub(book) book.Close())
+    End Sub
+
     Friend Shared Function NextBookPath() As String
         _bookCount += 1
         Return System.IO.Path.Combine(System.IO.Path.GetTempPath(), "Book" & _bookCount & ".xlsx")

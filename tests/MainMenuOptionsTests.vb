@@ -36,5 +36,20 @@ Public Class MainMenuOptionsTests
             options.PerformOption()
         End Using
         Assert.Equal({"VTA", "Ventas"}, {shown.SectionName, shown.AccountingSystemInfo.Nombre})
+        Using parent As New Form With {.IsMdiContainer = True}
+            parent.Show()
+            Dim inWindow As New MainMenuOptions With {.OptionKeys = "743548193", .ParentForm = parent}
+            inWindow.ParameterList.Add("8")
+            inWindow.PerformOption()
+            Assert.False(parent.MdiChildren.OfType(Of xEBD220010)().Single().IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SalesFolderImportNeedsAFolderNameAndReportsAFailedCommand()
+        Dim options As New MainMenuOptions With {.OptionKeys = "743548322"}
+        Assert.Equal(0, AnsweringMessageBoxes(AddressOf options.PerformOption))
+        options.ParameterList.Add("Ventas")
+        Assert.Equal(1, AnsweringMessageBoxes(AddressOf options.PerformOption))
     End Sub
 End Class
