@@ -326,7 +326,7 @@ Partial Public NotInheritable Class UtilityFormOa
                         If typeColumn(nC - 1) = "'A'" Or typeColumn(nC - 1) = "'N'" Then
                             vlMonth = vlMonth & ",'" & ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim) & "'"
                         End If
-                        If typeColumn(nC - 1) = "'D'" Then
+                        If typeColumn(nC - 1) = "'C'" Then
                             vlYear = ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
                             If IsNumeric(vlYear) Then
                                 numValue = CDbl(vlYear)
@@ -337,7 +337,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
 
                         End If
-                        If typeColumn(nC - 1) = "'C'" Then
+                        If typeColumn(nC - 1) = "'D'" Then
                             swError = False
                             dateText = ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
                             If dateText.Length > 0 Then
@@ -389,7 +389,7 @@ Partial Public NotInheritable Class UtilityFormOa
                         GetSecondLabel2().Text = "Realizando Carga Desde " & rowIni & " Hasta " & rowEnd
                         GetSecondLabel2().Text = String.Empty
                         Try
-                            SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
+                            ios = SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
                         Catch ex As Exception
                             ios = -1
                         End Try

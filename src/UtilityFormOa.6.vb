@@ -346,12 +346,12 @@ Partial Public NotInheritable Class UtilityFormOa
                     Dim imputName As String = Me.GetSecondaryGrid().Item(a1 - 1, 2).ToString.Trim
                     Dim calcType As String = Me.GetSecondaryGrid().Item(a1 - 1, 3).ToString.Trim
                     DescripbColumn(calcColIndex) = calcType
-                    ' If the type matches none of the four values, vDataTypeCod keeps the code
+                    ' If the type matches none of the five values, vDataTypeCod keeps the code
                     ' from the previous row.
                     If calcType = "TEXTO" Then
                         vDataTypeCod = "'S'"
                     End If
-                    If calcType = "NUMERO" Then
+                    If calcType = "NUMERO" Or calcType = "CALCULABLE" Then
                         vDataTypeCod = "'N'"
                     End If
                     If calcType = "FECHA" Then
@@ -365,7 +365,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     sqlCodeBlocklCalc = sqlCodeBlocklCalc + "'" + imputName.Replace("'", "''") + "'," + vDataTypeCod + ") "
                     ' Closing brackets are doubled so a name containing ] stays inside its
                     ' bracketed identifier.
-                    Fl_names = Fl_names + ",[" + imputName.Replace("]", "]]")
+                    Fl_names = Fl_names + ",[" + imputName.Replace("]", "]]") + "]"
                     calcColIndex = calcColIndex + 1
 
                 End If
@@ -461,8 +461,8 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' <summary>
     ''' Opens the block lookup filtered by the current text. On a selection, the block text, block
     ''' ID and template ID are copied into the inputs, and the block's five name parts are loaded.
-    ''' Cancelling leaves the inputs unchanged. Exceptions are swallowed, and the cursor is always
-    ''' restored.
+    ''' Cancelling leaves the inputs unchanged. Exceptions are shown in a message box, and the cursor
+    ''' is always restored.
     ''' </summary>
     Private Sub LookupBook()
         Dim ResulValues As DataRow
@@ -493,6 +493,7 @@ Partial Public NotInheritable Class UtilityFormOa
                 Exit Sub
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Mensaje eBook")
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -500,8 +501,8 @@ Partial Public NotInheritable Class UtilityFormOa
 
     ''' <summary>
     ''' Opens the template lookup. On a selection, the default value and template ID are stored, and
-    ''' LoadBlockConfig is called with _bookCode. Exceptions are swallowed, and the cursor is
-    ''' restored in Finally.
+    ''' LoadBlockConfig is called with _bookCode. Exceptions are shown in a message box, and the
+    ''' cursor is restored in Finally.
     ''' </summary>
     Private Sub LookupTemplate()
         Dim ResulValues As DataRow
@@ -522,7 +523,8 @@ Partial Public NotInheritable Class UtilityFormOa
             Else
                 Exit Sub
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Mensaje eBook")
         Finally
             Me.Cursor = Cursors.Default
         End Try

@@ -45,7 +45,9 @@ Partial Public NotInheritable Class UtilityFormOa
         Me.GetFourthTextBox().Text = String.Empty 'Valor5
         For Each box As Object In {Me.GetEighthTextBox(), Me.GetSeventhTextBox(), Me.GetSixthTextBox(), Me.GetFifthTextBox(), Me.GetFourthTextBox()}
             box.tabId = tabId
+            box.Visible = True
         Next
+        Me.GetFirstGroup().Visible = True
 
         If objConfig Is Nothing Then
             Exit Sub
@@ -150,7 +152,7 @@ Partial Public NotInheritable Class UtilityFormOa
                 ' Text-like values (String or DateTime) go into the visible Text, trimmed. Any
                 ' other type is stored in Tag instead, so the displayed text is not changed.
                 If t.Equals(Type.GetType("System.String")) Or t.Equals(Type.GetType("System.DateTime")) Then
-                    ob.Text = filaI(key).Trim
+                    ob.Text = filaI(key).ToString().Trim
                     Dim idCampo As String = CType(filaI("idEstructura"), String)
                     Dim valor As String = CType(ob.Text, String)
                 Else
@@ -175,7 +177,7 @@ Partial Public NotInheritable Class UtilityFormOa
         Dim strId As String = String.Empty
         Dim erow As DataRow
 
-        campos = "SELECT ObraID FROM " & obCampos & " es requerido."
+        campos = "SELECT ObraID FROM " & obCampos
         campos &= ""
 
         sqlData.SetDataAdapter_(campos)
@@ -185,7 +187,7 @@ Partial Public NotInheritable Class UtilityFormOa
         ' Each row overwrites strId, so only the last row's value is returned. When there are no
         ' rows, the empty string is returned.
         For Each erow In myDataSet.Tables("SearchObraID").Rows
-            strId = erow.Item(0) & " And OBRAID='" & obCampos
+            strId = erow.Item(0)
         Next
 
         Return strId
@@ -247,7 +249,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     ' supplies the value. A result with no rows means the entered value does not
                     ' exist for that field.
                     dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetEighthTextBox().Tag, Me.GetEighthTextBox().Text.Trim)
-                    If (dt Is Nothing) Or (dt.Rows.Count = 0) Then
+                    If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
                         MessageBox.Show("El valor no existe en el campo " & Me.GetHeaderLabel().Text & ".", "Mensaje de LORMERA")
                         Me.GetEighthTextBox().Focus()
                         Return False
@@ -262,7 +264,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     Return False
                 Else
                     dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetSeventhTextBox().Tag, Me.GetSeventhTextBox().Text.Trim)
-                    If (dt Is Nothing) Or (dt.Rows.Count = 0) Then
+                    If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
                         MessageBox.Show("El valor no existe en el campo " & Me.GetEleventhLabel().Text & ".", "Mensaje de LORMERA")
                         Me.GetSeventhTextBox().Focus()
                         Return False
@@ -277,7 +279,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     Return False
                 Else
                     dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetSixthTextBox().Tag, Me.GetSixthTextBox().Text.Trim)
-                    If (dt Is Nothing) Or (dt.Rows.Count = 0) Then
+                    If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
                         MessageBox.Show("El valor no existe en el campo " & Me.GetTenthLabel().Text & ".", "Mensaje de LORMERA")
                         Me.GetSixthTextBox().Focus()
                         Return False
@@ -292,7 +294,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     Return False
                 Else
                     dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetFifthTextBox().Tag, Me.GetFifthTextBox().Text.Trim)
-                    If (dt Is Nothing) Or (dt.Rows.Count = 0) Then
+                    If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
                         MessageBox.Show("El valor no existe en el campo " & Me.GetNinthLabel().Text & ".", "Mensaje de LORMERA")
                         Me.GetFifthTextBox().Focus()
                         Return False
@@ -308,7 +310,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     Return False
                 Else
                     dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetFourthTextBox().Tag, Me.GetFourthTextBox().Text.Trim)
-                    If (dt Is Nothing) Or (dt.Rows.Count = 0) Then
+                    If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
                         MessageBox.Show("El valor no existe en el campo " & Me.GetEighthLabel().Text & ".", "Mensaje de LORMERA")
                         Me.GetFourthTextBox().Focus()
                         Return False

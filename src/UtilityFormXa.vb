@@ -125,7 +125,8 @@ Public NotInheritable Class UtilityFormXa
                 TemplateNameBox.Tag = String.Empty
                 TemplateCodeBox.Focus()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error")
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -281,7 +282,7 @@ Public NotInheritable Class UtilityFormXa
             MessageBox.Show(GlobalStrings.MSG_FIELD_OBLIGATORY, "Campo Obligatorio")
             TemplateNameBox.Focus()
             FieldValidation = False
-        ElseIf Me.BookGrid.DataSource.Rows.Count = 0 Then
+        ElseIf Me.BookGrid.DataSource Is Nothing OrElse Me.BookGrid.DataSource.Rows.Count = 0 Then
             MessageBox.Show(GlobalStrings.MSG_FIELD_OBLIGATORY, "Campo Obligatorio")
             FieldValidation = False
         Else : FieldValidation = CaracterizarBusquedadeCampos()
@@ -338,7 +339,8 @@ Public NotInheritable Class UtilityFormXa
                 SearchDescBox.Tag = String.Empty
                 SearchTemplateBox.Focus()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error")
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -548,9 +550,9 @@ Public NotInheritable Class UtilityFormXa
                                           "" & SearchTemplateBox.Tag & _
                                           "" & TemplateCodeBox.Tag & _
                                           "", CONFIG.SystemConnectionString()) Then
-                Return Nothing
-            Else
                 Return True
+            Else
+                Return False
             End If
         Catch ex As Exception
             MessageBox.Show("No se pudo transferir el dato por el error>> " & ex.Message, "Error")

@@ -148,7 +148,7 @@ Public NotInheritable Class ValueMapForm
                         ' for its letter; a repeated value sets the flag and leaves the text box
                         ' empty.
                         If Me.PDT.Select(Me.GetKeyColumnName() + "='" + _
-                                       MFila.Item(Me.GetKeyColumnName()).ToString.Trim + "'", String.Empty, Data.DataViewRowState.CurrentRows).Length = 1 Then
+                                       MFila.Item(Me.GetKeyColumnName()).ToString.Trim.Replace("'", "''") + "'", String.Empty, Data.DataViewRowState.CurrentRows).Length = 1 Then
                             XsCadena = Replace(XsCadena, MFila.Item(Me.GetKeyColumnName()).ToString.Trim.ToUpper, Chr(Asc("A") + ContAbreviatura).ToString.Trim)
                         Else
                             HaLlegadoAFiltrar = True

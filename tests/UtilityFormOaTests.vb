@@ -1,3 +1,4 @@
+Imports System.Data.SqlClient
 Imports System.Reflection
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook
 
@@ -32,8 +33,11 @@ Public Class UtilityFormOaTests
         CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
         Using frm As New UtilityFormOa()
             frm.Show()
-            frm.SecondInput.Tag = "9"
             frm.ThirdTextBox.Text = file
+            frm.SecondInput.Text = "North"
+            Assert.Equal(1, AnsweringMessageBoxes(Sub() frm.OkButton.PerformClick()))
+            Assert.Equal(String.Empty, frm.SecondInput.Text)
+            frm.SecondInput.Tag = "9"
             frm.OkButton.PerformClick()
             Dim config = CType(GetType(UtilityFormOa).GetField("_importConfig", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), CLS_EXCEL_IMPORT_CNF)
             Assert.Equal({"North", "Prices"}, {config.BookName, config.WorkSheetName})
@@ -43,19 +47,31 @@ Public Class UtilityFormOaTests
 
     <Fact>
     Public Sub TemplateLookupFillsTheTemplateBoxFromTheChosenRow()
-        Dim saved As New CLS_EXCEL_IMPORT_CNF(2, 12, "South") With {.lastImportDate = Now, .WorkSheetName = "Prices"}
-        saved.saveConf()
+        For Each template As Object() In {New Object() {2, 12, "South"}, New Object() {3, 13, "West"}}
+            Dim saved As New CLS_EXCEL_IMPORT_CNF(template(0), template(1), template(2)) With {.lastImportDate = Now, .WorkSheetName = "Prices"}
+            saved.saveConf()
+        Next
+        Using connection As New SqlConnection(NASA.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), insert As New SqlCommand("INSERT INTO CONFIGIMPORTEXCEL VALUES (71, 12, 1, 'Zona', 'Name', '', ''), (72, 12, 2, 'Serie', 'Name', '', ''), (73, 13, 1, 'Zona', 'Name', '', '')", connection)
+            connection.Open()
+            insert.ExecuteNonQuery()
+        End Using
         CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
         Using frm As New UtilityFormOa()
             frm.Show()
             frm.FirstOption.Checked = True
-            frm.SecondInput.Text = "south"
-            Using accept As New Timer With {.Interval = 100}
-                AddHandler accept.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList().ForEach(Sub(f) f.AcceptButton.PerformClick())
-                accept.Start()
-                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.SecondInput, {New KeyEventArgs(Keys.F4)})
-            End Using
+            Dim lookUp = Sub(text As String)
+                             frm.SecondInput.Text = text
+                             Using accept As New Timer With {.Interval = 100}
+                                 AddHandler accept.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList().ForEach(Sub(f) f.AcceptButton.PerformClick())
+                                 accept.Start()
+                                 GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.SecondInput, {New KeyEventArgs(Keys.F4)})
+                             End Using
+                         End Sub
+            lookUp("west")
+            Assert.False(frm.SeventhTextBox.Visible)
+            lookUp("south")
             Assert.Equal({"South", "12"}, {frm.SecondInput.Text, frm.SecondInput.Tag})
+            Assert.True(frm.SeventhTextBox.Visible)
         End Using
     End Sub
 End Class

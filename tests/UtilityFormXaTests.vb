@@ -9,6 +9,8 @@ Public Class UtilityFormXaTests
             frm.TemplateCodeBox.Text = "Net"
             Assert.Equal(1, AnsweringMessageBoxes(Sub() frm.LoadButton.PerformClick()))
             Assert.True(frm.TemplateNameBox.Focused OrElse frm.ActiveControl Is frm.TemplateNameBox)
+            frm.TemplateNameBox.Text = "Total"
+            Assert.Equal(1, AnsweringMessageBoxes(Sub() frm.LoadButton.PerformClick()))
             frm.BookCodeBox.Text = String.Empty
             Assert.Equal({"", "False"}, {frm.TemplateCodeBox.Text, frm.TemplateCodeBox.Enabled.ToString()})
         End Using

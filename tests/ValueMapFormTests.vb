@@ -13,5 +13,10 @@ Public Class ValueMapFormTests
             frm.AceptarBTN.PerformClick()
             Assert.Equal("B-A", frm.GetResultText())
         End Using
+        values.Rows.Add(3, "O'NEIL")
+        Using frm As New ValueMapForm(values, "NAME", "o'neil*net")
+            Assert.Equal(0, AnsweringMessageBoxes(AddressOf frm.Show))
+            Assert.Equal("C*A", frm.SustituirTXT.Text)
+        End Using
     End Sub
 End Class
