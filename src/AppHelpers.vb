@@ -96,15 +96,13 @@ Module AppHelpers
     ''' </summary>
     Public Function RestrictKeyPress(ByVal Txt As System.Windows.Forms.TextBox, ByVal e As KeyPressEventArgs, ByVal strData As String) As String
 
-        Dim numbers As String = String.Empty
-
         If InStr(strData, e.KeyChar) <= 0 Then
 
             e.Handled = True
 
         End If
 
-        Return numbers
+        Return String.Empty
 
     End Function
     ''' <summary>
@@ -168,19 +166,15 @@ Module AppHelpers
     End Function
     Public Sub LaunchExternalTool(ByVal Path As String, ByVal Cabinet As String)
 
-        Dim Ruta As String
-
         Dim Process As New Process
         Dim objProcessStartInfo As ProcessStartInfo
 
         Try
 
-            Ruta = Path
-
             ' Keeps the path up to and including the last separator. If the separator is at
             ' position 8, the first 8 characters are kept. With no separator, InStrRev gives 0 and
             ' the working directory is empty.
-            Dim Workingpath As String = Ruta.Substring(0, InStrRev(Ruta, StringResolver.Resolve(743540752)))
+            Dim Workingpath As String = Path.Substring(0, InStrRev(Path, StringResolver.Resolve(743540752)))
 
             objProcessStartInfo = New ProcessStartInfo(Path)
 
@@ -212,7 +206,6 @@ Module AppHelpers
         Dim xli As Integer
         Dim i As Integer
         Dim n As Integer
-        Dim X As Object
 
         Try
 
@@ -288,8 +281,6 @@ Module AppHelpers
             ' below.
             For Each Row As System.Data.DataRow In CType(objDataGrid.DataSource, System.Data.DataTable).Rows
 
-                i = 1
-
                 For i = 0 To n - 1
 
                     ' A failed cell write leaves that cell blank and the export continues.
@@ -302,8 +293,6 @@ Module AppHelpers
             Next
 
             Excel.Visible = True
-
-            X = Nothing
 
         Catch ex As Exception
 
@@ -332,7 +321,6 @@ Module AppHelpers
         Dim i As Integer
         Dim n As Integer
         Dim xli As Integer
-        Dim X As Object
 
         Try
 
@@ -357,15 +345,15 @@ Module AppHelpers
             Else
 
                 ' ReDim gives Count + 1 slots. Only n of them are filled and read.
-                ReDim m_Field(CInt(objDataTable.Columns.Count))
+                ReDim m_Field(objDataTable.Columns.Count)
 
                 With objDataTable
 
-                    Dim colStyle As System.Data.DataColumn
+                    Dim column As System.Data.DataColumn
 
-                    For Each colStyle In .Columns()
+                    For Each column In .Columns()
 
-                        m_Field(n) = colStyle.ColumnName
+                        m_Field(n) = column.ColumnName
 
                         n += 1
 
@@ -406,9 +394,7 @@ Module AppHelpers
 
             xli += 1
 
-            For Each Row As System.Data.DataRow In CType(objDataTable, System.Data.DataTable).Rows
-
-                i = 1
+            For Each Row As System.Data.DataRow In objDataTable.Rows
 
                 For i = 0 To n - 1
 
@@ -419,8 +405,6 @@ Module AppHelpers
                 xli += 1
 
             Next
-
-            X = Nothing
 
         Catch ex As Exception
 
@@ -451,7 +435,6 @@ Module AppHelpers
         Dim xli As Integer
         Dim i As Integer
         Dim n As Integer
-        Dim X As Object
         Dim Exist As Boolean
 
         Try
@@ -523,8 +506,6 @@ Module AppHelpers
             ' the one in ExportGridToExcel.
             For Each Row As System.Data.DataRow In CType(objDataGrid.DataSource, System.Data.DataTable).Rows
 
-                i = 1
-
                 For i = 0 To n - 1
 
                     Try : Excel.Cells(xli, i + 1).Value = Row(m_Field(i)) : Catch : End Try
@@ -551,8 +532,6 @@ Module AppHelpers
 
             Excel.Quit()
 
-            X = Nothing
-
         Catch ex As Exception
 
             MessageBox.Show(StringResolver.Resolve(743557455) + ex.Message)
@@ -572,8 +551,6 @@ Module AppHelpers
     End Sub
     Public Sub OpenWorkbook(ByVal objPath As String)
 
-        ' Starts as False and is set to True only after the workbook is open and shown.
-        Dim bol As Boolean = Nothing
         Dim Excel As Object = Nothing
 
         Try
@@ -586,13 +563,9 @@ Module AppHelpers
 
                 Excel.Visible = True
 
-                bol = True
-
             Else
 
                 MessageBox.Show(StringResolver.Resolve(743557519) + objPath + StringResolver.Resolve(743557520), StringResolver.Resolve(743557207), MessageBoxButtons.OK, MessageBoxIcon.Warning)
-
-                bol = False
 
             End If
 
@@ -620,8 +593,6 @@ Module AppHelpers
     Public Sub ShowDashboardForUser(ByVal Dash As Integer, ByVal Session As String)
 
         Dim chartDs As DataTable
-
-        Dim ex As Exception
 
         Try
 
@@ -662,7 +633,7 @@ Module AppHelpers
 
             End If
 
-        Catch ex
+        Catch ex As Exception
 
             MessageBox.Show(StringResolver.Resolve(743557180) + ex.TargetSite.Name + StringResolver.Resolve(743539796) + ex.Message, StringResolver.Resolve(743539818), MessageBoxButtons.OK, MessageBoxIcon.Error)
 

@@ -11,7 +11,7 @@ Public NotInheritable Class BookSelectionForm
     ''' Activated fires each time the form regains focus; this flag lets the grid be built only on
     ''' the first activation, so columns and rows are not added twice.
     ''' </summary>
-    Private blIsClosing As Boolean = True
+    Private blFirstActivation As Boolean = True
 
     Private dtAuxiliar As DataTable
 
@@ -47,8 +47,8 @@ Public NotInheritable Class BookSelectionForm
 
     Private Sub BookSelectionForm_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Try
-            If blIsClosing Then
-                blIsClosing = False
+            If blFirstActivation Then
+                blFirstActivation = False
                 Me.Cursor = Cursors.WaitCursor
 
                 If Books IsNot Nothing AndAlso Books.Count > 0 Then
@@ -119,11 +119,10 @@ Public NotInheritable Class BookSelectionForm
                 bContinua = False
                 Me.Cursor = Cursors.WaitCursor
                 'Obtenemos el indice del registro actual
-                Dim grid As System.Windows.Forms.DataGrid = DataGrid
                 ' The last row has nothing below it, so it never moves down.
-                If grid.CurrentRowIndex >= 0 Then
+                If DataGrid.CurrentRowIndex >= 0 Then
                     'Validamos que no se salga de rango
-                    If grid.CurrentRowIndex < DataView1.Count - 1 Then
+                    If DataGrid.CurrentRowIndex < DataView1.Count - 1 Then
                         'Movemos el registro actual
                         Dim row As DataRowView = DataView1(DataGrid.CurrentRowIndex)
                         'Traemos el registro inferior
@@ -134,7 +133,6 @@ Public NotInheritable Class BookSelectionForm
                         rowSuperior("ID") = ID
                     End If
                 End If
-                grid = Nothing
             End If
         Catch ex As Exception
             MessageBox.Show("Ocurrio el siguiente error al ejecutar:" + ex.TargetSite.Name + ", " + ex.Message, "Error no controlado", MessageBoxButtons.OK, MessageBoxIcon.Error)

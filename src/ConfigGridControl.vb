@@ -86,7 +86,7 @@ Public NotInheritable Class ConfigGridControl
                             dtDatos.Columns.Add("Critica" & oFilaC.Item(CLS_CONFIGIMPORTEXCEL.Fields.CLAVE_PRIMARIA), GetType(Boolean))
                             ' Rows added afterwards start unchecked, matching the non-null check
                             ' box below.
-                            DirectCast(Me.dtDatos.Columns("Critica" & oFilaC.Item(CLS_CONFIGIMPORTEXCEL.Fields.CLAVE_PRIMARIA)), System.Data.DataColumn).DefaultValue = False
+                            Me.dtDatos.Columns("Critica" & oFilaC.Item(CLS_CONFIGIMPORTEXCEL.Fields.CLAVE_PRIMARIA)).DefaultValue = False
                             Dim col As New System.Windows.Forms.DataGridBoolColumn
                             col.AllowNull = False
                             col.HeaderText = oFilaC.Item("Critica").ToString.Trim()

@@ -5,7 +5,7 @@ Public NotInheritable Class MainForm
     Inherits Form
 #Region "Define Variables"
     ''' <summary>
-    ''' Held for the Load handler, which casts it to CLS_SQL_DATA to reach its data adapter.
+    ''' Held for the Load handler, which fills the table through its data adapter.
     ''' </summary>
     Dim _data As New CLS_SQL_DATA(CONFIG.SystemConnectionString)
     ''' <summary>
@@ -40,8 +40,8 @@ Public NotInheritable Class MainForm
     ''' set, so the last index already exists and the bound boxes open on the new entry.
     ''' </summary>
     Private Sub Generate_User_Information(sender As Object, e As EventArgs) Handles MyBase.Load
-        DirectCast(_data, CLS_SQL_DATA).SetDataAdapter_(StringResolver.Resolve(743556378))
-        DirectCast(_data, CLS_SQL_DATA).DataAdapter.Fill(_dataSet, StringResolver.Resolve(743556572))
+        _data.SetDataAdapter_(StringResolver.Resolve(743556378))
+        _data.DataAdapter.Fill(_dataSet, StringResolver.Resolve(743556572))
         ' NewRow only creates a row with the table's columns; Rows.Add puts it at the end, so
         ' Rows.Count - 1 below points at it. For example, with 5 loaded rows the new row is at
         ' index 5.

@@ -136,7 +136,6 @@ Public NotInheritable Class MainMenuOptions
                 EBS030011()
             Case StringResolver.Resolve(743548454)
                 Dim book As New CLS_Book
-                Dim bookInfo As New CLS_BookInfo_Long
                 book.GetBook_Long(StringResolver.Resolve(743547935))
             Case StringResolver.Resolve(743548474)
                 Dim idFactura As String = Nothing
@@ -281,17 +280,12 @@ Public NotInheritable Class MainMenuOptions
     Private Sub EBD190010()
         If m_ParameterList.Count > 0 Then
             Dim proID As Integer = CType(m_ParameterList(0), Integer)
-            Dim procedureInfo As CLS_ProceduresDbInfo
 
             Dim procedureBAL As New CLS_ProceduresDbBAL
-            Dim params As List(Of CLS_ProgramParametersInfo)
-
             Dim paramsBal As New CLS_ProgramParametersBAL
-            procedureInfo = New CLS_ProceduresDbInfo
-            params = New List(Of CLS_ProgramParametersInfo)
 
-            procedureInfo = procedureBAL.GetEntityObjects(proID)
-            params = paramsBal.GetEntityObjectsList(proID)
+            Dim procedureInfo As CLS_ProceduresDbInfo = procedureBAL.GetEntityObjects(proID)
+            Dim params As List(Of CLS_ProgramParametersInfo) = paramsBal.GetEntityObjectsList(proID)
 
             Dim pkValues As Hashtable = Nothing
             If params IsNot Nothing AndAlso params.Count > 0 Then
@@ -318,10 +312,7 @@ Public NotInheritable Class MainMenuOptions
         Dim entity As CLS_AccountingSystemInfo
         Try
             Dim bal As New CLS_AccountingSystemBAL
-            Dim entityFilter As New CLS_AccountingSystemInfo
-            entity = entityFilter
-            Dim al As CLS_AccountingSystemInfo = bal.GetEntityObjects(clave)
-            entity = al
+            entity = bal.GetEntityObjects(clave)
             If Not entity Is Nothing Then
                 If entity.BookRelacionCuentaDepto > 0 Then
                     Dim newForm As New xEBD240010() With {.AccountingSystemInfo = entity}
@@ -361,10 +352,10 @@ Public NotInheritable Class MainMenuOptions
     End Sub
 
     Private Sub ListaClientes(ByVal idFactura As String, ByVal serie As String)
-        Dim frmSVNV As New frmGrabaCampo
-        frmSVNV.IdFactura = idFactura
-        frmSVNV.Serie = serie
-        ShowChildForm(frmSVNV)
+        Dim frm As New frmGrabaCampo
+        frm.IdFactura = idFactura
+        frm.Serie = serie
+        ShowChildForm(frm)
     End Sub
 
     Private Sub ClienteIntegrador(ByVal clientId As Integer)
@@ -400,8 +391,7 @@ Public NotInheritable Class MainMenuOptions
                 dt = SqlHelper.ExecuteDatatable(StringResolver.Resolve(743549389) & bookInfo.HeaderTableName & StringResolver.Resolve(743549395) & Replace(clave, "'", "''") & StringResolver.Resolve(743549437), CONFIG.CONN_STRING_BOOK)
                 If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
                     Dim frm As xEBN180021
-                    Dim bookId As Integer = 0
-                    bookId = CInt(dt.Rows(0)(StringResolver.Resolve(743549349)))
+                    Dim bookId As Integer = CInt(dt.Rows(0)(StringResolver.Resolve(743549349)))
                     Dim detailBook As CLS_BookInfo = book.GetBook(bookId)
                     frm = New xEBN180021(detailBook.HeaderTableName, numDoc)
                     frm.ShowDialog()
@@ -423,9 +413,9 @@ Public NotInheritable Class MainMenuOptions
 
     Private Sub EBS030011()
         Dim dataAccess As New CLS_CuentaContableBAL
-        Dim entity As CLS_ReportInfo = dataAccess.GetOrCreateAuxiliarMensualDeptoReport(StringResolver.Resolve(743549126), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
-        Dim entity2 As CLS_ReportInfo = dataAccess.GetOrCreateAuxiliarAnualDeptoNivelReport(StringResolver.Resolve(743549113), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
-        Dim entity3 As CLS_ReportInfo = dataAccess.GetOrCreateAuxiliarMensualDeptoNivelReport(StringResolver.Resolve(743550800), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
+        dataAccess.GetOrCreateAuxiliarMensualDeptoReport(StringResolver.Resolve(743549126), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
+        dataAccess.GetOrCreateAuxiliarAnualDeptoNivelReport(StringResolver.Resolve(743549113), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
+        dataAccess.GetOrCreateAuxiliarMensualDeptoNivelReport(StringResolver.Resolve(743550800), StringResolver.Resolve(743549158), StringResolver.Resolve(743549168), StringResolver.Resolve(743549076), StringResolver.Resolve(743549095))
         MessageBox.Show(StringResolver.Resolve(743550731), String.Empty)
     End Sub
 
@@ -464,11 +454,11 @@ Public NotInheritable Class MainMenuOptions
     End Sub
 
     Private Sub EstadoResultados()
-        Dim pvh As Integer = CLS_VirtualBook.CreateVirtualBook(CLS_VirtualBook.eSourceType.VirtualBook)
-        If pvh > 0 Then
-            Using newForms As New xEBC100013(pvh)
-                newForms.esVirtual = True
-                newForms.ShowDialog()
+        Dim virtualBookId As Integer = CLS_VirtualBook.CreateVirtualBook(CLS_VirtualBook.eSourceType.VirtualBook)
+        If virtualBookId > 0 Then
+            Using newForm As New xEBC100013(virtualBookId)
+                newForm.esVirtual = True
+                newForm.ShowDialog()
             End Using
         End If
     End Sub
@@ -584,8 +574,8 @@ Public NotInheritable Class MainMenuOptions
     End Sub
 
     Private Sub TriggersConsul()
-        Dim frmBalCon As New TriggersMinetra()
-        ShowChildForm(frmBalCon)
+        Dim frm As New TriggersMinetra()
+        ShowChildForm(frm)
     End Sub
 
     Private Sub CheckBiblio()
@@ -709,14 +699,11 @@ Public NotInheritable Class MainMenuOptions
     End Sub
 
     Private Function GetChildNodeValue(ByVal node As String) As String
-        Dim vals As String() = Nothing
         Dim ret As String = String.Empty
         Try
-            Dim array As String() = node.Split("="c)
-            vals = array
+            Dim vals As String() = node.Split("="c)
             If vals.Length >= 2 Then
-                Dim v As String = vals(1)
-                ret = v
+                ret = vals(1)
             Else
                 ret = String.Empty
             End If
@@ -732,8 +719,7 @@ Public NotInheritable Class MainMenuOptions
             Dim frm As New xEBD220010()
             Dim systemId As Integer = CInt(m_ParameterList(0))
             Dim bal As New CLS_AccountingSystemBAL
-            Dim info As New CLS_AccountingSystemInfo
-            info = bal.GetEntityObjects(systemId)
+            Dim info As CLS_AccountingSystemInfo = bal.GetEntityObjects(systemId)
             frm.AccountingSystemInfo = info
             frm.ProgramName = StringResolver.Resolve(743550463)
             frm.SectionName = info.Clave
@@ -746,25 +732,22 @@ Public NotInheritable Class MainMenuOptions
 
     Private Sub EBD510010()
         If m_ParameterList.Count > 0 Then
-            If m_ParameterList.Count > 0 Then
-                Dim frm As New xEBD220010()
-                Dim systemId As Integer = CInt(m_ParameterList(0))
-                Dim bal As New CLS_AccountingSystemBAL
-                Dim info As New CLS_AccountingSystemInfo
-                info = bal.GetEntityObjects(systemId)
-                frm.AccountingSystemInfo = info
-                frm.ProgramName = StringResolver.Resolve(743550463)
-                frm.SectionName = info.Clave
-                frm.TipoDeProceso = StringResolver.Resolve(743550380)
-                frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
-                ShowChildForm(frm)
-            End If
+            Dim frm As New xEBD220010()
+            Dim systemId As Integer = CInt(m_ParameterList(0))
+            Dim bal As New CLS_AccountingSystemBAL
+            Dim info As CLS_AccountingSystemInfo = bal.GetEntityObjects(systemId)
+            frm.AccountingSystemInfo = info
+            frm.ProgramName = StringResolver.Resolve(743550463)
+            frm.SectionName = info.Clave
+            frm.TipoDeProceso = StringResolver.Resolve(743550380)
+            frm.Text = String.Format(StringResolver.Resolve(743550340), info.Nombre)
+            ShowChildForm(frm)
         End If
     End Sub
 
     Private Sub Backupfile(ByVal backupDB As Boolean)
-        Dim bc As New CLS_Backup
-        bc.ExecuteBackUp(backupDB)
+        Dim backup As New CLS_Backup
+        backup.ExecuteBackUp(backupDB)
     End Sub
 
     Private Sub EspiritBooks()
@@ -852,18 +835,14 @@ Public NotInheritable Class MainMenuOptions
 
     Private Sub DeleteOldBpErrorFiles()
         Dim files() As String
-        Dim i As Integer
         Try
             Dim productoEst As New CLS_ProductInfo
             If productoEst.GetEntityObject().EstuderVersion < StringResolver.Resolve(743550085) Then
                 If IO.Directory.Exists(StringResolver.Resolve(743550103)) Then
                     files = IO.Directory.GetFiles(String.Format(StringResolver.Resolve(743550124), Environment.CurrentDirectory), StringResolver.Resolve(743550140))
-                    i = 0
-                    While i < files.Length
-                        Dim filename As String = files(i)
+                    For Each filename As String In files
                         IO.File.Delete(filename)
-                        i += 1
-                    End While
+                    Next
                 End If
             End If
         Catch
