@@ -20,7 +20,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' </summary>
     Private Sub ValidateNameInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
-        If GetSearchBox().Text.Trim.Length = 0 Then
+        If SearchBox.Text.Trim.Length = 0 Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509524))
             Exit Sub
 
@@ -29,13 +29,13 @@ Partial Public NotInheritable Class UtilityFormNa
 
         ' The file check and the panel switch happen only when ImportHelpers.IsNumericValue
         ' accepts the box, which it does for any non-blank text.
-        If (ImportHelpers.IsNumericValue(GetSearchBox(), lnResult)) Then
-            If Not (ImportHelpers.IsValidImportFile(GetSearchBox().Text.Trim)) Then
+        If (ImportHelpers.IsNumericValue(SearchBox, lnResult)) Then
+            If Not (ImportHelpers.IsValidImportFile(SearchBox.Text.Trim)) Then
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509719))
                 Exit Sub
             End If
             ' Reads the file into the sheet list and brings the sheet list forward.
-            LoadWorkbook(_importDataSet, GetSearchBox().Text.Trim)
+            LoadWorkbook(_importDataSet, SearchBox.Text.Trim)
             ReturnToSheetList(sender, e)
             Exit Sub
         End If
@@ -48,12 +48,12 @@ Partial Public NotInheritable Class UtilityFormNa
         ' shown its own error, and the panels stay as they were.
         If BuildPreviewGrid(_importDataSet) Then
 
-            GetTargetGrid().Focus()
-            GetMappingPanel().Enabled = True
-            GetMappingPanel().BringToFront()
-            GetFooterPanel().Enabled = False
-            GetStatusPanel().Enabled = False
-            GetFooterPanel2().Enabled = False
+            TargetGrid.Focus()
+            MappingPanel.Enabled = True
+            MappingPanel.BringToFront()
+            FooterPanel.Enabled = False
+            StatusPanel.Enabled = False
+            FooterPanel2.Enabled = False
         End If
     End Sub
 
@@ -63,12 +63,12 @@ Partial Public NotInheritable Class UtilityFormNa
         ' returns True. Only then does the form move to the second footer panel.
         If ValidateRows() Then
 
-            GetFooterPanel2().Enabled = True
-            GetFooterPanel2().BringToFront()
-            GetFooterPanel().Enabled = False
-            GetStatusPanel().Enabled = False
-            GetMappingPanel().Enabled = False
-            GetPhoneBox().Focus()
+            FooterPanel2.Enabled = True
+            FooterPanel2.BringToFront()
+            FooterPanel.Enabled = False
+            StatusPanel.Enabled = False
+            MappingPanel.Enabled = False
+            PhoneBox.Focus()
         End If
 
 
@@ -83,18 +83,18 @@ Partial Public NotInheritable Class UtilityFormNa
         Dim lsFileImport As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lnCount As Int32 = lsFileImport.Length
         If lnCount = 0 Then
-            GetSearchBox().Focus()
+            SearchBox.Focus()
             Exit Sub
         End If
         ' The path is written to the box before the length test. A path longer than MaxLength
         ' therefore stays in the box, and only the information message below is shown.
-        GetSearchBox().Text = lsFileImport
+        SearchBox.Text = lsFileImport
 
-        Dim lnMaxLength As Int32 = GetSearchBox().MaxLength
+        Dim lnMaxLength As Int32 = SearchBox.MaxLength
         If lnMaxLength >= lnCount Then
             ' An unusable file clears the box, so a later ValidateNameInput fails its blank check.
-            If Not (ImportHelpers.IsValidImportFile(GetSearchBox().Text.Trim)) Then
-                GetSearchBox().Text = String.Empty
+            If Not (ImportHelpers.IsValidImportFile(SearchBox.Text.Trim)) Then
+                SearchBox.Text = String.Empty
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509679))
                 Exit Sub
             End If
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class UtilityFormNa
         Dim lbSelected As Boolean = False
 
 
-        GetColumnList().Items.Clear()
+        ColumnList.Items.Clear()
         Try
             Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' The extension is upper-cased before it is compared, so the test ignores letter case.
@@ -141,10 +141,10 @@ Partial Public NotInheritable Class UtilityFormNa
                 ' so they must match exactly after trimming.
                 For i As Integer = 1 To valor
                     Dim sWorkName As String = lo_sheets(i - 1).Name.Trim
-                    cont = GetColumnList().Items.Add(sWorkName)
+                    cont = ColumnList.Items.Add(sWorkName)
                     If _isConfigured Then
                         If sWorkName = _importConfig.WorkSheetName Then
-                            GetColumnList().SelectedIndex = cont
+                            ColumnList.SelectedIndex = cont
                             lbSelected = True
                         End If
                     End If
@@ -154,10 +154,10 @@ Partial Public NotInheritable Class UtilityFormNa
                 ' entry is matched against the saved sheet name in the same way as a workbook
                 ' sheet.
                 lnTotal = 1
-                cont = GetColumnList().Items.Add(StringResolver.Resolve(743509285))
+                cont = ColumnList.Items.Add(StringResolver.Resolve(743509285))
                 If _isConfigured Then
                     If StringResolver.Resolve(743509285) = _importConfig.WorkSheetName Then
-                        GetColumnList().SelectedIndex = cont
+                        ColumnList.SelectedIndex = cont
                         lbSelected = True
                     End If
                 End If
@@ -175,9 +175,9 @@ Partial Public NotInheritable Class UtilityFormNa
             ' entry is selected. A workbook with zero sheets leaves nothing selected.
             If lnTotal > 0 Then
                 If Not (_isConfigured) Then
-                    GetColumnList().SelectedIndex = 0
+                    ColumnList.SelectedIndex = 0
                 ElseIf Not (lbSelected) Then
-                    GetColumnList().SelectedIndex = 0
+                    ColumnList.SelectedIndex = 0
                 End If
 
             End If
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class UtilityFormNa
 
 
         Try
-            Dim lnSelect As Int32 = GetColumnList().SelectedIndex
+            Dim lnSelect As Int32 = ColumnList.SelectedIndex
             Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' A SelectedIndex of -1, or one beyond the table count, throws here and ends in the
             ' catch block.
@@ -218,7 +218,7 @@ Partial Public NotInheritable Class UtilityFormNa
                 DT_Table.Columns.Item(nPosi - 1).ColumnName = ImportHelpers.GetColumnName(nPosi)
             Next
 
-            GetSourceGrid().DataSource = DT_Table.DefaultView
+            SourceGrid.DataSource = DT_Table.DefaultView
             ' The mapping table's column order is 0 position label, 1 include flag, 2 target name,
             ' 3 type. ValidateRows and the column styles below address columns by these numbers.
             DC_Columna = New DataColumn(StringResolver.Resolve(743509493))
@@ -305,20 +305,20 @@ Partial Public NotInheritable Class UtilityFormNa
             ' source column for the positional loops in ValidateRows.
             DT_TABLASS.DefaultView.AllowNew = False
             DT_TABLASS.DefaultView.AllowDelete = False
-            GetTargetGrid().AllowSorting = False
+            TargetGrid.AllowSorting = False
             Dim DS_TablaM As System.Windows.Forms.DataGridTableStyle = New System.Windows.Forms.DataGridTableStyle
             DS_TablaM.GridColumnStyles.Clear()
             ' The table style applies only when its MappingName equals the bound table's name,
             ' which is why DT_TABLASS.TableName was set earlier.
             DS_TablaM.MappingName = DT_TABLASS.TableName.Trim
             DS_TablaM.AllowSorting = False
-            GetTargetGrid().TableStyles.Clear()
-            GetTargetGrid().TableStyles.Add(DS_TablaM)
+            TargetGrid.TableStyles.Clear()
+            TargetGrid.TableStyles.Add(DS_TablaM)
 
             If _isConfigured Then
-                GetOptionsGroup().Enabled = False
+                OptionsGroup.Enabled = False
             Else
-                GetOptionsGroup().Enabled = True
+                OptionsGroup.Enabled = True
             End If
 
             DS_TablaM.GridColumnStyles.Clear()
@@ -352,7 +352,7 @@ Partial Public NotInheritable Class UtilityFormNa
                     _gridColumns(nPosi).ReadOnly = True
                     _gridColumns(nPosi).Width = 100
                     _gridColumns(nPosi).TextBox.MaxLength = 20
-                    _gridColumns(nPosi).TextBox.ContextMenu = GetTargetContextMenu()
+                    _gridColumns(nPosi).TextBox.ContextMenu = TargetContextMenu
                     DS_TablaM.GridColumnStyles.Add(_gridColumns(nPosi))
                     AddHandler _gridColumns(nPosi).TextBox.KeyDown, AddressOf HandleColumnKeys
                     AddHandler _gridColumns(nPosi).TextBox.Leave, AddressOf ForwardFocus
@@ -381,7 +381,7 @@ Partial Public NotInheritable Class UtilityFormNa
                     _gridColumns(nPosi).ReadOnly = True
                     _gridColumns(nPosi).Width = 100
                     _gridColumns(nPosi).TextBox.MaxLength = 20
-                    _gridColumns(nPosi).TextBox.ContextMenu = GetSourceContextMenu()
+                    _gridColumns(nPosi).TextBox.ContextMenu = SourceContextMenu
                     DS_TablaM.GridColumnStyles.Add(_gridColumns(nPosi))
 
                     ' Fresh column objects are created on every call, so these handlers attach to
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class UtilityFormNa
 
             ' The grid is bound after the styles are registered, so the custom widths and
             ' read-only settings apply from the first paint.
-            GetTargetGrid().DataSource = DT_TABLASS.DefaultView
+            TargetGrid.DataSource = DT_TABLASS.DefaultView
             Cursor = System.Windows.Forms.Cursors.Default
             Return True
         Catch ex As System.Exception
@@ -415,17 +415,17 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' Otherwise it starts with only the status panel enabled and in front.
     ''' </summary>
     Private Sub StartImport(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        GetEmailBox().Tag = String.Empty
+        EmailBox.Tag = String.Empty
         If (CLS_CONFIGIMPORTEXCEL.getBookId() <= 0) Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509094), StringResolver.Resolve(743550575))
             MyBase.Dispose()
             Exit Sub
         End If
-        GetFooterPanel().Enabled = False
-        GetMappingPanel().Enabled = False
-        GetFooterPanel2().Enabled = False
-        GetStatusPanel().Enabled = True
-        GetStatusPanel().BringToFront()
+        FooterPanel.Enabled = False
+        MappingPanel.Enabled = False
+        FooterPanel2.Enabled = False
+        StatusPanel.Enabled = True
+        StatusPanel.BringToFront()
 
     End Sub
 
@@ -433,11 +433,11 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' Puts the panels back into the same state StartImport sets on load.
     ''' </summary>
     Private Sub ShowSheetSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnRemoveButton.Click
-        GetFooterPanel().Enabled = False
-        GetMappingPanel().Enabled = False
-        GetFooterPanel2().Enabled = False
-        GetStatusPanel().Enabled = True
-        GetStatusPanel().BringToFront()
+        FooterPanel.Enabled = False
+        MappingPanel.Enabled = False
+        FooterPanel2.Enabled = False
+        StatusPanel.Enabled = True
+        StatusPanel.BringToFront()
 
     End Sub
 
@@ -446,12 +446,12 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' contents are kept.
     ''' </summary>
     Private Sub ReturnToSheetList(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        GetFooterPanel().Enabled = True
-        GetColumnList().Focus()
-        GetFooterPanel().BringToFront()
-        GetMappingPanel().Enabled = False
-        GetFooterPanel2().Enabled = False
-        GetStatusPanel().Enabled = False
+        FooterPanel.Enabled = True
+        ColumnList.Focus()
+        FooterPanel.BringToFront()
+        MappingPanel.Enabled = False
+        FooterPanel2.Enabled = False
+        StatusPanel.Enabled = False
 
     End Sub
 #End Region
@@ -465,8 +465,8 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' </summary>
     Private Function CycleCellValue(ByVal pdgCell As System.Windows.Forms.DataGridCell) As String
         Dim gc As System.Windows.Forms.DataGridCell
-        gc = Me.GetTargetGrid().CurrentCell
-        Dim loValue As Object = Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, gc.ColumnNumber)
+        gc = Me.TargetGrid.CurrentCell
+        Dim loValue As Object = Me.TargetGrid.Item(Me.TargetGrid.CurrentRowIndex, gc.ColumnNumber)
         Select Case loValue.ToString
             Case StringResolver.Resolve(743516224)
                 Return StringResolver.Resolve(743555282)
@@ -487,8 +487,8 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' </summary>
     Private Function CycleColumnValue(ByVal pdgCell As System.Windows.Forms.DataGridCell) As String
         Dim gc As System.Windows.Forms.DataGridCell
-        gc = Me.GetTargetGrid().CurrentCell
-        Dim loValue As Object = Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, gc.ColumnNumber)
+        gc = Me.TargetGrid.CurrentCell
+        Dim loValue As Object = Me.TargetGrid.Item(Me.TargetGrid.CurrentRowIndex, gc.ColumnNumber)
 
         Select Case loValue.ToString
             Case StringResolver.Resolve(743542130)
@@ -507,13 +507,13 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' equal. RefreshCellEditor below does exactly the same.
     ''' </summary>
     Private Sub RefreshCurrentCell(ByVal sender As Object, ByVal e As System.EventArgs) Handles SourceCopyItem.Click, SourcePasteItem.Click, SourceDeleteItem.Click, SourceSelectAllItem.Click
-        Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, Me.GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
-        _gridColumns(Me.GetTargetGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
+        Me.TargetGrid.Item(Me.TargetGrid.CurrentRowIndex, Me.TargetGrid.CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
+        _gridColumns(Me.TargetGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
     End Sub
 
     Private Sub RefreshCellEditor(ByVal sender As Object, ByVal e As System.EventArgs) Handles TargetCopyItem.Click, TargetPasteItem.Click
-        Me.GetTargetGrid().Item(Me.GetTargetGrid().CurrentRowIndex, Me.GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
-        _gridColumns(Me.GetTargetGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
+        Me.TargetGrid.Item(Me.TargetGrid.CurrentRowIndex, Me.TargetGrid.CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
+        _gridColumns(Me.TargetGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(sender, StringResolver.Resolve(743556504), CallType.Get))
     End Sub
 
     ''' <summary>
@@ -535,9 +535,9 @@ Partial Public NotInheritable Class UtilityFormNa
             CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, StringResolver.Resolve(743516224))
         End If
         If e.KeyCode = System.Windows.Forms.Keys.Space Then
-            CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, CycleCellValue(GetTargetGrid().CurrentCell))
+            CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, CycleCellValue(TargetGrid.CurrentCell))
         End If
-        GetTargetGrid().Item(GetTargetGrid().CurrentRowIndex, GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
+        TargetGrid.Item(TargetGrid.CurrentRowIndex, TargetGrid.CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
     End Sub
 
     Private Sub HandleColumnKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
@@ -548,9 +548,9 @@ Partial Public NotInheritable Class UtilityFormNa
             CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, StringResolver.Resolve(743507037))
         End If
         If e.KeyCode = System.Windows.Forms.Keys.Space Then
-            CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, CycleColumnValue(GetTargetGrid().CurrentCell))
+            CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, CycleColumnValue(TargetGrid.CurrentCell))
         End If
-        GetTargetGrid().Item(GetTargetGrid().CurrentRowIndex, GetTargetGrid().CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
+        TargetGrid.Item(TargetGrid.CurrentRowIndex, TargetGrid.CurrentCell.ColumnNumber) = CallByName(sender, StringResolver.Resolve(743556504), CallType.Get)
     End Sub
 
     ''' <summary>
@@ -578,25 +578,25 @@ Partial Public NotInheritable Class UtilityFormNa
             Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' The row count is read by name from the bound view through late binding. It equals
             ' the number of source columns, because rows cannot be added or deleted.
-            lnTotal = CInt(CallByName(GetTargetGrid().DataSource, StringResolver.Resolve(743509046), CallType.Get))
+            lnTotal = CInt(CallByName(TargetGrid.DataSource, StringResolver.Resolve(743509046), CallType.Get))
             For lnPosi = 1 To lnTotal
-                If CStr(GetTargetGrid().Item(lnPosi - 1, 1)) = StringResolver.Resolve(743542130) Then
+                If CStr(TargetGrid.Item(lnPosi - 1, 1)) = StringResolver.Resolve(743542130) Then
                     lnIncluidas = lnIncluidas + 1
                     ' Names are trimmed and their inner spaces become underscores, and the result
                     ' is written back to the grid. For example, " Net Amount " is stored as
                     ' "Net_Amount" even if a later check fails.
-                    lsNombre = GetTargetGrid().Item(lnPosi - 1, 2).ToString.Trim
+                    lsNombre = TargetGrid.Item(lnPosi - 1, 2).ToString.Trim
                     lsNombre = lsNombre.Replace(" "c, "_"c)
-                    GetTargetGrid().Item(lnPosi - 1, 2) = lsNombre
+                    TargetGrid.Item(lnPosi - 1, 2) = lsNombre
                     If lsNombre.Trim.Length = 0 Then
-                        GetTargetGrid().CurrentRowIndex = lnPosi - 1
+                        TargetGrid.CurrentRowIndex = lnPosi - 1
                         System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509194), StringResolver.Resolve(743550575))
                         Return False
                     End If
                     ' Reserved words are checked by ModFunciones.isReservedName after trimming.
                     ' Excluded rows are never checked.
                     If ModFunciones.isReservedName(lsNombre.Trim) Then
-                        GetTargetGrid().CurrentRowIndex = lnPosi - 1
+                        TargetGrid.CurrentRowIndex = lnPosi - 1
                         System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509233) + lsNombre.Trim + StringResolver.Resolve(743509137), StringResolver.Resolve(743550575))
                         Return False
                     End If
@@ -619,7 +619,7 @@ Partial Public NotInheritable Class UtilityFormNa
             For lnPosi = 1 To lsNombres.Length - 1
                 For lnPosj = lnPosi + 1 To lsNombres.Length - 1
                     If lsNombres(lnPosi - 1).ToUpper = lsNombres(lnPosj - 1).ToUpper Then
-                        GetTargetGrid().CurrentRowIndex = lnPosi - 1
+                        TargetGrid.CurrentRowIndex = lnPosi - 1
                         System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509233) + lsNombres(lnPosi - 1) + StringResolver.Resolve(743510908), StringResolver.Resolve(743550575))
                         Return False
                     End If
@@ -629,8 +629,8 @@ Partial Public NotInheritable Class UtilityFormNa
             lbSeleccion = False
             ' Stops at the first selected source row. Only whether any row is selected matters,
             ' not which one.
-            For lnPosi = 1 To CInt(CallByName(GetSourceGrid().DataSource, StringResolver.Resolve(743509046), CallType.Get))
-                If GetSourceGrid().IsSelected(lnPosi - 1) Then
+            For lnPosi = 1 To CInt(CallByName(SourceGrid.DataSource, StringResolver.Resolve(743509046), CallType.Get))
+                If SourceGrid.IsSelected(lnPosi - 1) Then
                     lbSeleccion = True
                     Exit For
                 End If
@@ -639,8 +639,8 @@ Partial Public NotInheritable Class UtilityFormNa
             ' Or evaluates both sides. All source rows are selected when none were selected or
             ' when _autoSelect is zero; otherwise the user's selection is kept.
             If Not lbSeleccion Or _autoSelect = 0 Then
-                For lnPosi = 1 To CInt(CallByName(GetSourceGrid().DataSource, StringResolver.Resolve(743509046), CallType.Get))
-                    GetSourceGrid().Select(lnPosi - 1)
+                For lnPosi = 1 To CInt(CallByName(SourceGrid.DataSource, StringResolver.Resolve(743509046), CallType.Get))
+                    SourceGrid.Select(lnPosi - 1)
                 Next
             End If
 

@@ -7,9 +7,9 @@ Partial Public NotInheritable Class UtilityFormNa
 
                 ''' <summary>
                 ''' Fills five field-name boxes and their lookup descriptions from the column
-                ''' settings of the import profile whose id is held in GetInputBox.Tag. Each profile
+                ''' settings of the import profile whose id is held in InputBox.Tag. Each profile
                 ''' row is routed by its COLONNATAB number (1 to 5) to a fixed pair of boxes. The
-                ''' remaining handlers set or clear GetNoteLabel and launch a help file.
+                ''' remaining handlers set or clear NoteLabel and launch a help file.
                 ''' </summary>
                 Private Sub LoadEstimateRows(sender As System.Object, e As System.EventArgs) Handles SaveButton3.Click
                 Dim tab_conv As DataTable
@@ -19,10 +19,10 @@ Partial Public NotInheritable Class UtilityFormNa
 
 
                         ' A blank input box leaves every box holding whatever it showed before.
-                        If GetInputBox.Text.Trim.Length = 0 Then
+                        If InputBox.Text.Trim.Length = 0 Then
                             Exit Sub
                         End If
-                        tab_conv = CLS_CONFIGIMPORTEXCEL.getConfigTable2(CInt(GetInputBox.Tag))
+                        tab_conv = CLS_CONFIGIMPORTEXCEL.getConfigTable2(CInt(InputBox.Tag))
 
                         numbcampi = tab_conv.Rows.Count
 
@@ -38,12 +38,12 @@ Partial Public NotInheritable Class UtilityFormNa
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 1 Then
 
 
-                                GetPhoneBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                PhoneBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
                                 ' The lookup key is kept in the Tag and then converted to an
                                 ' integer to fetch the description shown as text.
-                                GetZipBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(GetZipBox.Tag))
-                                GetZipBox.Text = tabest.DESCRIP.Trim()
+                                ZipBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(ZipBox.Tag))
+                                ZipBox.Text = tabest.DESCRIP.Trim()
 
 
                             End If
@@ -53,34 +53,34 @@ Partial Public NotInheritable Class UtilityFormNa
                             ' discount/quantity, all in the same way.
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 2 Then
 
-                                GetStreetBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                GetCityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(GetCityBox.Tag))
-                                GetCityBox.Text = tabest.DESCRIP.Trim()
+                                StreetBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                CityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(CityBox.Tag))
+                                CityBox.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 3 Then
 
-                                GetFirstNameBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                GetCommentBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(GetCommentBox.Tag))
-                                GetCommentBox.Text = tabest.DESCRIP.Trim()
+                                FirstNameBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                CommentBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(CommentBox.Tag))
+                                CommentBox.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 4 Then
 
-                                GetReferenceBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                GetPasswordBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(GetPasswordBox.Tag))
-                                GetPasswordBox.Text = tabest.DESCRIP.Trim()
+                                ReferenceBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                PasswordBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(PasswordBox.Tag))
+                                PasswordBox.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 5 Then
 
-                                GetDiscountBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                GetQuantityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(GetQuantityBox.Tag))
-                                GetQuantityBox.Text = tabest.DESCRIP.Trim()
+                                DiscountBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                QuantityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(QuantityBox.Tag))
+                                QuantityBox.Text = tabest.DESCRIP.Trim()
 
                             End If
 
@@ -89,12 +89,12 @@ Partial Public NotInheritable Class UtilityFormNa
             End Sub
                 Private Sub SetStatusReady(sender As System.Object, e As System.EventArgs) Handles ToolButton.Click
 
-                    GetNoteLabel.Text = "NO SPECIFICATO"
+                    NoteLabel.Text = "NO SPECIFICATO"
 
             End Sub
                 Private Sub ClearStatusText(sender As System.Object, e As System.EventArgs) Handles HelpButton2.Click
 
-                    GetNoteLabel.Text = String.Empty
+                    NoteLabel.Text = String.Empty
 
             End Sub
                 Private Sub OpenContactMail(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click

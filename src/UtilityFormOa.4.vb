@@ -31,7 +31,7 @@ Partial NotInheritable Class UtilityFormOa
         Dim lint_CURR_ROLE As Long
 
 
-        If GetThirdTextBox().Text.Trim.Length = 0 Then
+        If ThirdTextBox.Text.Trim.Length = 0 Then
 
             MessageBox.Show(StringResolver.Resolve(743509524))
 
@@ -41,9 +41,9 @@ Partial NotInheritable Class UtilityFormOa
 
         ' Only when IsNumericValue accepts the box (any non-blank text) does the name check run and
         ' the step advance; a blank box ends the handler silently and the panels stay as they are.
-        If ImportHelpers.IsNumericValue(GetThirdTextBox(), lint_CURR_ROLE) Then
+        If ImportHelpers.IsNumericValue(ThirdTextBox, lint_CURR_ROLE) Then
 
-            If ImportHelpers.IsValidImportFile(GetThirdTextBox().Text.Trim) = False Then
+            If ImportHelpers.IsValidImportFile(ThirdTextBox.Text.Trim) = False Then
 
                 MessageBox.Show(StringResolver.Resolve(743509719))
 
@@ -53,12 +53,12 @@ Partial NotInheritable Class UtilityFormOa
 
             ' The first panel is brought forward and the other four are disabled, so only that
             ' panel accepts input.
-            Me.GetFirstPanel().BringToFront()
+            Me.FirstPanel.BringToFront()
 
-            Me.GetStatusPanel().Enabled = False
-            Me.GetHeaderPanel().Enabled = False
-            Me.GetButtonPanel().Enabled = False
-            Me.GetFooterPanel().Enabled = False
+            Me.StatusPanel.Enabled = False
+            Me.HeaderPanel.Enabled = False
+            Me.ButtonPanel.Enabled = False
+            Me.FooterPanel.Enabled = False
 
         End If
 
@@ -73,14 +73,14 @@ Partial NotInheritable Class UtilityFormOa
 
         If Me.BindColumnGrid(_workbookData) Then
 
-            Me.GetSecondaryGrid().Focus()
-            Me.GetButtonPanel().Enabled = True
-            Me.GetButtonPanel().BringToFront()
+            Me.SecondaryGrid.Focus()
+            Me.ButtonPanel.Enabled = True
+            Me.ButtonPanel.BringToFront()
 
-            Me.GetStatusPanel().Enabled = False
-            Me.GetHeaderPanel().Enabled = False
-            Me.GetFirstPanel().Enabled = False
-            Me.GetFooterPanel().Enabled = False
+            Me.StatusPanel.Enabled = False
+            Me.HeaderPanel.Enabled = False
+            Me.FirstPanel.Enabled = False
+            Me.FooterPanel.Enabled = False
 
         End If
 
@@ -99,32 +99,32 @@ Partial NotInheritable Class UtilityFormOa
 
                 ' The saved book name is shown and locked. In the first-option branch below, the
                 ' same text box is cleared again, leaving it empty but still disabled.
-                Me.GetFirstTextBox().Text = Me._importConfig.BookName
-                Me.GetFirstTextBox().Enabled = False
-                Me.GetFirstLabel().Enabled = False
+                Me.FirstTextBox.Text = Me._importConfig.BookName
+                Me.FirstTextBox.Enabled = False
+                Me.FirstLabel.Enabled = False
 
                 ' A checked first option re-enables the group and blanks every field. Otherwise
                 ' the saved partial names and filter text are restored, and the group is locked so
                 ' they cannot be edited.
-                If Me.GetFirstOption().Checked = True Then
+                If Me.FirstOption.Checked = True Then
 
-                    Me.GetFirstGroup().Text = StringResolver.Resolve(743513919)
-                    Me.GetFirstGroup().Enabled = True
-                    Me.GetFirstTextBox().Text = String.Empty
-                    Me.GetEighthTextBox().Text = String.Empty
-                    Me.GetSeventhTextBox().Text = String.Empty
-                    Me.GetSixthTextBox().Text = String.Empty
-                    Me.GetFifthTextBox().Text = String.Empty
-                    Me.GetFourthTextBox().Text = String.Empty
+                    Me.FirstGroup.Text = StringResolver.Resolve(743513919)
+                    Me.FirstGroup.Enabled = True
+                    Me.FirstTextBox.Text = String.Empty
+                    Me.EighthTextBox.Text = String.Empty
+                    Me.SeventhTextBox.Text = String.Empty
+                    Me.SixthTextBox.Text = String.Empty
+                    Me.FifthTextBox.Text = String.Empty
+                    Me.FourthTextBox.Text = String.Empty
                 Else
 
-                    Me.GetFirstGroup().Text = StringResolver.Resolve(743514054)
-                    Me.GetFirstGroup().Enabled = False
-                    Me.GetEighthTextBox().Text = Me._partialName1
-                    Me.GetSeventhTextBox().Text = Me._partialName2
-                    Me.GetSixthTextBox().Text = _partialName3
-                    Me.GetFifthTextBox().Text = _partialName4
-                    Me.GetFourthTextBox().Text = _filterText
+                    Me.FirstGroup.Text = StringResolver.Resolve(743514054)
+                    Me.FirstGroup.Enabled = False
+                    Me.EighthTextBox.Text = Me._partialName1
+                    Me.SeventhTextBox.Text = Me._partialName2
+                    Me.SixthTextBox.Text = _partialName3
+                    Me.FifthTextBox.Text = _partialName4
+                    Me.FourthTextBox.Text = _filterText
 
                 End If
 
@@ -132,22 +132,22 @@ Partial NotInheritable Class UtilityFormOa
 
                 ' With no saved settings the group is open for entry, while the first text box
                 ' stays empty and disabled.
-                Me.GetFirstGroup().Text = StringResolver.Resolve(743513919)
-                Me.GetFirstGroup().Enabled = True
-                Me.GetFirstTextBox().Text = String.Empty
-                Me.GetFirstTextBox().Enabled = False
-                Me.GetFirstLabel().Enabled = False
+                Me.FirstGroup.Text = StringResolver.Resolve(743513919)
+                Me.FirstGroup.Enabled = True
+                Me.FirstTextBox.Text = String.Empty
+                Me.FirstTextBox.Enabled = False
+                Me.FirstLabel.Enabled = False
 
             End If
 
-            Me.GetFooterPanel().Enabled = True
-            Me.GetFirstTextBox().Focus()
-            Me.GetFooterPanel().BringToFront()
+            Me.FooterPanel.Enabled = True
+            Me.FirstTextBox.Focus()
+            Me.FooterPanel.BringToFront()
 
-            Me.GetStatusPanel().Enabled = False
-            Me.GetHeaderPanel().Enabled = False
-            Me.GetFirstPanel().Enabled = False
-            Me.GetButtonPanel().Enabled = False
+            Me.StatusPanel.Enabled = False
+            Me.HeaderPanel.Enabled = False
+            Me.FirstPanel.Enabled = False
+            Me.ButtonPanel.Enabled = False
 
         End If
 
@@ -164,18 +164,18 @@ Partial NotInheritable Class UtilityFormOa
 
         If lint_LEN = 0 Then
 
-            Me.GetThirdTextBox().Focus()
+            Me.ThirdTextBox.Focus()
             Exit Sub
 
         End If
 
         ' Setting Text from code is not cut short by MaxLength, which limits only typing, so an
         ' over-long path stays in the box and the message below merely warns about it.
-        Me.GetThirdTextBox().Text = lstr_OBJ_PROPERTIES
+        Me.ThirdTextBox.Text = lstr_OBJ_PROPERTIES
         '-----------------------------------------------------------------------------------------
         '   DISPLAY MESSAGE IN CASE THAT MAX ALLOWED LEN OF TEXT IS SMALLER THAN SELECTED SOURCE
         '-----------------------------------------------------------------------------------------
-        If Me.GetThirdTextBox().MaxLength < lint_LEN Then
+        If Me.ThirdTextBox.MaxLength < lint_LEN Then
 
             MessageBox.Show(StringResolver.Resolve(743509334), StringResolver.Resolve(743550575), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
 
@@ -183,9 +183,9 @@ Partial NotInheritable Class UtilityFormOa
 
             ' The name check runs only when the length fits; a rejected path is cleared before the
             ' message is shown, so the box never keeps an invalid name.
-            If ImportHelpers.IsValidImportFile(Me.GetThirdTextBox().Text.Trim) = False Then
+            If ImportHelpers.IsValidImportFile(Me.ThirdTextBox.Text.Trim) = False Then
 
-                Me.GetThirdTextBox().Text = String.Empty
+                Me.ThirdTextBox.Text = String.Empty
                 MessageBox.Show(StringResolver.Resolve(743509679))
 
             End If
@@ -214,7 +214,7 @@ Partial NotInheritable Class UtilityFormOa
         '----------------------------------------------------------------------
         'CLEAN WORKSHEET COMBO LIST
         '----------------------------------------------------------------------
-        Me.GetSheetList().Items.Clear()
+        Me.SheetList.Items.Clear()
 
         Try
 
@@ -239,13 +239,13 @@ Partial NotInheritable Class UtilityFormOa
                     ' Sheet names are trimmed before both listing and matching, so a saved name
                     ' with trailing spaces in the workbook still matches.
                     lstr_SHEET_NAME = lobj_EXCEL_SHEETS(lint_SHEET_COUNTER - 1).Name.Trim
-                    lint_SHEET_INDEX = Me.GetSheetList().Items.Add(lstr_SHEET_NAME)
+                    lint_SHEET_INDEX = Me.SheetList.Items.Add(lstr_SHEET_NAME)
 
                     ' If several sheets share the saved name after trimming, the last one wins,
                     ' because each match overwrites SelectedIndex.
                     If (Me._hasConfig = True) AndAlso (lstr_SHEET_NAME = Me._importConfig.WorkSheetName) Then
 
-                        Me.GetSheetList().SelectedIndex = lint_SHEET_INDEX
+                        Me.SheetList.SelectedIndex = lint_SHEET_INDEX
                         lfoundSheet = True
 
                     End If
@@ -259,10 +259,10 @@ Partial NotInheritable Class UtilityFormOa
                 lint_CNT_SHEETS = 1
 
                 'FILL COMBO OBJECT
-                lint_SHEET_INDEX = Me.GetSheetList().Items.Add(StringResolver.Resolve(743509285))
+                lint_SHEET_INDEX = Me.SheetList.Items.Add(StringResolver.Resolve(743509285))
 
                 If (Me._hasConfig = True) AndAlso (StringResolver.Resolve(743509285) = Me._importConfig.WorkSheetName) Then
-                    Me.GetSheetList().SelectedIndex = lint_SHEET_INDEX
+                    Me.SheetList.SelectedIndex = lint_SHEET_INDEX
 
                     lfoundSheet = True
 
@@ -282,10 +282,10 @@ Partial NotInheritable Class UtilityFormOa
 
                 If Me._hasConfig = False Then
                     'SET COMBO TO FIRST POSITION
-                    Me.GetSheetList().SelectedIndex = 0
+                    Me.SheetList.SelectedIndex = 0
                 Else
                     If lfoundSheet = False Then
-                        Me.GetSheetList().SelectedIndex = 0
+                        Me.SheetList.SelectedIndex = 0
                     End If
                 End If
 
@@ -326,7 +326,7 @@ Partial NotInheritable Class UtilityFormOa
 
         Try
 
-            lintSelIdx = Me.GetSheetList().SelectedIndex
+            lintSelIdx = Me.SheetList.SelectedIndex
 
             Me.Cursor = Cursors.WaitCursor
             ldtable_REF_DSTABLE_STRUCTURE = ap_OBJ_DATASET.Tables(lintSelIdx)
@@ -343,7 +343,7 @@ Partial NotInheritable Class UtilityFormOa
             '----------------------------------------------------------------------
             'EXTERNAL SOURCE OF GRID
             '----------------------------------------------------------------------
-            Me.GetMainGrid().DataSource = ldtable_REF_DSTABLE_STRUCTURE.DefaultView
+            Me.MainGrid.DataSource = ldtable_REF_DSTABLE_STRUCTURE.DefaultView
 
 
             ' Five string columns are built in grid order: key, include flag, name, type and a
@@ -445,7 +445,7 @@ Partial NotInheritable Class UtilityFormOa
             ldtable_COL_NAMES.DefaultView.AllowNew = False
             ldtable_COL_NAMES.DefaultView.AllowDelete = False
             '
-            Me.GetSecondaryGrid().AllowSorting = False
+            Me.SecondaryGrid.AllowSorting = False
             '
             ldtstyle_MASTER_COL_NAMES_GRID = New DataGridTableStyle
             ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Clear()
@@ -453,14 +453,14 @@ Partial NotInheritable Class UtilityFormOa
             ' name, so this must match the TableName set above.
             ldtstyle_MASTER_COL_NAMES_GRID.MappingName = ldtable_COL_NAMES.TableName.Trim
             ldtstyle_MASTER_COL_NAMES_GRID.AllowSorting = False
-            Me.GetSecondaryGrid().TableStyles.Clear()
-            Me.GetSecondaryGrid().TableStyles.Add(ldtstyle_MASTER_COL_NAMES_GRID)
+            Me.SecondaryGrid.TableStyles.Clear()
+            Me.SecondaryGrid.TableStyles.Add(ldtstyle_MASTER_COL_NAMES_GRID)
 
             ' The validation group is enabled only on a fresh mapping; with saved settings it is
             ' left as it was.
             If Me._hasConfig = False Then
 
-                Me.GetValidationGroup().Enabled = True
+                Me.ValidationGroup.Enabled = True
 
             End If
 
@@ -496,7 +496,7 @@ Partial NotInheritable Class UtilityFormOa
                     Me._gridColumns(lint_SHEET_INDEX).ReadOnly = True
                     Me._gridColumns(lint_SHEET_INDEX).Width = 100
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.MaxLength = 20
-                    Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.GetSecondContextMenu()
+                    Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.SecondContextMenu
                     ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Add(Me._gridColumns(lint_SHEET_INDEX))
                     AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleColumnKeys
                     AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.Leave, AddressOf RefreshDefaultView
@@ -526,7 +526,7 @@ Partial NotInheritable Class UtilityFormOa
                     Me._gridColumns(lint_SHEET_INDEX).ReadOnly = True
                     Me._gridColumns(lint_SHEET_INDEX).Width = 100
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.MaxLength = 20
-                    Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.GetContextMenu()
+                    Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.FirstContextMenu
                     ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Add(Me._gridColumns(lint_SHEET_INDEX))
                     AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleSpreadsheetKeys
                     AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.Leave, AddressOf RefreshDefaultView
@@ -551,7 +551,7 @@ Partial NotInheritable Class UtilityFormOa
             '----------------------------------------------------------------------
             'EXTERNAL SOURCE OF GRID
             '----------------------------------------------------------------------
-            Me.GetSecondaryGrid().DataSource = ldtable_COL_NAMES.DefaultView
+            Me.SecondaryGrid.DataSource = ldtable_COL_NAMES.DefaultView
 
             Me.Cursor = Cursors.Default
 
@@ -581,8 +581,8 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub OnFormLoad(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles MyBase.Load
 
-        Me.GetSecondInput().Tag = String.Empty
-        Me.GetFirstInput().Tag = String.Empty
+        Me.SecondInput.Tag = String.Empty
+        Me.FirstInput.Tag = String.Empty
 
         Me._bookCode = CLS_CONFIGIMPORTEXCEL.getBookId()
         If Me._bookCode <= 0 Then
@@ -593,12 +593,12 @@ Partial NotInheritable Class UtilityFormOa
 
         End If
 
-        Me.GetStatusPanel().Enabled = False
-        Me.GetHeaderPanel().Enabled = False
-        Me.GetButtonPanel().Enabled = False
-        Me.GetFooterPanel().Enabled = False
-        Me.GetFirstPanel().Enabled = True
-        Me.GetFirstPanel().BringToFront()
+        Me.StatusPanel.Enabled = False
+        Me.HeaderPanel.Enabled = False
+        Me.ButtonPanel.Enabled = False
+        Me.FooterPanel.Enabled = False
+        Me.FirstPanel.Enabled = True
+        Me.FirstPanel.BringToFront()
 
         ' Runs only for a valid book code, after the first panel is made the active step.
         Me.UpdateControlStates()
@@ -610,12 +610,12 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub ShowConfirmPanel(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles ImportButton.Click
 
-        Me.GetStatusPanel().Enabled = False
-        Me.GetHeaderPanel().Enabled = False
-        Me.GetButtonPanel().Enabled = False
-        Me.GetFooterPanel().Enabled = False
-        Me.GetFirstPanel().Enabled = True
-        Me.GetFirstPanel().BringToFront()
+        Me.StatusPanel.Enabled = False
+        Me.HeaderPanel.Enabled = False
+        Me.ButtonPanel.Enabled = False
+        Me.FooterPanel.Enabled = False
+        Me.FirstPanel.Enabled = True
+        Me.FirstPanel.BringToFront()
 
 
     End Sub
@@ -625,14 +625,14 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub ShowSheetList(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles BackButton.Click
 
-        Me.GetHeaderPanel().Enabled = True
-        Me.GetSheetList().Focus()
-        Me.GetHeaderPanel().BringToFront()
+        Me.HeaderPanel.Enabled = True
+        Me.SheetList.Focus()
+        Me.HeaderPanel.BringToFront()
 
-        Me.GetStatusPanel().Enabled = False
-        Me.GetButtonPanel().Enabled = False
-        Me.GetFooterPanel().Enabled = False
-        Me.GetFirstPanel().Enabled = False
+        Me.StatusPanel.Enabled = False
+        Me.ButtonPanel.Enabled = False
+        Me.FooterPanel.Enabled = False
+        Me.FirstPanel.Enabled = False
 
     End Sub
 
@@ -646,10 +646,10 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Function CycleCellState(ByVal mp_mapping_column As DataGridCell) As String
 
-        Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
-        Dim llng_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex
+        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
+        Dim llng_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
 
-        Dim lobj_datagrid_cell As DataGridCell = Me.GetSecondaryGrid().CurrentCell
+        Dim lobj_datagrid_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
 
         Dim lstr_current_row_index As String = lobj_datagrid(llng_current_row, lobj_datagrid_cell.ColumnNumber).ToString()
 
@@ -684,10 +684,10 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Function CycleCellFlag(ByVal mp_mapping_column As DataGridCell) As String
 
-        Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
-        Dim llng_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex
+        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
+        Dim llng_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
 
-        Dim lobj_datagrid_cell As DataGridCell = Me.GetSecondaryGrid().CurrentCell
+        Dim lobj_datagrid_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
 
         Dim lstr_current_row_index As String = lobj_datagrid(llng_current_row, lobj_datagrid_cell.ColumnNumber).ToString()
 
@@ -716,13 +716,13 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub OnEditorTextChanged(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FirstMenuItem.Click, SecondMenuItem.Click, ThirdMenuItem.Click, FourthMenuItem.Click
 
-        Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
-        Dim lint_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex
-        Dim ldatagridcell_selected_cell As DataGridCell = Me.GetSecondaryGrid().CurrentCell
+        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
+        Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
+        Dim ldatagridcell_selected_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
 
 
         lobj_datagrid(lint_current_row, ldatagridcell_selected_cell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
-        Me._gridColumns(Me.GetSecondaryGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
+        Me._gridColumns(Me.SecondaryGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
 
 
     End Sub
@@ -733,13 +733,13 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub OnEditorLeave(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FifthMenuItem.Click, SixthMenuItem.Click
 
-        Dim lobj_datagrid As DataGrid = Me.GetSecondaryGrid()
-        Dim lint_current_row As Integer = Me.GetSecondaryGrid().CurrentRowIndex
-        Dim ldatagridcell_selected_cell As DataGridCell = Me.GetSecondaryGrid().CurrentCell
+        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
+        Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
+        Dim ldatagridcell_selected_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
 
 
         lobj_datagrid(lint_current_row, ldatagridcell_selected_cell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
-        Me._gridColumns(Me.GetSecondaryGrid().CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
+        Me._gridColumns(Me.SecondaryGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
 
 
     End Sub
@@ -767,10 +767,10 @@ Partial NotInheritable Class UtilityFormOa
         End If
 
         If mp_objEventArgs.KeyCode = Keys.Space Then
-            CallByName(mp_objSender, StringResolver.Resolve(743555118), CallType.Let, Me.CycleCellState(GetSecondaryGrid().CurrentCell))
+            CallByName(mp_objSender, StringResolver.Resolve(743555118), CallType.Let, Me.CycleCellState(SecondaryGrid.CurrentCell))
         End If
         '
-        Me.GetSecondaryGrid().Item(Me.GetSecondaryGrid().CurrentRowIndex, Me.GetSecondaryGrid().CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
+        Me.SecondaryGrid.Item(Me.SecondaryGrid.CurrentRowIndex, Me.SecondaryGrid.CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
 
     End Sub
 
@@ -785,9 +785,9 @@ Partial NotInheritable Class UtilityFormOa
         End If
 
         If mp_objEventArgs.KeyCode = Keys.Space Then
-            CallByName(mp_objSender, StringResolver.Resolve(743555118), CallType.Let, Me.CycleCellFlag(GetSecondaryGrid().CurrentCell))
+            CallByName(mp_objSender, StringResolver.Resolve(743555118), CallType.Let, Me.CycleCellFlag(SecondaryGrid.CurrentCell))
         End If
-        Me.GetSecondaryGrid().Item(Me.GetSecondaryGrid().CurrentRowIndex, Me.GetSecondaryGrid().CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
+        Me.SecondaryGrid.Item(Me.SecondaryGrid.CurrentRowIndex, Me.SecondaryGrid.CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
 
     End Sub
 

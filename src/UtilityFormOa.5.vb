@@ -36,20 +36,20 @@ Partial Public NotInheritable Class UtilityFormOa
         Try
             Cursor = Cursors.WaitCursor
 
-            tbColMax = CType(GetSecondaryGrid().DataSource.Count, Integer)
+            tbColMax = CType(SecondaryGrid.DataSource.Count, Integer)
             For tbCol = 1 To tbColMax
-                If CStr(GetSecondaryGrid().Item(tbCol - 1, 1)) = "Metadatos" Then
+                If CStr(SecondaryGrid.Item(tbCol - 1, 1)) = "Metadatos" Then
                     gB = gB + 1
                     ' Validando que los metadatos tengan el meta nombre
-                    wMetadato = GetSecondaryGrid().Item(tbCol - 1, 2).ToString.Trim()
+                    wMetadato = SecondaryGrid.Item(tbCol - 1, 2).ToString.Trim()
                     wMetadato = wMetadato.Replace(CChar(" "), CChar("_"))
-                    GetSecondaryGrid().Item(tbCol - 1, 2) = wMetadato
+                    SecondaryGrid.Item(tbCol - 1, 2) = wMetadato
                     If wMetadato.Trim.Length = 0 Then
-                        GetSecondaryGrid().CurrentRowIndex = tbCol - 1
+                        SecondaryGrid.CurrentRowIndex = tbCol - 1
                         MessageBox.Show("Debe asignar el Metanombre.", "Module Attention.")
                         Return False
                     ElseIf isReservedName(wMetadato.Trim) Then
-                        GetSecondaryGrid().CurrentRowIndex = tbCol - 1
+                        SecondaryGrid.CurrentRowIndex = tbCol - 1
                         MessageBox.Show("El nombre del metadato " & wMetadato.Trim & " está reservado para la aplicación, escoja un nombre distinto.", "Module Attention.")
                         Return False
                     Else
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class UtilityFormOa
             For tbCol = 1 To CamposReservados.Length() - 1
                 For tBC = tbCol + 1 To CamposReservados.Length() - 1
                     If CamposReservados(tbCol - 1).ToUpper = CamposReservados(tBC - 1).ToUpper Then
-                        GetSecondaryGrid().CurrentRowIndex = tbCol - 1
+                        SecondaryGrid.CurrentRowIndex = tbCol - 1
                         MessageBox.Show("El nombre del metadato " & CamposReservados(tbCol - 1) & " Está repetido", "Module Attention.")
 
                         Return False
@@ -80,23 +80,23 @@ Partial Public NotInheritable Class UtilityFormOa
             'Verificar que la tabla tenga archivo
             bFB = False
 
-            tbNumCols = CType(GetMainGrid().DataSource.Count, Integer)
+            tbNumCols = CType(MainGrid.DataSource.Count, Integer)
             For tbCol = 1 To tbNumCols
-                If GetMainGrid().IsSelected(tbCol - 1) Then
+                If MainGrid.IsSelected(tbCol - 1) Then
                     bFB = True
                     Exit For
                 End If
             Next
             '
             If Not bFB Or _currentRow = 0 Then
-                tbNumCols = CType(GetMainGrid().DataSource.Count, Integer)
+                tbNumCols = CType(MainGrid.DataSource.Count, Integer)
                 For tbCol = 1 To tbNumCols
-                    GetMainGrid().Select(tbCol - 1)
+                    MainGrid.Select(tbCol - 1)
                 Next
             End If
 
             '
-            ValidateSheetNames = ImportHelpers.RequestFilesFirst(GetMainGrid(), GetSecondaryGrid())
+            ValidateSheetNames = ImportHelpers.RequestFilesFirst(MainGrid, SecondaryGrid)
             '
 
             If Not ValidateSheetNames Then
@@ -120,14 +120,14 @@ Partial Public NotInheritable Class UtilityFormOa
 #Region "Manejo de Eventos"
 
     Private Sub EnableGridMode(sender As System.Object, e As System.EventArgs)
-        GetButtonPanel().Enabled = True
-        GetSecondaryGrid().Focus()
-        GetButtonPanel().BringToFront()
+        ButtonPanel.Enabled = True
+        SecondaryGrid.Focus()
+        ButtonPanel.BringToFront()
 
-        GetStatusPanel().Enabled = False
-        GetHeaderPanel().Enabled = False
-        GetFooterPanel().Enabled = False
-        GetFirstPanel().Enabled = False
+        StatusPanel.Enabled = False
+        HeaderPanel.Enabled = False
+        FooterPanel.Enabled = False
+        FirstPanel.Enabled = False
 
     End Sub
 
@@ -140,18 +140,18 @@ Partial Public NotInheritable Class UtilityFormOa
 
     Private Sub UpdateStatusText(sender As System.Object, e As System.EventArgs)
         If Me._currentRow = 1 Then
-            Me.GetFirstLabel2().Text = "Libro..."
+            Me.FirstLabel2.Text = "Libro..."
         Else
-            Me.GetFirstLabel2().Text = String.Empty
+            Me.FirstLabel2.Text = String.Empty
         End If
     End Sub
 
     Private Sub ResetSearchText(sender As System.Object, e As System.EventArgs)
-        Me.GetFirstLabel2().Text = String.Empty
+        Me.FirstLabel2.Text = String.Empty
     End Sub
 
     Private Sub ResetFilterText(sender As System.Object, e As System.EventArgs)
-        Me.GetFirstLabel2().Text = String.Empty
+        Me.FirstLabel2.Text = String.Empty
     End Sub
 
     Private Sub SaveImport()
@@ -208,7 +208,7 @@ Partial Public NotInheritable Class UtilityFormOa
         '
         Try
 
-            If GetFirstTextBox().Text.Trim.Length = 0 Then
+            If FirstTextBox.Text.Trim.Length = 0 Then
                 MessageBox.Show("Debe asignar un título al documento.", "Editar Metadatos")
                 Exit Sub
             End If
@@ -217,16 +217,16 @@ Partial Public NotInheritable Class UtilityFormOa
             '================================================================================================================================
             ' Logica para la importacion definida
             '================================================================================================================================
-            maxFields = CType(GetMainGrid().DataSource, DataView).Table.Columns.Count
+            maxFields = CType(MainGrid.DataSource, DataView).Table.Columns.Count
 
-            For rowData = 1 To GetMainGrid().DataSource.Count
-                If GetMainGrid().IsSelected(rowData - 1) Then
+            For rowData = 1 To MainGrid.DataSource.Count
+                If MainGrid.IsSelected(rowData - 1) Then
                     selectedRows = selectedRows & CType(rowData - 1, String) & ","
                 End If
             Next
             Dim data() As String = selectedRows.Split(","c)
             For rowData = 1 To data.Length - 1
-                GetMainGrid().Select(CType(data(rowData - 1), Integer))
+                MainGrid.Select(CType(data(rowData - 1), Integer))
             Next
 
             '
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
             If Not _hasConfig Then
                 ' Introducir la entidad para la proxima impresion
-                plantilla.DESC_DOC = GetSecondInput().Text.Trim
+                plantilla.DESC_DOC = SecondInput.Text.Trim
                 nIDDoc = plantilla.insert()
                 If nIDDoc <= 0 Then
                     MessageBox.Show("No se pudo generar Id de proceso.", "Module Attention.")
@@ -252,7 +252,7 @@ Partial Public NotInheritable Class UtilityFormOa
             Else
                 nIDDoc = _importConfig.templateCode
 
-                If GetFirstOption().Checked Then
+                If FirstOption.Checked Then
                     vlBackup = Me.SaveBlockFields(bloque, nIDDoc, IDField, extraField, fldsColumn, flds, typeColumn)
                     If vlBackup <= 0 Then
                         Exit Sub
@@ -289,45 +289,45 @@ Partial Public NotInheritable Class UtilityFormOa
                 '
                 flds = String.Empty
 
-                For rowData = 1 To GetSecondaryGrid().DataSource.Count
-                    If GetSecondaryGrid().Item(rowData - 1, 1).ToString.Trim() = "Metadatos" Then
-                        valField = GetSecondaryGrid().Item(rowData - 1, 2).ToString.Trim()
+                For rowData = 1 To SecondaryGrid.DataSource.Count
+                    If SecondaryGrid.Item(rowData - 1, 1).ToString.Trim() = "Metadatos" Then
+                        valField = SecondaryGrid.Item(rowData - 1, 2).ToString.Trim()
                         flds = flds & "," & valField
                     End If
                 Next
 
                 'valida si tiene correlación de búsquedas y adecua consultas
 
-                If GetOptionCheck().Checked Then
+                If OptionCheck.Checked Then
                     Dim sqlString As String = "Insert Into MINETRAT26 (IdPlantilla, campo, descripcion,busquedas) Values (" & vlBackup & StringResolver.Resolve(743542333)
-                    GetSecondLabel2().Text = "Adecuando Busquedas..."
+                    SecondLabel2.Text = "Adecuando Busquedas..."
                     ios = SqlHelper.ExecuteNonQuery(sqlString, CONFIG.SystemConnectionString)
-                    GetSecondLabel2().Text = String.Empty
+                    SecondLabel2.Text = String.Empty
                 End If
 
             End If
 
-            maxCant = Me.GetRowChunkSize(CType(GetMainGrid().DataSource.Count, Integer))
+            maxCant = Me.GetRowChunkSize(CType(MainGrid.DataSource.Count, Integer))
 
             'barra de progreso
             rowIni = 1
             inserSQL = StringResolver.Resolve(743513816) & vlBackup & StringResolver.Resolve(743513824) & flds & StringResolver.Resolve(743517383) & vlBackup & StringResolver.Resolve(743513439) & AppState.UserProfile.Iniciales & StringResolver.Resolve(743541106) & AppState.UserProfile.Iniciales & StringResolver.Resolve(743513442)
             selectedSQL = String.Empty
 
-            GetSecondLabel2().Text = "Iniciando.....Carga " & rowIni & " Hasta " & IIf(rowIni + maxCant - 1 < GetMainGrid().DataSource.Count, rowIni + maxCant - 1, GetMainGrid().DataSource.Count)
+            SecondLabel2.Text = "Iniciando.....Carga " & rowIni & " Hasta " & IIf(rowIni + maxCant - 1 < MainGrid.DataSource.Count, rowIni + maxCant - 1, MainGrid.DataSource.Count)
 
             '
-            For rowData = 1 To GetMainGrid().DataSource.Count
+            For rowData = 1 To MainGrid.DataSource.Count
                 Application.DoEvents()
-                If GetMainGrid().IsSelected(rowData - 1) Then
+                If MainGrid.IsSelected(rowData - 1) Then
                     vlMonth = String.Empty
                     For nC = 1 To IDField
 
                         If typeColumn(nC - 1) = "'A'" Or typeColumn(nC - 1) = "'N'" Then
-                            vlMonth = vlMonth & ",'" & ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim) & "'"
+                            vlMonth = vlMonth & ",'" & ImportHelpers.CleanString(MainGrid.Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim) & "'"
                         End If
                         If typeColumn(nC - 1) = "'C'" Then
-                            vlYear = ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
+                            vlYear = ImportHelpers.CleanString(MainGrid.Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
                             If IsNumeric(vlYear) Then
                                 numValue = CDbl(vlYear)
                                 vlMonth = vlMonth & "," & numValue
@@ -339,7 +339,7 @@ Partial Public NotInheritable Class UtilityFormOa
                         End If
                         If typeColumn(nC - 1) = "'D'" Then
                             swError = False
-                            dateText = ImportHelpers.CleanString(GetMainGrid().Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
+                            dateText = ImportHelpers.CleanString(MainGrid.Item(rowData - 1, fldsColumn(nC - 1)).ToString.Trim)
                             If dateText.Length > 0 Then
                                 sepPos1 = InStr(dateText, StringResolver.Resolve(743542166))
                                 If sepPos1 < 1 Then
@@ -386,8 +386,8 @@ Partial Public NotInheritable Class UtilityFormOa
 
                     If rowData Mod maxCant = 0 Then
                         rowEnd = rowData
-                        GetSecondLabel2().Text = "Realizando Carga Desde " & rowIni & " Hasta " & rowEnd
-                        GetSecondLabel2().Text = String.Empty
+                        SecondLabel2.Text = "Realizando Carga Desde " & rowIni & " Hasta " & rowEnd
+                        SecondLabel2.Text = String.Empty
                         Try
                             ios = SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
                         Catch ex As Exception
@@ -413,14 +413,14 @@ Partial Public NotInheritable Class UtilityFormOa
 
                         selectedSQL = String.Empty
                         rowIni = rowData + 1
-                        GetSecondLabel2().Text = "Iniciando.....Carga " & rowIni & " Hasta " & IIf(rowIni + maxCant - 1 < GetMainGrid().DataSource.Count, rowIni + maxCant - 1, GetMainGrid().DataSource.Count)
+                        SecondLabel2.Text = "Iniciando.....Carga " & rowIni & " Hasta " & IIf(rowIni + maxCant - 1 < MainGrid.DataSource.Count, rowIni + maxCant - 1, MainGrid.DataSource.Count)
                     End If
                     '
                 End If
 
             Next
             If selectedSQL.Length > 0 Then
-                rowEnd = CType(GetMainGrid().DataSource.Count, Integer)
+                rowEnd = CType(MainGrid.DataSource.Count, Integer)
                 ios = SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
                 brAlert = 1
                 If ios < 0 AndAlso skipAlert = 0 AndAlso MessageBox.Show("Se generó un error al procesar las líneas desde " & rowIni & " hasta " & rowEnd & StringResolver.Resolve(743513316), "Module Attention.", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
@@ -431,18 +431,18 @@ Partial Public NotInheritable Class UtilityFormOa
             End If
             '
             '
-            GetSecondLabel2().Text = "Generando Insert en Registro Principal"
-            selectedSQL = StringResolver.Resolve(743531266) & vlBackup & StringResolver.Resolve(743517359) & GetMainGrid().DataSource.Count & StringResolver.Resolve(743519084) & vlBackup & StringResolver.Resolve(743542333)
+            SecondLabel2.Text = "Generando Insert en Registro Principal"
+            selectedSQL = StringResolver.Resolve(743531266) & vlBackup & StringResolver.Resolve(743517359) & MainGrid.DataSource.Count & StringResolver.Resolve(743519084) & vlBackup & StringResolver.Resolve(743542333)
 
             ios = SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
             If ios <> 0 Then
                 MessageBox.Show("No fue posible realizar el insert del registro principal: " & vlBackup, "Module Attention.")
             End If
             '
-            GetSecondLabel2().Text = String.Empty
+            SecondLabel2.Text = String.Empty
 
             '
-            If Not _hasConfig Or (_hasConfig And GetFirstOption().Checked) Then
+            If Not _hasConfig Or (_hasConfig And FirstOption.Checked) Then
                 selectedSQL = StringResolver.Resolve(743531477) & vlBackup & "," & nIDDoc & StringResolver.Resolve(743531438) & vlBackup & StringResolver.Resolve(743531424) & vlBackup & StringResolver.Resolve(743541012)
                 ios = SqlHelper.ExecuteNonQuery(selectedSQL, CONFIG.SystemConnectionString)
                 If ios <> 0 Then
@@ -450,14 +450,14 @@ Partial Public NotInheritable Class UtilityFormOa
                 End If
             End If
             '
-            If GetCheckBox().Checked Then
-                myFile = New System.IO.FileInfo(GetThirdTextBox().Text)
+            If CheckBox.Checked Then
+                myFile = New System.IO.FileInfo(ThirdTextBox.Text)
                 ' Opción Anexo de Datos************************************************************
                 Dim m_CLS_FileAttachInfo_FileAttachInfo As New CLS_FileAttachInfo
                 m_CLS_FileAttachInfo_FileAttachInfo.ProgramSec = "oa"
                 m_CLS_FileAttachInfo_FileAttachInfo.IdSec = vlBackup
                 Dim myFileStream As System.IO.FileStream = New System.IO.FileStream(myFile.FullName, FileMode.Open, FileAccess.Read)
-                m_CLS_FileAttachInfo_FileAttachInfo.FileName = GetThirdTextBox().Text
+                m_CLS_FileAttachInfo_FileAttachInfo.FileName = ThirdTextBox.Text
                 m_CLS_FileAttachInfo_FileAttachInfo.ContentType = myFile.Extension
                 m_CLS_FileAttachInfo_FileAttachInfo.IdSec = vlBackup
                 m_CLS_FileAttachInfo_FileAttachInfo.ProgramSec = "oa"
@@ -484,7 +484,7 @@ Partial Public NotInheritable Class UtilityFormOa
                     End If
 
                     SaveImportConfiguration(vlBackup, nIDDoc, fldsColumn)
-                    MessageBox.Show("Se guardo el documento:" & GetFirstTextBox().Text.Trim & " con el Proceso No:" & vlBackup & " exitosamente.", "Module Attention.")
+                    MessageBox.Show("Se guardo el documento:" & FirstTextBox.Text.Trim & " con el Proceso No:" & vlBackup & " exitosamente.", "Module Attention.")
                     Me.Dispose()
                 End If
             Else
@@ -498,7 +498,7 @@ Partial Public NotInheritable Class UtilityFormOa
                         Exit Sub
                     Else
                         SaveImportConfiguration(vlBackup, nIDDoc, fldsColumn)
-                        MessageBox.Show("Se guardo el documento:" & GetFirstTextBox().Text.Trim & StringResolver.Resolve(743530983), "Module Attention.")
+                        MessageBox.Show("Se guardo el documento:" & FirstTextBox.Text.Trim & StringResolver.Resolve(743530983), "Module Attention.")
                         Me.Dispose()
                     End If
                 End If
@@ -523,23 +523,23 @@ Partial Public NotInheritable Class UtilityFormOa
     End Sub
 
     Private Sub ShowHintLabel(sender As System.Object, e As System.EventArgs)
-        Me.GetSeventhLabel().Text = "Haga Click para buscar el libro excel que Contiene los Archivos."
+        Me.SeventhLabel.Text = "Haga Click para buscar el libro excel que Contiene los Archivos."
     End Sub
 
     Private Sub ClearHintLabel(sender As System.Object, e As System.EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     Private Sub ClearStatusLabel(sender As System.Object, e As System.EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     Private Sub ClearInfoLabel(sender As System.Object, e As System.EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     Private Sub ClearMessageLabel(sender As System.Object, e As System.EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     Private Sub LoadWorkbookOnce(sender As Object, e As EventArgs) Handles Me.Activated
@@ -561,7 +561,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
             End Try
 
-            GetThirdTextBox().Text = String.Empty
+            ThirdTextBox.Text = String.Empty
             Cursor = Cursors.Default
 
         End If

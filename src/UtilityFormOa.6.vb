@@ -24,8 +24,8 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' Returns focus to the document-code box and brings the status panel back in front.
     ''' </summary>
     Private Sub FocusInputPanel(ByVal a As Object, ByVal e As EventArgs)
-        Me.GetThirdTextBox().Focus()
-        Me.GetStatusPanel().BringToFront()
+        Me.ThirdTextBox.Focus()
+        Me.StatusPanel.BringToFront()
     End Sub
 
     Private Sub OnSearchClick(ByVal a As Object, ByVal e As EventArgs) Handles OkButton.Click
@@ -40,36 +40,36 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub SaveImportConfiguration(ByVal ePlantilla As Integer, ByVal eBlock As Integer, ByVal ArrColIndex As Integer())
         Try
-            Dim imputId(Me.GetSecondaryGrid().DataSource.count - 1) As String
-            Dim importDesc(Me.GetSecondaryGrid().DataSource.count - 1) As String
-            Dim sType(Me.GetSecondaryGrid().DataSource.count - 1) As String
+            Dim imputId(Me.SecondaryGrid.DataSource.count - 1) As String
+            Dim importDesc(Me.SecondaryGrid.DataSource.count - 1) As String
+            Dim sType(Me.SecondaryGrid.DataSource.count - 1) As String
             Dim origTipo As String
 
             With Me._importConfig
-                .BookName = Me.GetFirstTextBox().Text.Trim()
+                .BookName = Me.FirstTextBox.Text.Trim()
                 .bookCode = ePlantilla
                 .templateCode = eBlock
-                .lastFileImported = Me.GetThirdTextBox().Text.Trim()
+                .lastFileImported = Me.ThirdTextBox.Text.Trim()
                 .lastImportDate = Now()
                 ' With no sheet selected, SelectedIndex is -1, so the Items lookup throws and
                 ' control goes to the catch.
-                .WorkSheetName = Me.GetSheetList().Items(Me.GetSheetList().SelectedIndex).ToString
+                .WorkSheetName = Me.SheetList.Items(Me.SheetList.SelectedIndex).ToString
                 .ColumnCode = ArrColIndex
             End With
 
-            For a1 As Integer = 1 To Me.GetSecondaryGrid().DataSource.count
+            For a1 As Integer = 1 To Me.SecondaryGrid.DataSource.count
 
                 '----------------------------------------------------------------------------------
-                If Me.GetSecondaryGrid().Item(a1 - 1, 1).ToString() = "IMPUTABLE" Then
+                If Me.SecondaryGrid.Item(a1 - 1, 1).ToString() = "IMPUTABLE" Then
                     imputId(a1 - 1) = "S"
                 Else
                     imputId(a1 - 1) = "N"
                 End If
                 '----------------------------------------------------------------------------------
 
-                importDesc(a1 - 1) = Me.GetSecondaryGrid().Item(a1 - 1, 2).ToString.Trim
+                importDesc(a1 - 1) = Me.SecondaryGrid.Item(a1 - 1, 2).ToString.Trim
 
-                origTipo = Me.GetSecondaryGrid().Item(a1 - 1, 3).ToString
+                origTipo = Me.SecondaryGrid.Item(a1 - 1, 3).ToString
                 ' TEXTO maps to VARCHAR2, SELECCION to N and NUMERO to NUMBER; any other type,
                 ' FECHA included, falls through to DATE.
                 If origTipo = "TEXTO" Then
@@ -131,13 +131,13 @@ Partial Public NotInheritable Class UtilityFormOa
     Private Sub ShowSheetPanel(ByVal a As Object, ByVal e As EventArgs) Handles BrowseButton.Click
 
         If Me.BindColumnGrid(Me._workbookData) = True Then
-            Me.GetButtonPanel().Enabled = True
-            Me.GetSecondaryGrid().Focus()
-            Me.GetButtonPanel().BringToFront()
-            Me.GetStatusPanel().Enabled = False
-            Me.GetHeaderPanel().Enabled = False
-            Me.GetFooterPanel().Enabled = False
-            Me.GetFirstPanel().Enabled = False
+            Me.ButtonPanel.Enabled = True
+            Me.SecondaryGrid.Focus()
+            Me.ButtonPanel.BringToFront()
+            Me.StatusPanel.Enabled = False
+            Me.HeaderPanel.Enabled = False
+            Me.FooterPanel.Enabled = False
+            Me.FirstPanel.Enabled = False
 
         End If
     End Sub
@@ -148,7 +148,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub ValidateAndPrepareImport()
 
-        If Me.GetThirdTextBox().Text.Trim().Length = 0 Then
+        If Me.ThirdTextBox.Text.Trim().Length = 0 Then
             MessageBox.Show("Ingrese el N√∫mero de C√≥digo de documento   a cargar")
             Exit Sub
         End If
@@ -156,8 +156,8 @@ Partial Public NotInheritable Class UtilityFormOa
         Dim vCveDoc As Long
 
         ' IsNumericValue accepts any non-blank code; a non-numeric one reads as 0.
-        If ImportHelpers.IsNumericValue(Me.GetThirdTextBox(), vCveDoc) = True Then
-            If ImportHelpers.IsValidImportFile(Me.GetThirdTextBox().Text.Trim()) = False Then
+        If ImportHelpers.IsNumericValue(Me.ThirdTextBox, vCveDoc) = True Then
+            If ImportHelpers.IsValidImportFile(Me.ThirdTextBox.Text.Trim()) = False Then
                 MessageBox.Show("C√≥digo de documento no existe en Base de datos")
                 Exit Sub
             End If
@@ -165,68 +165,68 @@ Partial Public NotInheritable Class UtilityFormOa
             ' Codes above 3,000,000 force the checkbox off and disable it. For example, 3000001
             ' disables it, while 3000000 leaves it enabled.
             If vCveDoc > 3000000 Then
-                Me.GetCheckBox().Checked = False
-                Me.GetCheckBox().Enabled = False
+                Me.CheckBox.Checked = False
+                Me.CheckBox.Enabled = False
             Else
-                Me.GetCheckBox().Enabled = True
+                Me.CheckBox.Enabled = True
             End If
 
             ' Only the enabled input is checked; UpdateControlStates decides which one that is.
-            If Me.GetSecondInput().Enabled = True Then
-                If Val(Me.GetSecondInput().Tag) = 0 Then
-                    Me.GetSecondInput().Text = String.Empty
+            If Me.SecondInput.Enabled = True Then
+                If Val(Me.SecondInput.Tag) = 0 Then
+                    Me.SecondInput.Text = String.Empty
                     MessageBox.Show("Seleccione una Plantilla de la lista")
-                    Me.GetSecondInput().Focus()
+                    Me.SecondInput.Focus()
                     Exit Sub
                 End If
             End If
 
-            If Me.GetFirstInput().Enabled = True Then
-                If Val(Me.GetFirstInput().Tag) = 0 Then
-                    Me.GetFirstInput().Text = String.Empty
+            If Me.FirstInput.Enabled = True Then
+                If Val(Me.FirstInput.Tag) = 0 Then
+                    Me.FirstInput.Text = String.Empty
                     MessageBox.Show("Seleccione un Bloque  de la lista")
-                    Me.GetFirstInput().Focus()
+                    Me.FirstInput.Focus()
                     Exit Sub
                 End If
             End If
 
             ' The first option builds the configuration from the template Tag alone; otherwise it
             ' uses the block Tag, the template Tag and the block text.
-            If Me.GetFirstOption().Checked = True Then
-                Me.GetHeaderPanel().Enabled = True
-                Me.GetFooterPanel().Enabled = True
+            If Me.FirstOption.Checked = True Then
+                Me.HeaderPanel.Enabled = True
+                Me.FooterPanel.Enabled = True
                 Me._hasConfig = False
-                Me.GetFirstTextBox().Text = String.Empty
+                Me.FirstTextBox.Text = String.Empty
 
                 ' On this path the workbook is loaded here and again after the If, so the file is
                 ' read twice.
-                Call LoadWorkbookFile(Me._workbookData, Me.GetThirdTextBox().Text.Trim())
+                Call LoadWorkbookFile(Me._workbookData, Me.ThirdTextBox.Text.Trim())
 
-                Me.GetSheetList().Focus()
-                Me.GetHeaderPanel().BringToFront()
-                Me.GetStatusPanel().Enabled = False
-                Me.GetButtonPanel().Enabled = False
-                Me.GetFooterPanel().Enabled = False
-                Me.GetFirstPanel().Enabled = False
-                Me._importConfig = New CLS_EXCEL_IMPORT_CNF(CInt(Me.GetSecondInput().Tag))
+                Me.SheetList.Focus()
+                Me.HeaderPanel.BringToFront()
+                Me.StatusPanel.Enabled = False
+                Me.ButtonPanel.Enabled = False
+                Me.FooterPanel.Enabled = False
+                Me.FirstPanel.Enabled = False
+                Me._importConfig = New CLS_EXCEL_IMPORT_CNF(CInt(Me.SecondInput.Tag))
                 Me._hasConfig = True
             Else
-                Me._importConfig = New CLS_EXCEL_IMPORT_CNF(CInt(Me.GetFirstInput().Tag), CInt(Me.GetSecondInput().Tag), Me.GetFirstInput().Text.Trim())
+                Me._importConfig = New CLS_EXCEL_IMPORT_CNF(CInt(Me.FirstInput.Tag), CInt(Me.SecondInput.Tag), Me.FirstInput.Text.Trim())
                 Me._hasConfig = True
             End If
 
             ' Computed after either branch. For example, templateCode 7 gives "00007".
             Me._exportName = Format(Me._importConfig.templateCode, "00000")
 
-            Me.GetHeaderPanel().Enabled = True
-            Call LoadWorkbookFile(Me._workbookData, Me.GetThirdTextBox().Text.Trim())
+            Me.HeaderPanel.Enabled = True
+            Call LoadWorkbookFile(Me._workbookData, Me.ThirdTextBox.Text.Trim())
 
-            Me.GetSheetList().Focus()
-            Me.GetHeaderPanel().BringToFront()
-            Me.GetStatusPanel().Enabled = False
-            Me.GetButtonPanel().Enabled = False
-            Me.GetFooterPanel().Enabled = False
-            Me.GetFirstPanel().Enabled = False
+            Me.SheetList.Focus()
+            Me.HeaderPanel.BringToFront()
+            Me.StatusPanel.Enabled = False
+            Me.ButtonPanel.Enabled = False
+            Me.FooterPanel.Enabled = False
+            Me.FirstPanel.Enabled = False
         End If
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' FixToFourChars, into the first text box.
     ''' </summary>
     Private Sub BuildCodeText(ByVal a As Object, ByVal e As EventArgs) Handles EighthTextBox.TextChanged, SeventhTextBox.TextChanged, SixthTextBox.TextChanged, FifthTextBox.TextChanged, FourthTextBox.TextChanged
-        Me.GetFirstTextBox().Text = String.Concat(Me._exportName, Me.FixToFourChars(Me.GetEighthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetSeventhTextBox().Text.Trim()), Me.FixToFourChars(Me.GetSixthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetFifthTextBox().Text.Trim()), Me.FixToFourChars(Me.GetFourthTextBox().Text.Trim()))
+        Me.FirstTextBox.Text = String.Concat(Me._exportName, Me.FixToFourChars(Me.EighthTextBox.Text.Trim()), Me.FixToFourChars(Me.SeventhTextBox.Text.Trim()), Me.FixToFourChars(Me.SixthTextBox.Text.Trim()), Me.FixToFourChars(Me.FifthTextBox.Text.Trim()), Me.FixToFourChars(Me.FourthTextBox.Text.Trim()))
     End Sub
 
     ''' <summary>
@@ -271,13 +271,13 @@ Partial Public NotInheritable Class UtilityFormOa
         Try
             With aControlBloque
                 .CVE_DOC = iBlocCode
-                .DES_BLOQ = Me.GetFirstTextBox().Text.Trim
+                .DES_BLOQ = Me.FirstTextBox.Text.Trim
                 .EXCEL = True
-                .partialName1 = Me.FixToFourChars(Me.GetEighthTextBox().Text.Trim)
-                .partialName2 = Me.FixToFourChars(Me.GetSeventhTextBox().Text.Trim)
-                .partialName3 = Me.FixToFourChars(Me.GetSixthTextBox().Text.Trim)
-                .partialName4 = Me.FixToFourChars(Me.GetFifthTextBox().Text.Trim)
-                .partialName5 = Me.FixToFourChars(Me.GetFourthTextBox().Text.Trim)
+                .partialName1 = Me.FixToFourChars(Me.EighthTextBox.Text.Trim)
+                .partialName2 = Me.FixToFourChars(Me.SeventhTextBox.Text.Trim)
+                .partialName3 = Me.FixToFourChars(Me.SixthTextBox.Text.Trim)
+                .partialName4 = Me.FixToFourChars(Me.FifthTextBox.Text.Trim)
+                .partialName5 = Me.FixToFourChars(Me.FourthTextBox.Text.Trim)
             End With
 
             ' The insert result is used as the block ID; a value of zero or less stops before any
@@ -292,13 +292,13 @@ Partial Public NotInheritable Class UtilityFormOa
             Dim vValX As Integer = valInicColX
             Dim vValY As Integer = valInicColY
 
-            For a As Integer = 1 To Me.GetSecondaryGrid().DataSource.count
+            For a As Integer = 1 To Me.SecondaryGrid.DataSource.count
 
-                If Me.GetSecondaryGrid().Item(a - 1, 1).ToString.Trim = "IMPUTABLE" Then
+                If Me.SecondaryGrid.Item(a - 1, 1).ToString.Trim = "IMPUTABLE" Then
 
                     cuenta_col = cuenta_col + 1
-                    Dim imputName As String = Me.GetSecondaryGrid().Item(a - 1, 2).ToString.Trim
-                    Dim calcType As String = Me.GetSecondaryGrid().Item(a - 1, 3).ToString.Trim
+                    Dim imputName As String = Me.SecondaryGrid.Item(a - 1, 2).ToString.Trim
+                    Dim calcType As String = Me.SecondaryGrid.Item(a - 1, 3).ToString.Trim
                     Dim oControlbase As New CLS_ControlBase()
                     With oControlbase
                         .TipoCampo = calcType.Trim.ToUpper
@@ -336,15 +336,15 @@ Partial Public NotInheritable Class UtilityFormOa
             'INSERTAR CAMPO DE CALCULO DE COLUMNA
             Dim sqlCodeBlocklCalc As String = "INSERT INTO  " + CStr(vResult) + "," + aControlBloque.sqlCamposENC
 
-            For a1 As Integer = 1 To Me.GetSecondaryGrid().DataSource.count
-                If Me.GetSecondaryGrid().Item(a1 - 1, 1).ToString.Trim = "IMPUTABLE" Then
+            For a1 As Integer = 1 To Me.SecondaryGrid.DataSource.count
+                If Me.SecondaryGrid.Item(a1 - 1, 1).ToString.Trim = "IMPUTABLE" Then
                     ' Both arrays grow by one slot per included row, so the same index in each
                     ' describes the same row; CalCodColumn stores the zero-based grid row.
                     ReDim Preserve CalCodColumn(calcColIndex)
                     ReDim Preserve DescripbColumn(calcColIndex)
                     CalCodColumn(calcColIndex) = a1 - 1
-                    Dim imputName As String = Me.GetSecondaryGrid().Item(a1 - 1, 2).ToString.Trim
-                    Dim calcType As String = Me.GetSecondaryGrid().Item(a1 - 1, 3).ToString.Trim
+                    Dim imputName As String = Me.SecondaryGrid.Item(a1 - 1, 2).ToString.Trim
+                    Dim calcType As String = Me.SecondaryGrid.Item(a1 - 1, 3).ToString.Trim
                     DescripbColumn(calcColIndex) = calcType
                     ' If the type matches none of the five values, vDataTypeCod keeps the code
                     ' from the previous row.
@@ -375,7 +375,7 @@ Partial Public NotInheritable Class UtilityFormOa
             ' xcalcColCount counts only included rows, while vColCount counts every grid row.
             xcalcColCount = calcColIndex
             ' Se actualiza la cantidad total de columnas
-            vColCount = Me.GetSecondaryGrid().DataSource.count
+            vColCount = Me.SecondaryGrid.DataSource.count
 
             sqlCodeBlocklCalc = sqlCodeBlocklCalc + " INSERT  INTO " + CStr(vResult) + "," + aControlBloque.sqlCamposDET + ")"
 
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub OnModeChanged(ByVal a As Object, ByVal e As EventArgs) Handles FirstOption.CheckedChanged, SecondOption.CheckedChanged
         Me.UpdateControlStates()
-        Me.GetFirstInput().Focus()
+        Me.FirstInput.Focus()
     End Sub
 
     Private Sub OnCheckChanged(ByVal a As Object, ByVal e As EventArgs) Handles OptionCheck.CheckedChanged
@@ -408,41 +408,41 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' cases.
     ''' </summary>
     Private Sub UpdateControlStates()
-        If Me.GetFirstOption().Checked = True Then
-            Me.GetOptionCheck().Enabled = False
+        If Me.FirstOption.Checked = True Then
+            Me.OptionCheck.Enabled = False
         Else
-            Me.GetOptionCheck().Enabled = True
+            Me.OptionCheck.Enabled = True
         End If
 
-        Me.GetSecondGroup().Enabled = True
-        Me.GetStatusLabel().Text = "0"
-        If Me.GetFirstOption().Checked = True Then
-            Me.GetStatusLabel().Enabled = True
-            Me.GetSecondInput().Enabled = True
-            Me.GetSecondLabel().Enabled = False
-            Me.GetFirstInput().Enabled = False
+        Me.SecondGroup.Enabled = True
+        Me.StatusLabel.Text = "0"
+        If Me.FirstOption.Checked = True Then
+            Me.StatusLabel.Enabled = True
+            Me.SecondInput.Enabled = True
+            Me.SecondLabel.Enabled = False
+            Me.FirstInput.Enabled = False
         Else
-            Me.GetStatusLabel().Enabled = False
-            Me.GetSecondInput().Enabled = False
-            Me.GetSecondLabel().Enabled = True
-            Me.GetFirstInput().Enabled = True
+            Me.StatusLabel.Enabled = False
+            Me.SecondInput.Enabled = False
+            Me.SecondLabel.Enabled = True
+            Me.FirstInput.Enabled = True
         End If
     End Sub
 
     Private Sub ShowHintOnEnter(ByVal a As Object, ByVal e As EventArgs)
-        Me.GetSeventhLabel().Text = "[Ayuda]"
+        Me.SeventhLabel.Text = "[Ayuda]"
     End Sub
 
     Private Sub ClearHintOnLeave(ByVal a As Object, ByVal e As EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     Private Sub ShowAltHint(ByVal a As Object, ByVal e As EventArgs)
-        Me.GetSeventhLabel().Text = "[Ayuda alterna]"
+        Me.SeventhLabel.Text = "[Ayuda alterna]"
     End Sub
 
     Private Sub ClearAltHint(ByVal a As Object, ByVal e As EventArgs)
-        Me.GetSeventhLabel().Text = String.Empty
+        Me.SeventhLabel.Text = String.Empty
     End Sub
 
     ''' <summary>
@@ -472,16 +472,16 @@ Partial Public NotInheritable Class UtilityFormOa
         Try
             Me.Cursor = Cursors.WaitCursor
             ResulValues = Funciones.ayudaF4x_(CLS_EXCEL_IMPORT_LIST.getAllBookList,
-                                     Me.GetFirstInput().Text, "Listado de bloques registrados",
+                                     Me.FirstInput.Text, "Listado de bloques registrados",
                                      "Bloques",
                                      "Seleccione una o varias filas para solicitar informaci√≥n en esta plantilla",
                                      String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty)
 
             If ResulValues Is Nothing = False Then
-                Me.GetFirstInput().Text = ResulValues.Item("CAMPOS").ToString().Trim
-                Me.GetFirstInput().Tag = ResulValues.Item("ID").ToString().Trim
-                Me.GetSecondInput().Tag = ResulValues.Item("ID1").ToString().Trim
-                ResulObject = New CLS_BLOQUE(CInt(Me.GetFirstInput().Tag))
+                Me.FirstInput.Text = ResulValues.Item("CAMPOS").ToString().Trim
+                Me.FirstInput.Tag = ResulValues.Item("ID").ToString().Trim
+                Me.SecondInput.Tag = ResulValues.Item("ID1").ToString().Trim
+                ResulObject = New CLS_BLOQUE(CInt(Me.FirstInput.Tag))
 
                 Me._partialName1 = ResulObject.partialName1.Trim
                 Me._partialName2 = ResulObject.partialName2.Trim
@@ -511,15 +511,15 @@ Partial Public NotInheritable Class UtilityFormOa
         Try
             Me.Cursor = Cursors.WaitCursor
             ResulValues = Funciones.ayudaF4x_(CLS_EXCEL_IMPORT_LIST.getAllCommonTemplatesList,
-                                     Me.GetSecondInput().Text, "Listado de Plantillas",
+                                     Me.SecondInput.Text, "Listado de Plantillas",
                                      "Plantillas registradas",
                                      "Seleccione una o varias filas para solicitar informaci√≥n en esta plantilla",
                                      String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty)
 
             If ResulValues Is Nothing = False Then
-                Me.GetSecondInput().Text = ResulValues.Item("DEFAULT_VALUE").ToString().Trim
-                Me.GetSecondInput().Tag = ResulValues.Item("ID1").ToString().Trim
-                Me.LoadBlockConfig(Me._bookCode, CInt(Me.GetSecondInput().Tag))
+                Me.SecondInput.Text = ResulValues.Item("DEFAULT_VALUE").ToString().Trim
+                Me.SecondInput.Tag = ResulValues.Item("ID1").ToString().Trim
+                Me.LoadBlockConfig(Me._bookCode, CInt(Me.SecondInput.Tag))
             Else
                 Exit Sub
             End If

@@ -25,29 +25,29 @@ Partial Public NotInheritable Class UtilityFormOa
         Dim dtCamposConfiguracion As New DataTable
 
         'Set the texts and tags to default values
-        Me.GetHeaderLabel().Text = String.Empty 'Titulo1
+        Me.HeaderLabel.Text = String.Empty 'Titulo1
         ' Tag is cleared along with Text because ValidateInputs passes Tag as the field name to
         ' look up, so a value left over from an earlier configuration would be checked against the
         ' wrong field.
-        Me.GetEighthTextBox().Tag = String.Empty
-        Me.GetEighthTextBox().Text = String.Empty 'Valor1
-        Me.GetEleventhLabel().Text = String.Empty 'Titulo2
-        Me.GetSeventhTextBox().Tag = String.Empty
-        Me.GetSeventhTextBox().Text = String.Empty 'Valor2
-        Me.GetTenthLabel().Text = String.Empty 'Titulo3
-        Me.GetSixthTextBox().Tag = String.Empty
-        Me.GetSixthTextBox().Text = String.Empty 'Valor3
-        Me.GetNinthLabel().Text = String.Empty 'Titulo4
-        Me.GetFifthTextBox().Tag = String.Empty
-        Me.GetFifthTextBox().Text = String.Empty 'Valor4
-        Me.GetEighthLabel().Text = String.Empty 'Titulo5
-        Me.GetFourthTextBox().Tag = String.Empty
-        Me.GetFourthTextBox().Text = String.Empty 'Valor5
-        For Each box As Object In {Me.GetEighthTextBox(), Me.GetSeventhTextBox(), Me.GetSixthTextBox(), Me.GetFifthTextBox(), Me.GetFourthTextBox()}
+        Me.EighthTextBox.Tag = String.Empty
+        Me.EighthTextBox.Text = String.Empty 'Valor1
+        Me.EleventhLabel.Text = String.Empty 'Titulo2
+        Me.SeventhTextBox.Tag = String.Empty
+        Me.SeventhTextBox.Text = String.Empty 'Valor2
+        Me.TenthLabel.Text = String.Empty 'Titulo3
+        Me.SixthTextBox.Tag = String.Empty
+        Me.SixthTextBox.Text = String.Empty 'Valor3
+        Me.NinthLabel.Text = String.Empty 'Titulo4
+        Me.FifthTextBox.Tag = String.Empty
+        Me.FifthTextBox.Text = String.Empty 'Valor4
+        Me.EighthLabel.Text = String.Empty 'Titulo5
+        Me.FourthTextBox.Tag = String.Empty
+        Me.FourthTextBox.Text = String.Empty 'Valor5
+        For Each box As Object In {Me.EighthTextBox, Me.SeventhTextBox, Me.SixthTextBox, Me.FifthTextBox, Me.FourthTextBox}
             box.tabId = tabId
             box.Visible = True
         Next
-        Me.GetFirstGroup().Visible = True
+        Me.FirstGroup.Visible = True
 
         If objConfig Is Nothing Then
             Exit Sub
@@ -68,55 +68,55 @@ Partial Public NotInheritable Class UtilityFormOa
                 ' goes to the eighth label and fourth box. A later row with the same code
                 ' overwrites an earlier one. Codes outside 1 to 5 are ignored.
                 If dtCamposConfiguracion.Rows(i - 1)("iCodeWork") = 1 Then
-                    Me.GetHeaderLabel().Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
+                    Me.HeaderLabel.Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
                     'IdTable
-                    Me.GetEighthTextBox().Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
+                    Me.EighthTextBox.Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
                 End If
                 If dtCamposConfiguracion.Rows(i - 1)("iCodeWork") = 2 Then
-                    Me.GetEleventhLabel().Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
+                    Me.EleventhLabel.Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
                     'IdTable
-                    Me.GetSeventhTextBox().Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
+                    Me.SeventhTextBox.Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
                 End If
                 If dtCamposConfiguracion.Rows(i - 1)("iCodeWork") = 3 Then
-                    Me.GetTenthLabel().Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
+                    Me.TenthLabel.Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
                     'IdTable
-                    Me.GetSixthTextBox().Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
+                    Me.SixthTextBox.Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
                 End If
                 If dtCamposConfiguracion.Rows(i - 1)("iCodeWork") = 4 Then
-                    Me.GetNinthLabel().Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
+                    Me.NinthLabel.Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
                     'IdTable
-                    Me.GetFifthTextBox().Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
+                    Me.FifthTextBox.Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
                 End If
                 If dtCamposConfiguracion.Rows(i - 1)("iCodeWork") = 5 Then
-                    Me.GetEighthLabel().Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
+                    Me.EighthLabel.Text = dtCamposConfiguracion.Rows(i - 1)("Titulo")
                     'IdTable
-                    Me.GetFourthTextBox().Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
+                    Me.FourthTextBox.Tag = dtCamposConfiguracion.Rows(i - 1)("Campo")
                 End If
             Next
 
             ' A slot counts as configured only if its caption is non-empty. For example, if only
             ' codes 1 and 3 are present, the seventh, fifth and fourth boxes are hidden and the
             ' group stays visible.
-            If Me.GetHeaderLabel().Text.Length = 0 Then
-                Me.GetEighthTextBox().Visible = False
+            If Me.HeaderLabel.Text.Length = 0 Then
+                Me.EighthTextBox.Visible = False
             End If
-            If Me.GetEleventhLabel().Text.Length = 0 Then
-                Me.GetSeventhTextBox().Visible = False
+            If Me.EleventhLabel.Text.Length = 0 Then
+                Me.SeventhTextBox.Visible = False
             End If
-            If Me.GetTenthLabel().Text.Length = 0 Then
-                Me.GetSixthTextBox().Visible = False
+            If Me.TenthLabel.Text.Length = 0 Then
+                Me.SixthTextBox.Visible = False
             End If
-            If Me.GetNinthLabel().Text.Length = 0 Then
-                Me.GetFifthTextBox().Visible = False
+            If Me.NinthLabel.Text.Length = 0 Then
+                Me.FifthTextBox.Visible = False
             End If
-            If Me.GetEighthLabel().Text.Length = 0 Then
-                Me.GetFourthTextBox().Visible = False
+            If Me.EighthLabel.Text.Length = 0 Then
+                Me.FourthTextBox.Visible = False
             End If
             ' The whole group is hidden only when all five captions are empty.
-            If (Me.GetHeaderLabel().Text.Length = 0) And (Me.GetEleventhLabel().Text.Length = 0) And _
-                (Me.GetTenthLabel().Text.Length = 0) And (Me.GetNinthLabel().Text.Length = 0) And _
-                (Me.GetEighthLabel().Text.Length = 0) Then
-                Me.GetFirstGroup().Visible = False
+            If (Me.HeaderLabel.Text.Length = 0) And (Me.EleventhLabel.Text.Length = 0) And _
+                (Me.TenthLabel.Text.Length = 0) And (Me.NinthLabel.Text.Length = 0) And _
+                (Me.EighthLabel.Text.Length = 0) Then
+                Me.FirstGroup.Visible = False
             End If
 
         Catch ex As Exception
@@ -211,11 +211,11 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' Sets the secondary label to "S"; ClearHint below empties it again.
     ''' </summary>
     Private Sub ShowHint(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.GetSecondLabel2().Text = "S"
+        Me.SecondLabel2.Text = "S"
     End Sub
 
     Private Sub ClearHint(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.GetSecondLabel2().Text = String.Empty
+        Me.SecondLabel2.Text = String.Empty
     End Sub
 
     Private Sub FilterDigitInput(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
@@ -239,80 +239,80 @@ Partial Public NotInheritable Class UtilityFormOa
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            If (Me.GetEighthTextBox().Visible = True And Me.GetEighthTextBox().Enabled) Then
-                If Me.GetEighthTextBox().Text.Trim.Length = 0 Then
-                    MessageBox.Show("El campo " & Me.GetHeaderLabel().Text & " es requerido.", "Mensaje de LORMERA")
-                    Me.GetEighthTextBox().Focus()
+            If (Me.EighthTextBox.Visible = True And Me.EighthTextBox.Enabled) Then
+                If Me.EighthTextBox.Text.Trim.Length = 0 Then
+                    MessageBox.Show("El campo " & Me.HeaderLabel.Text & " es requerido.", "Mensaje de LORMERA")
+                    Me.EighthTextBox.Focus()
                     Return False
                 Else
                     ' The Tag set by LoadBlockConfig supplies the field name, and the trimmed text
                     ' supplies the value. A result with no rows means the entered value does not
                     ' exist for that field.
-                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetEighthTextBox().Tag, Me.GetEighthTextBox().Text.Trim)
+                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.EighthTextBox.Tag, Me.EighthTextBox.Text.Trim)
                     If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
-                        MessageBox.Show("El valor no existe en el campo " & Me.GetHeaderLabel().Text & ".", "Mensaje de LORMERA")
-                        Me.GetEighthTextBox().Focus()
+                        MessageBox.Show("El valor no existe en el campo " & Me.HeaderLabel.Text & ".", "Mensaje de LORMERA")
+                        Me.EighthTextBox.Focus()
                         Return False
                     End If
                 End If
             End If
 
-            If (Me.GetSeventhTextBox().Visible = True And Me.GetSeventhTextBox().Enabled) Then
-                If Me.GetSeventhTextBox().Text.Trim.Length = 0 Then
-                    MessageBox.Show("El campo " & Me.GetEleventhLabel().Text & " es requerido.", "Mensaje de LORMERA")
-                    Me.GetSeventhTextBox().Focus()
+            If (Me.SeventhTextBox.Visible = True And Me.SeventhTextBox.Enabled) Then
+                If Me.SeventhTextBox.Text.Trim.Length = 0 Then
+                    MessageBox.Show("El campo " & Me.EleventhLabel.Text & " es requerido.", "Mensaje de LORMERA")
+                    Me.SeventhTextBox.Focus()
                     Return False
                 Else
-                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetSeventhTextBox().Tag, Me.GetSeventhTextBox().Text.Trim)
+                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.SeventhTextBox.Tag, Me.SeventhTextBox.Text.Trim)
                     If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
-                        MessageBox.Show("El valor no existe en el campo " & Me.GetEleventhLabel().Text & ".", "Mensaje de LORMERA")
-                        Me.GetSeventhTextBox().Focus()
+                        MessageBox.Show("El valor no existe en el campo " & Me.EleventhLabel.Text & ".", "Mensaje de LORMERA")
+                        Me.SeventhTextBox.Focus()
                         Return False
                     End If
                 End If
             End If
 
-            If (Me.GetSixthTextBox().Visible = True And Me.GetSixthTextBox().Enabled) Then
-                If Me.GetSixthTextBox().Text.Trim.Length = 0 Then
-                    MessageBox.Show("El campo " & Me.GetTenthLabel().Text & " es requerido.", "Mensaje de LORMERA")
-                    Me.GetSixthTextBox().Focus()
+            If (Me.SixthTextBox.Visible = True And Me.SixthTextBox.Enabled) Then
+                If Me.SixthTextBox.Text.Trim.Length = 0 Then
+                    MessageBox.Show("El campo " & Me.TenthLabel.Text & " es requerido.", "Mensaje de LORMERA")
+                    Me.SixthTextBox.Focus()
                     Return False
                 Else
-                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetSixthTextBox().Tag, Me.GetSixthTextBox().Text.Trim)
+                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.SixthTextBox.Tag, Me.SixthTextBox.Text.Trim)
                     If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
-                        MessageBox.Show("El valor no existe en el campo " & Me.GetTenthLabel().Text & ".", "Mensaje de LORMERA")
-                        Me.GetSixthTextBox().Focus()
+                        MessageBox.Show("El valor no existe en el campo " & Me.TenthLabel.Text & ".", "Mensaje de LORMERA")
+                        Me.SixthTextBox.Focus()
                         Return False
                     End If
                 End If
             End If
 
-            If (Me.GetFifthTextBox().Visible = True And Me.GetFifthTextBox().Enabled) Then
-                If Me.GetFifthTextBox().Text.Trim.Length = 0 Then
-                    MessageBox.Show("El campo " & Me.GetNinthLabel().Text & " es requerido.", "Mensaje de LORMERA")
-                    Me.GetFifthTextBox().Focus()
+            If (Me.FifthTextBox.Visible = True And Me.FifthTextBox.Enabled) Then
+                If Me.FifthTextBox.Text.Trim.Length = 0 Then
+                    MessageBox.Show("El campo " & Me.NinthLabel.Text & " es requerido.", "Mensaje de LORMERA")
+                    Me.FifthTextBox.Focus()
                     Return False
                 Else
-                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetFifthTextBox().Tag, Me.GetFifthTextBox().Text.Trim)
+                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.FifthTextBox.Tag, Me.FifthTextBox.Text.Trim)
                     If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
-                        MessageBox.Show("El valor no existe en el campo " & Me.GetNinthLabel().Text & ".", "Mensaje de LORMERA")
-                        Me.GetFifthTextBox().Focus()
+                        MessageBox.Show("El valor no existe en el campo " & Me.NinthLabel.Text & ".", "Mensaje de LORMERA")
+                        Me.FifthTextBox.Focus()
                         Return False
                     End If
                 End If
             End If
 
 
-            If (Me.GetFourthTextBox().Visible = True And Me.GetFourthTextBox().Enabled) Then
-                If Me.GetFourthTextBox().Text.Trim.Length = 0 Then
-                    MessageBox.Show("El campo " & Me.GetEighthLabel().Text & " es requerido.", "Mensaje de LORMERA")
-                    Me.GetFourthTextBox().Focus()
+            If (Me.FourthTextBox.Visible = True And Me.FourthTextBox.Enabled) Then
+                If Me.FourthTextBox.Text.Trim.Length = 0 Then
+                    MessageBox.Show("El campo " & Me.EighthLabel.Text & " es requerido.", "Mensaje de LORMERA")
+                    Me.FourthTextBox.Focus()
                     Return False
                 Else
-                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.GetFourthTextBox().Tag, Me.GetFourthTextBox().Text.Trim)
+                    dt = LORVAVEX.MINETRA.CoreFoundation.eBook.CLS_CONFIGIMPORTEXCEL.getRecordByKey(Me.FourthTextBox.Tag, Me.FourthTextBox.Text.Trim)
                     If (dt Is Nothing) OrElse (dt.Rows.Count = 0) Then
-                        MessageBox.Show("El valor no existe en el campo " & Me.GetEighthLabel().Text & ".", "Mensaje de LORMERA")
-                        Me.GetFourthTextBox().Focus()
+                        MessageBox.Show("El valor no existe en el campo " & Me.EighthLabel.Text & ".", "Mensaje de LORMERA")
+                        Me.FourthTextBox.Focus()
                         Return False
                     End If
                 End If
@@ -320,15 +320,15 @@ Partial Public NotInheritable Class UtilityFormOa
 
             ' The work id is required whatever option is chosen, but no focus change follows this
             ' message.
-            If Me.GetFirstTextBox().Text.Trim.Length = 0 Then
+            If Me.FirstTextBox.Text.Trim.Length = 0 Then
                 MessageBox.Show("El valor del Id. obra no es válido", "Mensaje de LORMERA")
                 Return False
             End If
 
             ' The uniqueness check runs only when the first option is checked. A GetId result
             ' above 0 means the id is already in Book, so the new-work import is refused.
-            If Me.GetFirstOption().Checked = True Then
-                If (New CLS_Book()).GetId(Me.GetFirstTextBox().Text.Trim) > 0 Then
+            If Me.FirstOption.Checked = True Then
+                If (New CLS_Book()).GetId(Me.FirstTextBox.Text.Trim) > 0 Then
                     MessageBox.Show("El id. de obra ya existe en la tabla Book!", "Mensaje de LORMERA")
                     Return False
                 End If
@@ -386,20 +386,20 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' chooses between the two messages.
     ''' </summary>
     Private Sub CheckCodeExists(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Me.GetThirdTextBox().Text.Trim.Length = 0 Then
+        If Me.ThirdTextBox.Text.Trim.Length = 0 Then
             MessageBox.Show("Id. de la Obra (requerido)")
-            Me.GetThirdTextBox().Focus()
+            Me.ThirdTextBox.Focus()
             Exit Sub
         End If
 
         Dim x As Long
-        If ImportHelpers.IsNumericValue(Me.GetThirdTextBox(), x) Then
-            If Not ImportHelpers.IsValidId(Me.GetThirdTextBox().Text.Trim) Then
+        If ImportHelpers.IsNumericValue(Me.ThirdTextBox, x) Then
+            If Not ImportHelpers.IsValidId(Me.ThirdTextBox.Text.Trim) Then
                 MessageBox.Show("Id. de la Obra (requerido)")
             Else
                 MessageBox.Show("El número de obra ya existe.", "Mensaje de LORMERA")
                 ' Validate_ is called only after the user has been told the number exists.
-                ImportHelpers.Validate_(Me.GetThirdTextBox().Text.Trim)
+                ImportHelpers.Validate_(Me.ThirdTextBox.Text.Trim)
             End If
         End If
 
@@ -410,10 +410,10 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' whitespace alone counts as empty.
     ''' </summary>
     Private Sub UpdateSearchButtonState(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdTextBox.TextChanged
-        If Me.GetThirdTextBox().Text.Trim.Length = 0 Then
-            Me.GetOkButton().Enabled = False
+        If Me.ThirdTextBox.Text.Trim.Length = 0 Then
+            Me.OkButton.Enabled = False
         Else
-            Me.GetOkButton().Enabled = True
+            Me.OkButton.Enabled = True
         End If
     End Sub
 
@@ -422,7 +422,7 @@ Partial Public NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub RefreshDataGrid(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        ImportHelpers.RetrieveDefaultStyle(Me.GetMainGrid(), Me.GetSecondaryGrid())
+        ImportHelpers.RetrieveDefaultStyle(Me.MainGrid, Me.SecondaryGrid)
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
