@@ -83,28 +83,28 @@ Partial Public NotInheritable Class UtilityFormNa
     Friend WithEvents ShippingGroup As System.Windows.Forms.GroupBox
     Friend WithEvents DeliveryGroup As System.Windows.Forms.GroupBox
     Friend WithEvents NoteLabel As System.Windows.Forms.Label
-    Friend WithEvents QuantityBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpStructureBox5 As System.Windows.Forms.TextBox
     Friend WithEvents ErrorLabel As System.Windows.Forms.Label
-    Friend WithEvents DiscountBox As System.Windows.Forms.TextBox
+    Friend WithEvents FieldNameBox5 As System.Windows.Forms.TextBox
     Friend WithEvents PaymentGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents PasswordBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpStructureBox4 As System.Windows.Forms.TextBox
     Friend WithEvents PriceLabel As System.Windows.Forms.Label
-    Friend WithEvents ReferenceBox As System.Windows.Forms.TextBox
+    Friend WithEvents FieldNameBox4 As System.Windows.Forms.TextBox
     Friend WithEvents TaxLabel As System.Windows.Forms.Label
     Friend WithEvents NotesGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents CommentBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpStructureBox3 As System.Windows.Forms.TextBox
     Friend WithEvents DateLabel As System.Windows.Forms.Label
-    Friend WithEvents FirstNameBox As System.Windows.Forms.TextBox
+    Friend WithEvents FieldNameBox3 As System.Windows.Forms.TextBox
     Friend WithEvents TotalLabel As System.Windows.Forms.Label
     Friend WithEvents SummaryGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents CityBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpStructureBox2 As System.Windows.Forms.TextBox
     Friend WithEvents ReminderLabel As System.Windows.Forms.Label
-    Friend WithEvents StreetBox As System.Windows.Forms.TextBox
+    Friend WithEvents FieldNameBox2 As System.Windows.Forms.TextBox
     Friend WithEvents LastNameLabel As System.Windows.Forms.Label
     Friend WithEvents ContactGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ZipBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpStructureBox1 As System.Windows.Forms.TextBox
     Friend WithEvents CountryLabel As System.Windows.Forms.Label
-    Friend WithEvents PhoneBox As System.Windows.Forms.TextBox
+    Friend WithEvents FieldNameBox1 As System.Windows.Forms.TextBox
     Friend WithEvents PostalLabel As System.Windows.Forms.Label
     Friend WithEvents CaptionLabel As System.Windows.Forms.Label
     Friend WithEvents SaveButton3 As System.Windows.Forms.Button

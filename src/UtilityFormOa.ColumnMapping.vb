@@ -12,14 +12,6 @@ Imports SpreadsheetGear
 Partial NotInheritable Class UtilityFormOa
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
-#Region "   ATTRIBUTES "
-
-#End Region
-
 #Region "   EVENTHANDLERS   "
 
     ''' <summary>
@@ -157,7 +149,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' Wired to the form's KeyDown event. It asks ImportHelpers for a path and puts it in the path
     ''' text box; an empty result only returns focus to that box.
     ''' </summary>
-    Private Sub OnFileNameChanged(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles Me.KeyDown
+    Private Sub BrowseImportFile(ByVal mp_objSender As System.Object, ByVal mp_objEventArgs As System.EventArgs) Handles Me.KeyDown
 
         Dim lstr_OBJ_PROPERTIES As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lint_LEN As Integer = lstr_OBJ_PROPERTIES.Length

@@ -518,7 +518,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
     Private Sub OnKeyDownF4(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ThirdTextBox.KeyDown
         If e.KeyCode = Keys.F4 Then
-            OnFileNameChanged(sender, e)
+            BrowseImportFile(sender, e)
         End If
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class UtilityFormNa
                 ''' row is routed by its COLONNATAB number (1 to 5) to a fixed pair of boxes. The
                 ''' remaining handlers set or clear NoteLabel and launch a help file.
                 ''' </summary>
-                Private Sub LoadEstimateRows(sender As System.Object, e As System.EventArgs) Handles SaveButton3.Click
+                Private Sub LoadProfileFields(sender As System.Object, e As System.EventArgs) Handles SaveButton3.Click
                 Dim tab_conv As DataTable
                 Dim cont As Integer
                 Dim numbcampi As Integer
@@ -32,72 +32,71 @@ Partial Public NotInheritable Class UtilityFormNa
                         For cont = 1 To numbcampi
 
                             ' The string is compared numerically with the integer, so "1" or "01"
-                            ' selects the phone/zip pair. Rows numbered outside 1 to 5 are
+                            ' selects the first pair of boxes. Rows numbered outside 1 to 5 are
                             ' ignored, and if two rows share a number the later one overwrites the
                             ' earlier.
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 1 Then
 
 
-                                PhoneBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                FieldNameBox1.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
                                 ' The lookup key is kept in the Tag and then converted to an
                                 ' integer to fetch the description shown as text.
-                                ZipBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(ZipBox.Tag))
-                                ZipBox.Text = tabest.DESCRIP.Trim()
+                                HelpStructureBox1.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(HelpStructureBox1.Tag))
+                                HelpStructureBox1.Text = tabest.DESCRIP.Trim()
 
 
                             End If
 
-                            ' Column 2 fills street/city, column 3 fills first name/comment,
-                            ' column 4 fills reference/password, and column 5 fills
-                            ' discount/quantity, all in the same way.
+                            ' Columns 2 to 5 fill their own field-name and help-structure
+                            ' boxes in the same way.
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 2 Then
 
-                                StreetBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                CityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(CityBox.Tag))
-                                CityBox.Text = tabest.DESCRIP.Trim()
+                                FieldNameBox2.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                HelpStructureBox2.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(HelpStructureBox2.Tag))
+                                HelpStructureBox2.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 3 Then
 
-                                FirstNameBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                CommentBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(CommentBox.Tag))
-                                CommentBox.Text = tabest.DESCRIP.Trim()
+                                FieldNameBox3.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                HelpStructureBox3.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(HelpStructureBox3.Tag))
+                                HelpStructureBox3.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 4 Then
 
-                                ReferenceBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                PasswordBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(PasswordBox.Tag))
-                                PasswordBox.Text = tabest.DESCRIP.Trim()
+                                FieldNameBox4.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                HelpStructureBox4.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(HelpStructureBox4.Tag))
+                                HelpStructureBox4.Text = tabest.DESCRIP.Trim()
 
                             End If
                             If tab_conv.Rows(cont - 1)("COLONNATAB").ToString() = 5 Then
 
-                                DiscountBox.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
-                                QuantityBox.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
-                                tabest = New CLS_TAB_EST(CInt(QuantityBox.Tag))
-                                QuantityBox.Text = tabest.DESCRIP.Trim()
+                                FieldNameBox5.Text = tab_conv.Rows(cont - 1)("NOMECAMPO").ToString().Trim()
+                                HelpStructureBox5.Tag = tab_conv.Rows(cont - 1)("ABBREVIAZ").ToString().Trim()
+                                tabest = New CLS_TAB_EST(CInt(HelpStructureBox5.Tag))
+                                HelpStructureBox5.Text = tabest.DESCRIP.Trim()
 
                             End If
 
                     Next
 
             End Sub
-                Private Sub SetStatusReady(sender As System.Object, e As System.EventArgs) Handles ToolButton.Click
+                Private Sub SetNoteNotSpecified(sender As System.Object, e As System.EventArgs) Handles ToolButton.Click
 
                     NoteLabel.Text = "NO SPECIFICATO"
 
             End Sub
-                Private Sub ClearStatusText(sender As System.Object, e As System.EventArgs) Handles HelpButton2.Click
+                Private Sub ClearNote(sender As System.Object, e As System.EventArgs) Handles HelpButton2.Click
 
                     NoteLabel.Text = String.Empty
 
             End Sub
-                Private Sub OpenContactMail(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click
+                Private Sub OpenHelpFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click
                 ' This builds the startup path joined with the form's name plus ".chm".
                 Dim config As String = String.Format("{0}\{1}.chm", ProgramInfo.GetStartupPath(), Me.Name)
                 ' The relative "CHM\Minetra.chm" is what gets launched, and the path built above

@@ -16,9 +16,6 @@ Imports SpreadsheetGear.Data
 #End Region
 Partial Public NotInheritable Class UtilityFormOa
     Inherits System.Windows.Forms.Form
-#Region "Variables Locales y Privadas"
-#End Region
-
 #Region "Eventos de Controles"
     ''' <summary>
     ''' Returns focus to the document-code box and brings the status panel back in front.
@@ -235,7 +232,7 @@ Partial Public NotInheritable Class UtilityFormOa
     End Sub
 
     Private Sub ForwardKeyDown(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
-        Me.OnFileNameChanged(sender, e)
+        Me.BrowseImportFile(sender, e)
     End Sub
 
     ''' <summary>

@@ -9,16 +9,12 @@ Imports SpreadsheetGear
 Partial Public NotInheritable Class UtilityFormNa
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
 #Region "Implements Controls"
 
     ''' <summary>
     ''' A blank path stops here with a message; the numeric test below runs only for non-blank text.
     ''' </summary>
-    Private Sub ValidateNameInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub ValidateFileInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
         If SearchBox.Text.Trim.Length = 0 Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509524))
@@ -42,7 +38,7 @@ Partial Public NotInheritable Class UtilityFormNa
 
     End Sub
 
-    Private Sub ShowDataGrid(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnAddButton.Click, ResetButton.Click
+    Private Sub ShowColumnMapping(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnAddButton.Click, ResetButton.Click
 
         ' The mapping panel comes forward only on success. On failure BuildPreviewGrid has already
         ' shown its own error, and the panels stay as they were.
@@ -57,7 +53,7 @@ Partial Public NotInheritable Class UtilityFormNa
         End If
     End Sub
 
-    Private Sub CommitImport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportButton.Click
+    Private Sub ShowFieldSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportButton.Click
 
         ' ValidateRows may rewrite names in the mapping grid and select source rows before it
         ' returns True. Only then does the form move to the second footer panel.
@@ -68,7 +64,7 @@ Partial Public NotInheritable Class UtilityFormNa
             FooterPanel.Enabled = False
             StatusPanel.Enabled = False
             MappingPanel.Enabled = False
-            PhoneBox.Focus()
+            FieldNameBox1.Focus()
         End If
 
 
@@ -78,7 +74,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' Wired to the form's KeyDown, so any key pressed on the form opens the file prompt. An empty
     ''' returned path puts focus back in the search box and leaves its text unchanged.
     ''' </summary>
-    Private Sub ApplySheetName(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown, CancelButton2.Click
+    Private Sub BrowseImportFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown, CancelButton2.Click
 
         Dim lsFileImport As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lnCount As Int32 = lsFileImport.Length
@@ -92,7 +88,7 @@ Partial Public NotInheritable Class UtilityFormNa
 
         Dim lnMaxLength As Int32 = SearchBox.MaxLength
         If lnMaxLength >= lnCount Then
-            ' An unusable file clears the box, so a later ValidateNameInput fails its blank check.
+            ' An unusable file clears the box, so a later ValidateFileInput fails its blank check.
             If Not (ImportHelpers.IsValidImportFile(SearchBox.Text.Trim)) Then
                 SearchBox.Text = String.Empty
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509679))
@@ -414,7 +410,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' On load the form closes itself when CLS_CONFIGIMPORTEXCEL.getBookId() is zero or less.
     ''' Otherwise it starts with only the status panel enabled and in front.
     ''' </summary>
-    Private Sub StartImport(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EmailBox.Tag = String.Empty
         If (CLS_CONFIGIMPORTEXCEL.getBookId() <= 0) Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509094), StringResolver.Resolve(743550575))
@@ -430,9 +426,9 @@ Partial Public NotInheritable Class UtilityFormNa
     End Sub
 
     ''' <summary>
-    ''' Puts the panels back into the same state StartImport sets on load.
+    ''' Puts the panels back into the same state OnFormLoad sets on load.
     ''' </summary>
-    Private Sub ShowSheetSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnRemoveButton.Click
+    Private Sub ResetPanels(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnRemoveButton.Click
         FooterPanel.Enabled = False
         MappingPanel.Enabled = False
         FooterPanel2.Enabled = False

@@ -77,29 +77,29 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.InfoLabel = New System.Windows.Forms.Label
         Me.ShippingGroup = New System.Windows.Forms.GroupBox
         Me.DeliveryGroup = New System.Windows.Forms.GroupBox
-        Me.QuantityBox = New System.Windows.Forms.TextBox
+        Me.HelpStructureBox5 = New System.Windows.Forms.TextBox
         Me.PriceLabel = New System.Windows.Forms.Label
-        Me.DiscountBox = New System.Windows.Forms.TextBox
+        Me.FieldNameBox5 = New System.Windows.Forms.TextBox
         Me.TaxLabel = New System.Windows.Forms.Label
         Me.PaymentGroup = New System.Windows.Forms.GroupBox
-        Me.PasswordBox = New System.Windows.Forms.TextBox
+        Me.HelpStructureBox4 = New System.Windows.Forms.TextBox
         Me.DateLabel = New System.Windows.Forms.Label
-        Me.ReferenceBox = New System.Windows.Forms.TextBox
+        Me.FieldNameBox4 = New System.Windows.Forms.TextBox
         Me.TotalLabel = New System.Windows.Forms.Label
         Me.NotesGroup = New System.Windows.Forms.GroupBox
-        Me.CommentBox = New System.Windows.Forms.TextBox
+        Me.HelpStructureBox3 = New System.Windows.Forms.TextBox
         Me.ReminderLabel = New System.Windows.Forms.Label
-        Me.FirstNameBox = New System.Windows.Forms.TextBox
+        Me.FieldNameBox3 = New System.Windows.Forms.TextBox
         Me.LastNameLabel = New System.Windows.Forms.Label
         Me.SummaryGroup = New System.Windows.Forms.GroupBox
-        Me.CityBox = New System.Windows.Forms.TextBox
+        Me.HelpStructureBox2 = New System.Windows.Forms.TextBox
         Me.CountryLabel = New System.Windows.Forms.Label
-        Me.StreetBox = New System.Windows.Forms.TextBox
+        Me.FieldNameBox2 = New System.Windows.Forms.TextBox
         Me.PostalLabel = New System.Windows.Forms.Label
         Me.ContactGroup = New System.Windows.Forms.GroupBox
-        Me.ZipBox = New System.Windows.Forms.TextBox
+        Me.HelpStructureBox1 = New System.Windows.Forms.TextBox
         Me.CaptionLabel = New System.Windows.Forms.Label
-        Me.PhoneBox = New System.Windows.Forms.TextBox
+        Me.FieldNameBox1 = New System.Windows.Forms.TextBox
         Me.AddressLabel = New System.Windows.Forms.Label
         Me.CancelButton3 = New System.Windows.Forms.Button
         Me.HeaderPanel.SuspendLayout()
@@ -858,9 +858,9 @@ Partial Public NotInheritable Class UtilityFormNa
         '
         'DeliveryGroup
         '
-        Me.DeliveryGroup.Controls.Add(Me.QuantityBox)
+        Me.DeliveryGroup.Controls.Add(Me.HelpStructureBox5)
         Me.DeliveryGroup.Controls.Add(Me.PriceLabel)
-        Me.DeliveryGroup.Controls.Add(Me.DiscountBox)
+        Me.DeliveryGroup.Controls.Add(Me.FieldNameBox5)
         Me.DeliveryGroup.Controls.Add(Me.TaxLabel)
         Me.DeliveryGroup.Location = New System.Drawing.Point(14, 213)
         Me.DeliveryGroup.Name = "GroupBox27"
@@ -869,13 +869,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.DeliveryGroup.TabStop = False
         Me.DeliveryGroup.Text = "Nível 05"
         '
-        'QuantityBox
+        'HelpStructureBox5
         '
-        Me.QuantityBox.Location = New System.Drawing.Point(399, 11)
-        Me.QuantityBox.MaxLength = 50
-        Me.QuantityBox.Name = "QuantityBox"
-        Me.QuantityBox.Size = New System.Drawing.Size(201, 21)
-        Me.QuantityBox.TabIndex = 3
+        Me.HelpStructureBox5.Location = New System.Drawing.Point(399, 11)
+        Me.HelpStructureBox5.MaxLength = 50
+        Me.HelpStructureBox5.Name = "HelpStructureBox5"
+        Me.HelpStructureBox5.Size = New System.Drawing.Size(201, 21)
+        Me.HelpStructureBox5.TabIndex = 3
         '
         'PriceLabel
         '
@@ -886,13 +886,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.PriceLabel.TabIndex = 2
         Me.PriceLabel.Text = "Código"
         '
-        'DiscountBox
+        'FieldNameBox5
         '
-        Me.DiscountBox.Location = New System.Drawing.Point(132, 11)
-        Me.DiscountBox.MaxLength = 50
-        Me.DiscountBox.Name = "DiscountBox"
-        Me.DiscountBox.Size = New System.Drawing.Size(201, 21)
-        Me.DiscountBox.TabIndex = 1
+        Me.FieldNameBox5.Location = New System.Drawing.Point(132, 11)
+        Me.FieldNameBox5.MaxLength = 50
+        Me.FieldNameBox5.Name = "FieldNameBox5"
+        Me.FieldNameBox5.Size = New System.Drawing.Size(201, 21)
+        Me.FieldNameBox5.TabIndex = 1
         '
         'TaxLabel
         '
@@ -905,9 +905,9 @@ Partial Public NotInheritable Class UtilityFormNa
         '
         'PaymentGroup
         '
-        Me.PaymentGroup.Controls.Add(Me.PasswordBox)
+        Me.PaymentGroup.Controls.Add(Me.HelpStructureBox4)
         Me.PaymentGroup.Controls.Add(Me.DateLabel)
-        Me.PaymentGroup.Controls.Add(Me.ReferenceBox)
+        Me.PaymentGroup.Controls.Add(Me.FieldNameBox4)
         Me.PaymentGroup.Controls.Add(Me.TotalLabel)
         Me.PaymentGroup.Location = New System.Drawing.Point(14, 165)
         Me.PaymentGroup.Name = "GroupBox24"
@@ -916,13 +916,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.PaymentGroup.TabStop = False
         Me.PaymentGroup.Text = "Nível 04"
         '
-        'PasswordBox
+        'HelpStructureBox4
         '
-        Me.PasswordBox.Location = New System.Drawing.Point(399, 11)
-        Me.PasswordBox.MaxLength = 50
-        Me.PasswordBox.Name = "PasswordBox"
-        Me.PasswordBox.Size = New System.Drawing.Size(201, 21)
-        Me.PasswordBox.TabIndex = 3
+        Me.HelpStructureBox4.Location = New System.Drawing.Point(399, 11)
+        Me.HelpStructureBox4.MaxLength = 50
+        Me.HelpStructureBox4.Name = "HelpStructureBox4"
+        Me.HelpStructureBox4.Size = New System.Drawing.Size(201, 21)
+        Me.HelpStructureBox4.TabIndex = 3
         '
         'DateLabel
         '
@@ -933,13 +933,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.DateLabel.TabIndex = 2
         Me.DateLabel.Text = "Código"
         '
-        'ReferenceBox
+        'FieldNameBox4
         '
-        Me.ReferenceBox.Location = New System.Drawing.Point(132, 11)
-        Me.ReferenceBox.MaxLength = 50
-        Me.ReferenceBox.Name = "ReferenceBox"
-        Me.ReferenceBox.Size = New System.Drawing.Size(201, 21)
-        Me.ReferenceBox.TabIndex = 1
+        Me.FieldNameBox4.Location = New System.Drawing.Point(132, 11)
+        Me.FieldNameBox4.MaxLength = 50
+        Me.FieldNameBox4.Name = "FieldNameBox4"
+        Me.FieldNameBox4.Size = New System.Drawing.Size(201, 21)
+        Me.FieldNameBox4.TabIndex = 1
         '
         'TotalLabel
         '
@@ -952,9 +952,9 @@ Partial Public NotInheritable Class UtilityFormNa
         '
         'NotesGroup
         '
-        Me.NotesGroup.Controls.Add(Me.CommentBox)
+        Me.NotesGroup.Controls.Add(Me.HelpStructureBox3)
         Me.NotesGroup.Controls.Add(Me.ReminderLabel)
-        Me.NotesGroup.Controls.Add(Me.FirstNameBox)
+        Me.NotesGroup.Controls.Add(Me.FieldNameBox3)
         Me.NotesGroup.Controls.Add(Me.LastNameLabel)
         Me.NotesGroup.Location = New System.Drawing.Point(14, 117)
         Me.NotesGroup.Name = "GroupBox25"
@@ -963,13 +963,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.NotesGroup.TabStop = False
         Me.NotesGroup.Text = "Nivel 03"
         '
-        'CommentBox
+        'HelpStructureBox3
         '
-        Me.CommentBox.Location = New System.Drawing.Point(399, 11)
-        Me.CommentBox.MaxLength = 50
-        Me.CommentBox.Name = "CommentBox"
-        Me.CommentBox.Size = New System.Drawing.Size(201, 21)
-        Me.CommentBox.TabIndex = 3
+        Me.HelpStructureBox3.Location = New System.Drawing.Point(399, 11)
+        Me.HelpStructureBox3.MaxLength = 50
+        Me.HelpStructureBox3.Name = "HelpStructureBox3"
+        Me.HelpStructureBox3.Size = New System.Drawing.Size(201, 21)
+        Me.HelpStructureBox3.TabIndex = 3
         '
         'ReminderLabel
         '
@@ -980,13 +980,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.ReminderLabel.TabIndex = 2
         Me.ReminderLabel.Text = "Código"
         '
-        'FirstNameBox
+        'FieldNameBox3
         '
-        Me.FirstNameBox.Location = New System.Drawing.Point(132, 11)
-        Me.FirstNameBox.MaxLength = 50
-        Me.FirstNameBox.Name = "FirstNameBox"
-        Me.FirstNameBox.Size = New System.Drawing.Size(201, 21)
-        Me.FirstNameBox.TabIndex = 1
+        Me.FieldNameBox3.Location = New System.Drawing.Point(132, 11)
+        Me.FieldNameBox3.MaxLength = 50
+        Me.FieldNameBox3.Name = "FieldNameBox3"
+        Me.FieldNameBox3.Size = New System.Drawing.Size(201, 21)
+        Me.FieldNameBox3.TabIndex = 1
         '
         'LastNameLabel
         '
@@ -999,9 +999,9 @@ Partial Public NotInheritable Class UtilityFormNa
         '
         'SummaryGroup
         '
-        Me.SummaryGroup.Controls.Add(Me.CityBox)
+        Me.SummaryGroup.Controls.Add(Me.HelpStructureBox2)
         Me.SummaryGroup.Controls.Add(Me.CountryLabel)
-        Me.SummaryGroup.Controls.Add(Me.StreetBox)
+        Me.SummaryGroup.Controls.Add(Me.FieldNameBox2)
         Me.SummaryGroup.Controls.Add(Me.PostalLabel)
         Me.SummaryGroup.Location = New System.Drawing.Point(15, 69)
         Me.SummaryGroup.Name = "GroupBox23"
@@ -1010,13 +1010,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.SummaryGroup.TabStop = False
         Me.SummaryGroup.Text = "Nivel 02"
         '
-        'CityBox
+        'HelpStructureBox2
         '
-        Me.CityBox.Location = New System.Drawing.Point(399, 11)
-        Me.CityBox.MaxLength = 50
-        Me.CityBox.Name = "CityBox"
-        Me.CityBox.Size = New System.Drawing.Size(201, 21)
-        Me.CityBox.TabIndex = 3
+        Me.HelpStructureBox2.Location = New System.Drawing.Point(399, 11)
+        Me.HelpStructureBox2.MaxLength = 50
+        Me.HelpStructureBox2.Name = "HelpStructureBox2"
+        Me.HelpStructureBox2.Size = New System.Drawing.Size(201, 21)
+        Me.HelpStructureBox2.TabIndex = 3
         '
         'CountryLabel
         '
@@ -1027,13 +1027,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.CountryLabel.TabIndex = 2
         Me.CountryLabel.Text = "Código"
         '
-        'StreetBox
+        'FieldNameBox2
         '
-        Me.StreetBox.Location = New System.Drawing.Point(132, 11)
-        Me.StreetBox.MaxLength = 50
-        Me.StreetBox.Name = "StreetBox"
-        Me.StreetBox.Size = New System.Drawing.Size(201, 21)
-        Me.StreetBox.TabIndex = 1
+        Me.FieldNameBox2.Location = New System.Drawing.Point(132, 11)
+        Me.FieldNameBox2.MaxLength = 50
+        Me.FieldNameBox2.Name = "FieldNameBox2"
+        Me.FieldNameBox2.Size = New System.Drawing.Size(201, 21)
+        Me.FieldNameBox2.TabIndex = 1
         '
         'PostalLabel
         '
@@ -1046,9 +1046,9 @@ Partial Public NotInheritable Class UtilityFormNa
         '
         'ContactGroup
         '
-        Me.ContactGroup.Controls.Add(Me.ZipBox)
+        Me.ContactGroup.Controls.Add(Me.HelpStructureBox1)
         Me.ContactGroup.Controls.Add(Me.CaptionLabel)
-        Me.ContactGroup.Controls.Add(Me.PhoneBox)
+        Me.ContactGroup.Controls.Add(Me.FieldNameBox1)
         Me.ContactGroup.Controls.Add(Me.AddressLabel)
         Me.ContactGroup.Location = New System.Drawing.Point(15, 21)
         Me.ContactGroup.Name = "GroupBox22"
@@ -1057,13 +1057,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.ContactGroup.TabStop = False
         Me.ContactGroup.Text = "Nível 01"
         '
-        'ZipBox
+        'HelpStructureBox1
         '
-        Me.ZipBox.Location = New System.Drawing.Point(399, 11)
-        Me.ZipBox.MaxLength = 50
-        Me.ZipBox.Name = "groupNivel0_6"
-        Me.ZipBox.Size = New System.Drawing.Size(201, 21)
-        Me.ZipBox.TabIndex = 3
+        Me.HelpStructureBox1.Location = New System.Drawing.Point(399, 11)
+        Me.HelpStructureBox1.MaxLength = 50
+        Me.HelpStructureBox1.Name = "groupNivel0_6"
+        Me.HelpStructureBox1.Size = New System.Drawing.Size(201, 21)
+        Me.HelpStructureBox1.TabIndex = 3
         '
         'CaptionLabel
         '
@@ -1074,13 +1074,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.CaptionLabel.TabIndex = 2
         Me.CaptionLabel.Text = "Código"
         '
-        'PhoneBox
+        'FieldNameBox1
         '
-        Me.PhoneBox.Location = New System.Drawing.Point(132, 11)
-        Me.PhoneBox.MaxLength = 50
-        Me.PhoneBox.Name = "groupNivel0_5"
-        Me.PhoneBox.Size = New System.Drawing.Size(201, 21)
-        Me.PhoneBox.TabIndex = 1
+        Me.FieldNameBox1.Location = New System.Drawing.Point(132, 11)
+        Me.FieldNameBox1.MaxLength = 50
+        Me.FieldNameBox1.Name = "groupNivel0_5"
+        Me.FieldNameBox1.Size = New System.Drawing.Size(201, 21)
+        Me.FieldNameBox1.TabIndex = 1
         '
         'AddressLabel
         '
