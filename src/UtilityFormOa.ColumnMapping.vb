@@ -706,7 +706,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' mapping grid, and mirrors it into the text box of that column's style. The sender must
     ''' expose a property with the resolved name.
     ''' </summary>
-    Private Sub OnEditorTextChanged(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FirstMenuItem.Click, SecondMenuItem.Click, ThirdMenuItem.Click, FourthMenuItem.Click
+    Private Sub ApplyTypeMenuItem(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FirstMenuItem.Click, SecondMenuItem.Click, ThirdMenuItem.Click, FourthMenuItem.Click
 
         Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
         Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
@@ -720,10 +720,9 @@ Partial NotInheritable Class UtilityFormOa
     End Sub
 
     ''' <summary>
-    ''' Does the same copy as OnEditorTextChanged when the editor loses focus, so the last value
-    ''' reaches the grid even without a further change event.
+    ''' Does the same copy as ApplyTypeMenuItem for the include-flag menu's items.
     ''' </summary>
-    Private Sub OnEditorLeave(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FifthMenuItem.Click, SixthMenuItem.Click
+    Private Sub ApplyFlagMenuItem(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FifthMenuItem.Click, SixthMenuItem.Click
 
         Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
         Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex

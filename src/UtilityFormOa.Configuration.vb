@@ -231,7 +231,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
     End Sub
 
-    Private Sub ForwardKeyDown(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
+    Private Sub OnBrowseClick(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
         Me.BrowseImportFile(sender, e)
     End Sub
 

@@ -66,7 +66,7 @@ Partial Public NotInheritable Class UtilityFormWa
         ' The flag is passed before ShowDialog so the dialog has it when it opens; exceptions here
         ' are not caught.
         frm.a(Me.isDirty)
-        Dim dlgResult As DialogResult = frm.ShowDialog()
+        frm.ShowDialog()
         frm.Dispose()
     End Sub
 

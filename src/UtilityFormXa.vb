@@ -103,8 +103,6 @@ Public NotInheritable Class UtilityFormXa
             Dim row As DataRow  'Resultados en control
             Dim bookInfo As CLS_BookInfo  'Resultados en control
 
-            Dim table As New DataTable
-
             'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo
             row = PROCNASA.Funciones.ayudaF4x_(CLS_BLOQUE.GetAllDescBloques, BookCodeBox.Text, "DescBloque", "Bloque", "Consulta", "IDBLOQUE", "Listado de Bloques", String.Empty, String.Empty, String.Empty, String.Empty)
             If Not row Is Nothing Then
@@ -194,10 +192,7 @@ Public NotInheritable Class UtilityFormXa
     ''' </summary>
     Private Sub LookupTemplateField()
         Dim row As DataRow  'Resultados en control
-        Dim bookInfo As CLS_BookInfo  'Resultados en control
         Dim bloque As CLS_BLOQUE
-
-        Dim table As New DataTable
 
         bloque = New CLS_BLOQUE(BookCodeBox.Tag)
         'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo
@@ -230,10 +225,7 @@ Public NotInheritable Class UtilityFormXa
     ''' </summary>
     Private Sub LookupField()
         Dim row As DataRow  'Resultados en control
-        Dim item As CLS_BookInfo_Item  'Resultados en control
         Dim bloque As CLS_BLOQUE
-
-        Dim table As New DataTable
 
         bloque = New CLS_BLOQUE(BookCodeBox.Tag)
         'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo
@@ -316,9 +308,6 @@ Public NotInheritable Class UtilityFormXa
     ''' </summary>
     Private Sub LookupSearchBook()
         Dim row As DataRow  'Resultados en control
-        Dim bookInfo As CLS_BookInfo  'Resultados en control
-
-        Dim table As New DataTable
 
         Try
             'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo
@@ -409,10 +398,7 @@ Public NotInheritable Class UtilityFormXa
     ''' </summary>
     Private Sub LookupSearchTemplateField()
         Dim row As DataRow  'Resultados en control
-        Dim bookInfo As CLS_BookInfo  'Resultados en control
         Dim bloque As CLS_BLOQUE
-
-        Dim table As New DataTable
 
         bloque = New CLS_BLOQUE(SearchCodeBox.Tag)
         'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo
@@ -443,10 +429,7 @@ Public NotInheritable Class UtilityFormXa
     ''' </summary>
     Private Sub LookupSearchField()
         Dim row As DataRow  'Resultados en control
-        Dim item As CLS_BookInfo_Item  'Resultados en control
         Dim bloque As CLS_BLOQUE
-
-        Dim table As New DataTable
 
         bloque = New CLS_BLOQUE(SearchCodeBox.Tag)
         'Nombre Campo Codigo,Nombre Campo Descripcion, Tabla, Condición, Titulo

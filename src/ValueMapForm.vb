@@ -171,7 +171,7 @@ Public NotInheritable Class ValueMapForm
     ''' <summary>
     ''' KeyPreview sends every key of the form here, so Escape disposes the form from any control.
     ''' </summary>
-    Private Sub RejillaMantExtension_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub ValueMapForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             MyBase.Dispose()
         End If
