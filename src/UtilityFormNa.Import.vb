@@ -367,7 +367,7 @@ Partial Public NotInheritable Class UtilityFormNa
                     DS_TablaM.GridColumnStyles.Add(_gridColumns(nPosi))
                 End If
 
-                ' The type column is read-only in the same way; HandleKeyShortcuts sets its values
+                ' The type column is read-only in the same way; HandleTypeKeys sets its values
                 ' by key.
                 If (nPosi = 3) Then
                     _gridColumns(nPosi) = New System.Windows.Forms.DataGridTextBoxColumn
@@ -382,7 +382,7 @@ Partial Public NotInheritable Class UtilityFormNa
 
                     ' Fresh column objects are created on every call, so these handlers attach to
                     ' new TextBoxes each time the preview is built.
-                    AddHandler _gridColumns(nPosi).TextBox.KeyDown, AddressOf HandleKeyShortcuts
+                    AddHandler _gridColumns(nPosi).TextBox.KeyDown, AddressOf HandleTypeKeys
                     AddHandler _gridColumns(nPosi).TextBox.Leave, AddressOf ForwardFocus
                 End If
 
@@ -517,7 +517,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' it one step through CycleCellValue. The last line then runs for every key, handled or not,
     ''' and copies the editor's property into the bound cell even though the column is read-only.
     ''' </summary>
-    Private Sub HandleKeyShortcuts(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleTypeKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = System.Windows.Forms.Keys.C Then
             CallByName(sender, StringResolver.Resolve(743555118), CallType.Let, StringResolver.Resolve(743555282))
         End If

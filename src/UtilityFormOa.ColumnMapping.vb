@@ -520,7 +520,7 @@ Partial NotInheritable Class UtilityFormOa
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.MaxLength = 20
                     Me._gridColumns(lint_SHEET_INDEX).TextBox.ContextMenu = Me.FirstContextMenu
                     ldtstyle_MASTER_COL_NAMES_GRID.GridColumnStyles.Add(Me._gridColumns(lint_SHEET_INDEX))
-                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleSpreadsheetKeys
+                    AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.KeyDown, AddressOf HandleTypeKeys
                     AddHandler Me._gridColumns(lint_SHEET_INDEX).TextBox.Leave, AddressOf RefreshDefaultView
 
                 End If
@@ -708,12 +708,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub ApplyTypeMenuItem(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FirstMenuItem.Click, SecondMenuItem.Click, ThirdMenuItem.Click, FourthMenuItem.Click
 
-        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
-        Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
-        Dim ldatagridcell_selected_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
-
-
-        lobj_datagrid(lint_current_row, ldatagridcell_selected_cell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
+        Me.SecondaryGrid(Me.SecondaryGrid.CurrentRowIndex, Me.SecondaryGrid.CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
         Me._gridColumns(Me.SecondaryGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
 
 
@@ -724,12 +719,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' </summary>
     Private Sub ApplyFlagMenuItem(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.EventArgs) Handles FifthMenuItem.Click, SixthMenuItem.Click
 
-        Dim lobj_datagrid As DataGrid = Me.SecondaryGrid
-        Dim lint_current_row As Integer = Me.SecondaryGrid.CurrentRowIndex
-        Dim ldatagridcell_selected_cell As DataGridCell = Me.SecondaryGrid.CurrentCell
-
-
-        lobj_datagrid(lint_current_row, ldatagridcell_selected_cell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
+        Me.SecondaryGrid(Me.SecondaryGrid.CurrentRowIndex, Me.SecondaryGrid.CurrentCell.ColumnNumber) = CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get)
         Me._gridColumns(Me.SecondaryGrid.CurrentCell.ColumnNumber).TextBox.Text = CStr(CallByName(mp_objSender, StringResolver.Resolve(743556504), CallType.Get))
 
 
@@ -739,7 +729,7 @@ Partial NotInheritable Class UtilityFormOa
     ''' Sets the sender's property by late binding: the C, F, N and T keys each pick one type value,
     ''' and Space advances it through CycleCellState.
     ''' </summary>
-    Private Sub HandleSpreadsheetKeys(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleTypeKeys(ByVal mp_objSender As Object, ByVal mp_objEventArgs As System.Windows.Forms.KeyEventArgs)
 
         If mp_objEventArgs.KeyCode = Keys.C Then
             CallByName(mp_objSender, StringResolver.Resolve(743555118), CallType.Let, StringResolver.Resolve(743555282))

@@ -262,7 +262,7 @@ Partial Public NotInheritable Class UtilityFormOa
 
                 End If
                 ' Crear la definicion de columnas que guarda la informacion
-                IDField = CType(_importConfig.ColumnCode.Length(), Integer)
+                IDField = _importConfig.ColumnCode.Length
                 fldsColumn = _importConfig.ColumnCode
                 ReDim typeColumn(fldsColumn.Length() - 1)
                 '
