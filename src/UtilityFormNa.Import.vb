@@ -16,7 +16,7 @@ Partial Public NotInheritable Class UtilityFormNa
     ''' </summary>
     Private Sub ValidateFileInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
-        If SearchBox.Text.Trim.Length = 0 Then
+        If FilePathBox.Text.Trim.Length = 0 Then
             System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509524))
             Exit Sub
 
@@ -25,13 +25,13 @@ Partial Public NotInheritable Class UtilityFormNa
 
         ' The file check and the panel switch happen only when ImportHelpers.IsNumericValue
         ' accepts the box, which it does for any non-blank text.
-        If (ImportHelpers.IsNumericValue(SearchBox, lnResult)) Then
-            If Not (ImportHelpers.IsValidImportFile(SearchBox.Text.Trim)) Then
+        If (ImportHelpers.IsNumericValue(FilePathBox, lnResult)) Then
+            If Not (ImportHelpers.IsValidImportFile(FilePathBox.Text.Trim)) Then
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509719))
                 Exit Sub
             End If
             ' Reads the file into the sheet list and brings the sheet list forward.
-            LoadWorkbook(_importDataSet, SearchBox.Text.Trim)
+            LoadWorkbook(_importDataSet, FilePathBox.Text.Trim)
             ReturnToSheetList(sender, e)
             Exit Sub
         End If
@@ -72,25 +72,25 @@ Partial Public NotInheritable Class UtilityFormNa
 
     ''' <summary>
     ''' Wired to the form's KeyDown, so any key pressed on the form opens the file prompt. An empty
-    ''' returned path puts focus back in the search box and leaves its text unchanged.
+    ''' returned path puts focus back in the file path box and leaves its text unchanged.
     ''' </summary>
     Private Sub BrowseImportFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown, CancelButton2.Click
 
         Dim lsFileImport As String = ImportHelpers.openFileImport(String.Empty, String.Empty)
         Dim lnCount As Int32 = lsFileImport.Length
         If lnCount = 0 Then
-            SearchBox.Focus()
+            FilePathBox.Focus()
             Exit Sub
         End If
         ' The path is written to the box before the length test. A path longer than MaxLength
         ' therefore stays in the box, and only the information message below is shown.
-        SearchBox.Text = lsFileImport
+        FilePathBox.Text = lsFileImport
 
-        Dim lnMaxLength As Int32 = SearchBox.MaxLength
+        Dim lnMaxLength As Int32 = FilePathBox.MaxLength
         If lnMaxLength >= lnCount Then
             ' An unusable file clears the box, so a later ValidateFileInput fails its blank check.
-            If Not (ImportHelpers.IsValidImportFile(SearchBox.Text.Trim)) Then
-                SearchBox.Text = String.Empty
+            If Not (ImportHelpers.IsValidImportFile(FilePathBox.Text.Trim)) Then
+                FilePathBox.Text = String.Empty
                 System.Windows.Forms.MessageBox.Show(StringResolver.Resolve(743509679))
                 Exit Sub
             End If

@@ -56,7 +56,7 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.DetailsGroup = New System.Windows.Forms.GroupBox
         Me.CancelButton2 = New System.Windows.Forms.Button
         Me.NameLabel = New System.Windows.Forms.Label
-        Me.SearchBox = New System.Windows.Forms.TextBox
+        Me.FilePathBox = New System.Windows.Forms.TextBox
         Me.SaveButton2 = New System.Windows.Forms.Button
         Me.RootPanel = New System.Windows.Forms.Panel
         Me.TitleLabel2 = New System.Windows.Forms.Label
@@ -612,7 +612,7 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.DetailsGroup.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom), System.Windows.Forms.AnchorStyles)
         Me.DetailsGroup.Controls.Add(Me.CancelButton2)
         Me.DetailsGroup.Controls.Add(Me.NameLabel)
-        Me.DetailsGroup.Controls.Add(Me.SearchBox)
+        Me.DetailsGroup.Controls.Add(Me.FilePathBox)
         Me.DetailsGroup.Controls.Add(Me.SaveButton2)
         Me.DetailsGroup.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DetailsGroup.Location = New System.Drawing.Point(6, 102)
@@ -641,13 +641,13 @@ Partial Public NotInheritable Class UtilityFormNa
         Me.NameLabel.TabIndex = 6
         Me.NameLabel.Text = "Interno"
         '
-        'SearchBox
+        'FilePathBox
         '
-        Me.SearchBox.Location = New System.Drawing.Point(149, 31)
-        Me.SearchBox.MaxLength = 250
-        Me.SearchBox.Name = "SearchBox"
-        Me.SearchBox.Size = New System.Drawing.Size(411, 21)
-        Me.SearchBox.TabIndex = 0
+        Me.FilePathBox.Location = New System.Drawing.Point(149, 31)
+        Me.FilePathBox.MaxLength = 250
+        Me.FilePathBox.Name = "FilePathBox"
+        Me.FilePathBox.Size = New System.Drawing.Size(411, 21)
+        Me.FilePathBox.TabIndex = 0
         '
         'SaveButton2
         '

@@ -72,7 +72,7 @@ Partial Public NotInheritable Class UtilityFormNa
     Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents HelpButton2 As System.Windows.Forms.Button
     Friend WithEvents AddressLabel As System.Windows.Forms.Label
-    Friend WithEvents SearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents FilePathBox As System.Windows.Forms.TextBox
     Friend WithEvents ToolButton As System.Windows.Forms.Button
     Friend WithEvents FooterPanel2 As System.Windows.Forms.Panel
     Friend WithEvents AccountGroup As System.Windows.Forms.GroupBox

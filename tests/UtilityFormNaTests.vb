@@ -9,7 +9,7 @@ Public Class UtilityFormNaTests
         CLS_CONFIGIMPORTEXCEL.CurrentBookId = 1
         Using frm As New UtilityFormNa()
             frm.Show()
-            frm.SearchBox.Text = file
+            frm.FilePathBox.Text = file
             frm.SaveButton.PerformClick()
             Assert.Equal(1, frm.ColumnList.Items.Count)
             Assert.Equal(0, frm.ColumnList.SelectedIndex)
